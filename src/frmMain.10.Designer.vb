@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents VUMskE As System.Windows.Forms.PictureBox
+    Friend WithEvents pbG As System.Windows.Forms.PictureBox
+    Friend WithEvents pbH As System.Windows.Forms.PictureBox
+    Friend WithEvents pbE As System.Windows.Forms.PictureBox
+    Friend WithEvents pbF As System.Windows.Forms.PictureBox
+    Friend WithEvents lblE As System.Windows.Forms.Label
+    Friend WithEvents lblH As System.Windows.Forms.Label
+    Friend WithEvents lblG As System.Windows.Forms.Label
+    Friend WithEvents lblF As System.Windows.Forms.Label
+    Friend WithEvents DisplayNetworkErrorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColumnHeaderErrors As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnErCode As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnUpTime As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnConductor As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripBundle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OrderByLocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrderByIPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextpointerIP As System.Windows.Forms.TextBox
+    Friend WithEvents btnMaskingGen As System.Windows.Forms.Button
+    Friend WithEvents btnInput As System.Windows.Forms.Button
+    Friend WithEvents btnOutput As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DemoModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtMainDemo As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SmallToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LargeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripGenerators As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripInputs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripOutputs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDeviceConfig As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents chkLinkZone As System.Windows.Forms.CheckBox
+    Friend WithEvents txtConDevInfo As System.Windows.Forms.TextBox
+    Friend WithEvents cmbZoneAdj As System.Windows.Forms.ComboBox
+    Friend WithEvents chkMirror As System.Windows.Forms.CheckBox
+    Friend WithEvents ActiveEmitterToolStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StandardSpeakerToolStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColumnAE As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripAE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip125to10k As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip100to8k As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IncludeLocationIDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExcludeLocationIDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkAllEight As System.Windows.Forms.CheckBox
+    Friend WithEvents btnMute As System.Windows.Forms.Button
+    Friend WithEvents btnMuteZone As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItemMuteButton As System.Windows.Forms.ToolStripMenuItem
+End Class

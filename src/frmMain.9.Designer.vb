@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TurnONMaskingScheduleForSelectedDS8000sToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripShowSoftStart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LoadPreset1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadPreset1ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadPreset2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadPreset3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadPreset4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadPreset5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadPreset6ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadPreset7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadPreset8ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavePreset1ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SavePreset2ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavePreset3ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavePreset4ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavePreset5ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavePreset6ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavePreset7ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavePreset8ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtLoc As System.Windows.Forms.TextBox
+    Friend WithEvents btnLock As System.Windows.Forms.Button
+    Friend WithEvents btnUnlock As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ShowModifiedStatusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ViewDeviceMonitorTableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoteCmdTimer As System.Windows.Forms.Timer
+    Friend WithEvents txtRemoteStat1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRemote As System.Windows.Forms.Label
+    Friend WithEvents txtRemoteStat4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRemoteStat3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRemoteStat2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRemoteStat6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRemoteStat5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCommand As System.Windows.Forms.TextBox
+    Friend WithEvents txtCmdReply As System.Windows.Forms.TextBox
+    Friend WithEvents RemoteMonTimer As System.Windows.Forms.Timer
+    Friend WithEvents txtReadTime As System.Windows.Forms.TextBox
+    Friend WithEvents VUMskH As System.Windows.Forms.PictureBox
+    Friend WithEvents VUMskG As System.Windows.Forms.PictureBox
+    Friend WithEvents VUMskF As System.Windows.Forms.PictureBox
+End Class
