@@ -16,7 +16,6 @@ Imports Dart.Snmp
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Public Delegate Sub SetTextCallback(ByVal [text] As String)
 
 #Region "GUI Components"
 
