@@ -225,11 +225,11 @@ Partial Public Class frmMain
                 ' The matching ignores case and the first pattern found wins. The DS8000 pattern
                 ' has a space where the other two have a hyphen, so sysDescr text must match each
                 ' pattern exactly as written.
-                If InStr(tDeviceDesc, "Dynasound-DS3008", CompareMethod.Text) > 0 Then
+                If InStr(tDeviceDesc, "Soldevan-DS3008", CompareMethod.Text) > 0 Then
                     rVal = "DS3008"      'Identifies Mixers and ext devices
-                ElseIf InStr(tDeviceDesc, "Dynasound-DS3002", CompareMethod.Text) > 0 Then
+                ElseIf InStr(tDeviceDesc, "Soldevan-DS3002", CompareMethod.Text) > 0 Then
                     rVal = "DS3002"      'Identifies Mixers and ext devices
-                ElseIf InStr(tDeviceDesc, "Dynasound DS8000", CompareMethod.Text) > 0 Then
+                ElseIf InStr(tDeviceDesc, "Soldevan DS8000", CompareMethod.Text) > 0 Then
                     rVal = "DS8000"      'Identifies Mixers and ext devices
                 End If
             Else
