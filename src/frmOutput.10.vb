@@ -290,7 +290,7 @@ Partial Public Class frmOutput
         End If
     End Function
 
-    Private Sub cmbOutCh_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbOutCh_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbOutCh.SelectedIndexChanged
 
         ' Clears the highlight from every channel button first, so only the newly selected channel
         ' stays highlighted.

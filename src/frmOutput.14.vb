@@ -403,7 +403,7 @@ Partial Public Class frmOutput
     ''' Selects channel 1. Highlights its button and sets the combo text to the channel name for the
     ''' current device model.
     ''' </summary>
-    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1.Click
 
         ' Must run before the highlight below, or the clicked button would be reset along with the
         ' others.
@@ -425,7 +425,7 @@ Partial Public Class frmOutput
     ''' <summary>
     ''' Same steps as btn1_Click, for channel 2.
     ''' </summary>
-    Private Sub bnt2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bnt2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2.Click
 
         btnClear()
         btn2.BackColor = System.Drawing.Color.LightSlateGray
@@ -439,7 +439,7 @@ Partial Public Class frmOutput
 
     End Sub
 
-    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn3.Click
 
         btnClear()
         btn3.BackColor = System.Drawing.Color.LightSlateGray
@@ -453,7 +453,7 @@ Partial Public Class frmOutput
 
     End Sub
 
-    Private Sub btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn4.Click
 
         btnClear()
         btn4.BackColor = System.Drawing.Color.LightSlateGray
@@ -467,7 +467,7 @@ Partial Public Class frmOutput
 
     End Sub
 
-    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5.Click
 
         btnClear()
         btn5.BackColor = System.Drawing.Color.LightSlateGray
@@ -479,7 +479,7 @@ Partial Public Class frmOutput
         End If
     End Sub
 
-    Private Sub btn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn6.Click
 
         btnClear()
         btn6.BackColor = System.Drawing.Color.LightSlateGray
@@ -491,7 +491,7 @@ Partial Public Class frmOutput
         End If
     End Sub
 
-    Private Sub btn7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn7.Click
 
         btnClear()
         btn7.BackColor = System.Drawing.Color.LightSlateGray
@@ -503,7 +503,7 @@ Partial Public Class frmOutput
         End If
     End Sub
 
-    Private Sub btn8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn8.Click
 
         btnClear()
         btn8.BackColor = System.Drawing.Color.LightSlateGray

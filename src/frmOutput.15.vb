@@ -148,11 +148,9 @@ Partial Public Class frmOutput
    End Sub
 
    ''' <summary>
-   ''' This handler has no Handles clause, so it runs only if it is attached elsewhere with
-   ''' AddHandler. It fills Label1 from a separate, larger-scale table, which starts at 700 for
-   ''' "0.0".
+   ''' Fills Label1 from a separate, larger-scale table, which starts at 700 for "0.0".
    ''' </summary>
-   Private Sub txt1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub txt1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt1.TextChanged
 
       If booDemoMode = True Then
 

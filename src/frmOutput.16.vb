@@ -3,9 +3,9 @@ Partial Public Class frmOutput
 
     ''' <summary>
     ''' Runs only in demonstration mode and only when this text exactly matches one of the keys
-    ''' below. It has no Handles clause, so it runs only when attached with AddHandler.
+    ''' below.
     ''' </summary>
-    Private Sub txt2_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txt2_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt2.TextChanged
         'TextChanged
 
         'convert Attenuation setting to mic level t
@@ -80,7 +80,7 @@ Partial Public Class frmOutput
     ''' table has to be repeated in all three handlers, or the channels will show different levels
     ''' for the same setting.
     ''' </summary>
-    Private Sub txt3_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txt3_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt3.TextChanged
         'TextChanged
 
         'convert Attenuation setting to mic level t
@@ -148,7 +148,7 @@ Partial Public Class frmOutput
     ''' This is the same table again, for txt4 and Label4. Outside demonstration mode, Label4 is
     ''' never written here.
     ''' </summary>
-    Private Sub txt4_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txt4_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txt4.TextChanged
         'TextChanged
 
         'convert Attenuation setting to mic level t

@@ -6,7 +6,7 @@ Partial Public Class frmOutput
     ''' writes the matching value to Label5. The same table is repeated for channels 6 and 7, so any
     ''' change to one table must be made in all three.
     ''' </summary>
-    Private Sub txt5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txt5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt5.TextChanged
 
         ' When demo mode is off, nothing here runs and Label5 keeps whatever it showed before.
         If booDemoMode = True Then
@@ -83,7 +83,7 @@ Partial Public Class frmOutput
     ''' <summary>
     ''' Channel 6 uses the same key table as channel 5, read from txt6 and written to Label6.
     ''' </summary>
-    Private Sub txt6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txt6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt6.TextChanged
 
         ' When demo mode is off, Label6 keeps its previous text.
         If booDemoMode = True Then
@@ -150,7 +150,7 @@ Partial Public Class frmOutput
     ''' <summary>
     ''' Channel 7 uses the same key table as channels 5 and 6, read from txt7 and written to Label7.
     ''' </summary>
-    Private Sub txt7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txt7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt7.TextChanged
 
         ' When demo mode is off, Label7 keeps its previous text.
         If booDemoMode = True Then

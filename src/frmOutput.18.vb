@@ -8,7 +8,7 @@ Partial Public Class frmOutput
     ''' Maps the pot reading in txt8 to an MCI volume for channel 8. The match is on exact text, so
     ''' any value not listed leaves Label8 unchanged.
     ''' </summary>
-    Private Sub txt8_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt8_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt8.TextChanged
         'Changes the value of a hidden label8 based on the pot setting
         If booDemoMode = True Then
             ' Steps are 0.5 down to -20.0 and coarser below that. For example, "-10.0" gives 400.

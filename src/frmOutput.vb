@@ -163,14 +163,4 @@ Partial Public Class frmOutput
     Private retVal1 As Long
     Private retVal2 As Long
 
-    ''' <summary>
-    ''' Ansi marshals the string arguments as single-byte text, which matches the mciSendStringA
-    ''' entry point named in the Alias; dropping either one would pass text in the wrong encoding.
-    ''' The MCI call fills lpstrReturnString with up to uReturnLength characters, so that string
-    ''' must already be at least that long before the call. Pass IntPtr.Zero for hwndCallback when
-    ''' no notification window is wanted. A return of zero means success and any other value is an
-    ''' MCI error code.
-    ''' </summary>
-    Private Declare Ansi Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As IntPtr) As Integer
-
 End Class
