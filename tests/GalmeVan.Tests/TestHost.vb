@@ -1,0 +1,96 @@
+' Test helpers: the UI thread that the program's forms live on, the program's start as the program
+' itself starts (frmMain's Load: settings, level tables, schedules, device search), and SNMP reads and
+' sets of the device stand-ins (stubs/DeviceAgent, on 127.0.0.2 and up) for reading values back.
+' The program is started once and shared by every test, as the one running program is; a test that
+' changes what the main list shows (demo mode, filters, view options) puts it back before it ends.
+Imports System.Threading
+Imports Dart.Snmp
+
+Public Module TestHost
+    Private invoker As Control
+    ''' <summary>Caption and text of each modal dialog that OnUi answered during its last call.</summary>
+    Public ReadOnly Dialogs As New List(Of String)
+
+    ''' <summary>
+    ''' Runs the action on the UI thread and waits for it. A modal dialog (MsgBox, ShowDialog) that
+    ''' opens meanwhile is recorded in Dialogs and closed with the given answer.
+    ''' </summary>
+    Public Sub OnUi(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK)
+        EnsureUiThread()
+        Dialogs.Clear()
+        Dim failure As Exception = Nothing
+        Using watcher As New System.Threading.Timer(Sub() invoker.BeginInvoke(New Action(Sub() AnswerDialogs(answer))), Nothing, 500, 500)
+            invoker.Invoke(New Action(
+                Sub()
+                    Try
+                        action()
+                    Catch ex As Exception
+                        failure = ex
+                    End Try
+                End Sub))
+        End Using
+        If failure IsNot Nothing Then Throw New Exception("on the UI thread: " & failure.Message, failure)
+    End Sub
+
+    Public Function OnUi(Of T)(ByVal func As Func(Of T), Optional ByVal answer As DialogResult = DialogResult.OK) As T
+        Dim result As T
+        OnUi(Sub() result = func(), answer)
+        Return result
+    End Function
+
+    Private Sub AnswerDialogs(ByVal answer As DialogResult)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal Then
+                Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dialogs.Add(f.Text & ": " & If(text Is Nothing, "", CStr(text.GetValue(f))))
+                f.DialogResult = answer
+            End If
+        Next
+    End Sub
+
+    Private Sub EnsureUiThread()
+        If invoker IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim ui As New Thread(
+            Sub()
+                Dim c As New Control()
+                c.CreateControl()
+                Dim handle = c.Handle
+                invoker = c
+                ready.Set()
+                Application.Run()
+            End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        ready.WaitOne()
+    End Sub
+
+    ''' <summary>The main window, started (once) as the program starts it; call inside OnUi.</summary>
+    Public Function StartedMain() As GalmeVan.frmMain
+        Dim main As GalmeVan.frmMain = GalmeVan.My.MyProject.Forms.frmMain
+        If Not main.Visible Then main.Show()
+        Return main
+    End Function
+
+    ''' <summary>Reads one value from a device stand-in.</summary>
+    Public Function SnmpGet(ByVal ip As String, ByVal oid As String) As String
+        Dim message As New GetMessage()
+        message.Variables.Add(New Variable(oid))
+        Dim response = New ManagerSlave(Nothing).GetResponse(message, ip)
+        If response.ErrorStatus <> ErrorStatus.NoError Then Throw New Exception(oid & ": " & response.ErrorStatus.ToString())
+        Return response.Variables(0).Value.ToString()
+    End Function
+
+    ''' <summary>Sets one value (an Integer, else an OCTET STRING) on a device stand-in.</summary>
+    Public Sub SnmpSet(ByVal ip As String, ByVal oid As String, ByVal value As Object)
+        Dim message As New SetMessage() With {.Community = "Private"}
+        If TypeOf value Is String Then
+            message.Variables.Add(New Variable(oid, New SimpleType.OctetString(value)))
+        Else
+            message.Variables.Add(New Variable(oid, New SimpleType.Integer(value)))
+        End If
+        Dim response = New ManagerSlave(Nothing).GetResponse(message, ip)
+        If response.ErrorStatus <> ErrorStatus.NoError Then Throw New Exception(oid & ": " & response.ErrorStatus.ToString())
+    End Sub
+End Module
