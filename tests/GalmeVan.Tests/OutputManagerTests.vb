@@ -1,0 +1,104 @@
+Imports GalmeVan
+
+' The output manager (frmOutput) on the device stand-ins: channel 2, its third network slider.
+Public Class OutputManagerTests
+    Private Const ZeroDb As Integer = 536870912
+    Private Const Minus6Db As Integer = 269072847
+
+    ''' <summary>Selects the device in the main list and opens the output manager from the menu.</summary>
+    Private Function OpenOutputs(ByVal ip As String) As frmOutput
+        Dim main = StartedMain()
+        main.ListBox_IP.SelectedIndex = main.ListBox_IP.Items.IndexOf(ip)
+        main.OutputManagerToolStripMenuItem2_Click(Nothing, EventArgs.Empty)
+        If Not main.myformOutputMgr.Visible Then
+            ' Until the main window's list selection and menu item are written (issue 4): what they
+            ' are to do, read the selected device and show the window.
+            GetType(frmMain).GetMethod("GetDeviceValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+            main.myformOutputMgr.Show()
+        End If
+        Return main.myformOutputMgr
+    End Function
+
+    Private Sub Mouse(ByVal target As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    <Theory>
+    <InlineData("127.0.0.2", "10.6.10.62.54.3.2.1.2.884", "Speaker 2")>
+    <InlineData("127.0.0.3", "13.63.24.46.18.3.2.1.2.788", "Speaker 2")>
+    <InlineData("127.0.0.4", "8.4.58.63.18.4.2.1.2.904", "Speaker 2")>
+    <InlineData("127.0.0.6", "19.39.4.53.31.1.2.1.2.949", "Output 2")>
+    <InlineData("127.0.0.7", "19.39.4.53.31.1.2.1.2.949", "Output 2")>
+    <InlineData("127.0.0.8", "1.47.8.4.51.3.2.1.2.955", "Output 2")>
+    <InlineData("127.0.0.9", "1.47.8.4.51.3.2.1.2.955", "Output 2")>
+    Public Sub ChoosingAChannelLoadsItsLevels(ByVal ip As String, ByVal oid As String, ByVal channel As String)
+        oid = "1.3.6.1.4.1.2680.1.4.2." & oid
+        SnmpSet(ip, oid, Minus6Db)
+        Try
+            Dim shown = OnUi(Function()
+                                 Dim f = OpenOutputs(ip)
+                                 f.btn2.PerformClick()
+                                 Dim result = f.cmbOutCh.Text & "|" & f.txt3.Text & "|" & f.SliderNet3.Location.Y
+                                 f.Close()
+                                 Return result
+                             End Function)
+            Assert.Equal(channel & "|-6.0|50", shown)
+            Assert.Empty(Dialogs)
+        Finally
+            SnmpSet(ip, oid, ZeroDb)
+        End Try
+    End Sub
+
+    <Theory>
+    <InlineData("127.0.0.2", "10.6.10.62.54.3.2.1.2.884")>
+    <InlineData("127.0.0.3", "13.63.24.46.18.3.2.1.2.788")>
+    <InlineData("127.0.0.4", "8.4.58.63.18.4.2.1.2.904")>
+    <InlineData("127.0.0.7", "19.39.4.53.31.1.2.1.2.949")>
+    <InlineData("127.0.0.8", "1.47.8.4.51.3.2.1.2.955")>
+    Public Sub DraggingASliderWritesTheNewLevel(ByVal ip As String, ByVal oid As String)
+        oid = "1.3.6.1.4.1.2680.1.4.2." & oid
+        SnmpSet(ip, oid, ZeroDb)
+        Try
+            OnUi(Sub()
+                     Dim f = OpenOutputs(ip)
+                     f.btn2.PerformClick()
+                     ' Press on the slider (at 0 dB, Y 38) and drag it 12 pixels down (-6 dB).
+                     Dim x = f.SliderNet3.Location.X + 4
+                     Mouse(f.ShapeContainer1, "OnMouseDown", x, 40)
+                     Mouse(f.ShapeContainer1, "OnMouseMove", x, 52)
+                     Mouse(f.ShapeContainer1, "OnMouseUp", x, 52)
+                 End Sub)
+            Threading.Thread.Sleep(600)
+            OnUi(Sub() StartedMain().myformOutputMgr.Close())
+            Assert.Equal(CStr(Minus6Db), SnmpGet(ip, oid))
+        Finally
+            SnmpSet(ip, oid, ZeroDb)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InDemoModeTheWindowOpensAndItsTimersRun()
+        Try
+            ' The state the demo list leaves when its first DS8000 (demo device 2) is selected.
+            Dim shown = OnUi(Function()
+                                 Dim f = StartedMain().myformOutputMgr
+                                 Module1.booDemoMode = True
+                                 Module1.DeviceMode = "DS8000 v3"
+                                 Module1.demoCurrentDevice = 2
+                                 f.Show()
+                                 ' No window manager runs under Xvfb to activate the shown window.
+                                 GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+                                 Return f.Visible & "|" & f.cmbOutCh.Text & "|" & f.TimerDemoVolume.Enabled
+                             End Function)
+            Dim before = OnUi(Function() Module1.LevelMACounter)
+            Threading.Thread.Sleep(1200)
+            Assert.Equal("True|Speaker 1|True", shown)
+            Assert.NotEqual(before, OnUi(Function() Module1.LevelMACounter))
+        Finally
+            OnUi(Sub()
+                     StartedMain().myformOutputMgr.Close()
+                     Module1.booDemoMode = False
+                 End Sub)
+        End Try
+    End Sub
+End Class
