@@ -260,6 +260,7 @@ Partial Public Class frmOutput
 
         TimerDemoMaskingA.Enabled = 0
         TimerDemoMaskingB.Enabled = 0
+        TimerMusicMeters.Enabled = 0
 
         ' Clears the main form input VU bars that the demo drives.
         frmMain.VUin1.Width = 0

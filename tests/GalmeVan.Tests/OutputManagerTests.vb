@@ -77,7 +77,7 @@ Public Class OutputManagerTests
     End Sub
 
     <Fact>
-    Public Sub InDemoModeTheWindowOpensAndItsTimersRun()
+    Public Sub InDemoModeTheWindowOpensAndItsTimersRunUntilItCloses()
         Try
             ' The state the demo list leaves when its first DS8000 (demo device 2) is selected.
             Dim shown = OnUi(Function()
@@ -88,12 +88,20 @@ Public Class OutputManagerTests
                                  f.Show()
                                  ' No window manager runs under Xvfb to activate the shown window.
                                  GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
-                                 Return f.Visible & "|" & f.cmbOutCh.Text & "|" & f.TimerDemoVolume.Enabled
+                                 Return f.Visible & "|" & f.cmbOutCh.Text & "|" & f.TimerDemoVolume.Enabled & "|" & f.TimerMusicMeters.Enabled
                              End Function)
             Dim before = OnUi(Function() Module1.LevelMACounter)
             Threading.Thread.Sleep(1200)
-            Assert.Equal("True|Speaker 1|True", shown)
+            Assert.Equal("True|Speaker 1|True|True", shown)
             Assert.NotEqual(before, OnUi(Function() Module1.LevelMACounter))
+
+            ' Closing stops every demo timer, the main window's music meters too.
+            Dim closed = OnUi(Function()
+                                  Dim f = StartedMain().myformOutputMgr
+                                  f.Close()
+                                  Return f.Visible & "|" & f.TimerDemoVolume.Enabled & "|" & f.TimerDemoMaskingA.Enabled & "|" & f.TimerMusicMeters.Enabled
+                              End Function)
+            Assert.Equal("False|False|False|False", closed)
         Finally
             OnUi(Sub()
                      StartedMain().myformOutputMgr.Close()
