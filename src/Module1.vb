@@ -2186,11 +2186,11 @@ Module Module1
 
 
     End Sub
-    Private Sub SetAdminSecurity()
-
+    Public Sub SetAdminSecurity()
+        iSecurityLevel = 2
     End Sub
-    Private Sub SetUserSecurity()
-
+    Public Sub SetUserSecurity()
+        iSecurityLevel = 1
     End Sub
     Public iEQPlot(39) As Integer
     Public iEQLowPass(39) As Integer

@@ -20,6 +20,7 @@ Partial Public Class frmMain
         If GrpAdjustAll.Text = "adjust speaker - Demo Mode" Then
             'get the current selected index, increment it and set it to that index
 
+            TimerButtonRepeat.Enabled = False
             btnDown_Click(sender, e)
             ' booOrderByIP decides which ListView column holds the IP and which holds the
             ' location, so the two columns are read the other way round in each branch.
@@ -29,8 +30,7 @@ Partial Public Class frmMain
                 lbl8000s.Text = ListView1.SelectedItems(0).Text 'display connected ip
                 txtLoc.Text = ListView1.SelectedItems(0).SubItems(1).Text  'display location of connected system
                 lblCurrentSpeaker.Text = "0"
-                ' This Exit Sub skips the cursor reset and the repeat-timer stop at the end of the
-                ' handler.
+                ' This Exit Sub skips the cursor reset at the end of the handler.
                 Exit Sub
             Else
                 lbl8000s.Text = ListView1.SelectedItems(0).SubItems(1).Text 'display connected ip
@@ -147,6 +147,15 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TimerButtonRepeat_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerButtonRepeat.Tick
+        ' Repeats the step of the button held down, as its mouse-down code names it.
+        Select Case iButtonPointer
+            Case 1 : btnUp_Click(sender, e)
+            Case 2 : btnDown_Click(sender, e)
+            Case 3 : btnSpkrUp.PerformClick()
+            Case 4 : btnSpkrDown.PerformClick()
+            Case 5 : btnMaskingUP.PerformClick()
+            Case 6 : btnMaskingDOWN.PerformClick()
+        End Select
     End Sub
 
 
@@ -156,6 +165,7 @@ Partial Public Class frmMain
         If GrpAdjustAll.Text = "adjust speaker - Demo Mode" Then
             'get the current selected index, increment it and set it to that index
 
+            TimerButtonRepeat.Enabled = False
             btnUp_Click(sender, e)
             If booOrderByIP = True Then
                 lbl8000s.Text = ListView1.SelectedItems(0).Text 'display connected ip
