@@ -21,7 +21,7 @@ Partial Public Class frmNetSetup
 
 
     Private Sub GetSoftStartInfo()
-        DTPSoftStartDate.Text = dtSoftStart
+        DTPSoftStartDate.Value = dtSoftStart
         cmbAttenuationStartUp.Text = iSoftStartAttenuation
         cmbDaysDuration.Text = iSoftStartDuration
     End Sub

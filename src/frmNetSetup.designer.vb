@@ -434,7 +434,6 @@ Partial Class frmNetSetup
         '
         'cmbDuration
         '
-        Me.cmbDuration.FormatString = "t"
         Me.cmbDuration.FormattingEnabled = True
         Me.cmbDuration.Location = New System.Drawing.Point(366, 31)
         Me.cmbDuration.Name = "cmbDuration"
@@ -444,7 +443,6 @@ Partial Class frmNetSetup
         'cmbAttenuation
         '
         Me.cmbAttenuation.Enabled = False
-        Me.cmbAttenuation.FormatString = "t"
         Me.cmbAttenuation.FormattingEnabled = True
         Me.cmbAttenuation.Location = New System.Drawing.Point(299, 31)
         Me.cmbAttenuation.Name = "cmbAttenuation"
@@ -1267,7 +1265,6 @@ Partial Class frmNetSetup
         '
         Me.cmbDaysDuration.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbDaysDuration.Enabled = False
-        Me.cmbDaysDuration.FormatString = "t"
         Me.cmbDaysDuration.FormattingEnabled = True
         Me.cmbDaysDuration.Location = New System.Drawing.Point(304, 96)
         Me.cmbDaysDuration.Name = "cmbDaysDuration"

@@ -20,7 +20,7 @@ Public Module TestHost
         Dialogs.Clear()
         Dim failure As Exception = Nothing
         Using watcher As New System.Threading.Timer(Sub() invoker.BeginInvoke(New Action(Sub() AnswerDialogs(answer))), Nothing, 500, 500)
-            invoker.Invoke(New Action(
+            Dim done = invoker.BeginInvoke(New Action(
                 Sub()
                     Try
                         action()
@@ -28,6 +28,7 @@ Public Module TestHost
                         failure = ex
                     End Try
                 End Sub))
+            If Not done.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("the UI thread did not finish within two minutes")
         End Using
         If failure IsNot Nothing Then Throw New Exception("on the UI thread: " & failure.Message, failure)
     End Sub
@@ -92,5 +93,16 @@ Public Module TestHost
         End If
         Dim response = New ManagerSlave(Nothing).GetResponse(message, ip)
         If response.ErrorStatus <> ErrorStatus.NoError Then Throw New Exception(oid & ": " & response.ErrorStatus.ToString())
+    End Sub
+End Module
+
+Public Module Events
+    ''' <summary>
+    ''' Raises an event of a control, menu item or timer as the user or the clock would (Click,
+    ''' Tick, ...), through its protected On&lt;Event&gt; method, so the program's own handlers run.
+    ''' </summary>
+    Public Sub Raise(ByVal target As Object, ByVal eventName As String, Optional ByVal args As EventArgs = Nothing)
+        Dim method = target.GetType().GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(m) m.Name = "On" & eventName AndAlso m.GetParameters().Length = 1)
+        method.Invoke(target, New Object() {If(args, EventArgs.Empty)})
     End Sub
 End Module
