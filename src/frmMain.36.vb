@@ -79,9 +79,13 @@ Partial Public Class frmMain
             End If
         End If
         If booEnableRemoteControl Then
-            UpdateCmdMute()
-            UpdateCmdMTimers()
-            UpdateCmdCCTimers()
+            Try
+                UpdateCmdMute()
+                UpdateCmdMTimers()
+                UpdateCmdCCTimers()
+            Catch ex As Exception
+                MsgBox("error:" & Err.Description)
+            End Try
         End If
     End Sub
 

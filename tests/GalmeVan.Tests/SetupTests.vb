@@ -42,25 +42,32 @@ Public Class SetupTests
         SnmpSet(ip, "1.3.6.1.4.1.2680.1.1.10.1.6.0", 1)
         SnmpSet(ip, alcOid, 536870912)
         Dim hours As Integer = If(Now.Hour >= 12, -3, 2)
-        OnUi(Sub()
-                 Dim main = StartedMain()
-                 main.btnRefreshNetwork_Click(Nothing, EventArgs.Empty)
-                 Dim form = Setup()
-                 form.TabControl1.SelectedIndex = 1
-                 Raise(form.btnEdit, "Click")
-                 form.cmbDays.Text = "Daily"
-                 form.cmbStartTime.Text = Format(Now.AddHours(hours), "h:mm tt")
-                 form.cmbEndTime.Text = Format(Now.AddHours(hours + 1), "h:mm tt")
-                 form.cmbAttenuation.Text = "6"
-                 form.cmbDuration.Text = "10"
-                 form.cmbAdvanced.Text = "No"
-                 form.btnSave_Click(Nothing, EventArgs.Empty)
-                 Raise(main.TimerSchedules, "Tick")
-             End Sub)
-        Dim expected = Enumerable.Range(1, 77).Where(Function(i) Module1.GainControlValues(i, 2) = -6).Select(Function(i) Module1.GainControlValues(i, 1)).First()
-        Assert.Equal("Daily", Module1.UserSchedules(1, 3))
-        Assert.Equal(CStr(expected), SnmpGet(ip, alcOid))
-        SnmpSet(ip, "1.3.6.1.4.1.2680.1.1.10.1.6.0", 0)
+        Dim file = IO.Path.Combine(Application.StartupPath, "maskingSchedules.dat")
+        Dim original = IO.File.ReadAllText(file)
+        Try
+            OnUi(Sub()
+                     Dim main = StartedMain()
+                     main.btnRefreshNetwork_Click(Nothing, EventArgs.Empty)
+                     Dim form = Setup()
+                     form.TabControl1.SelectedIndex = 1
+                     Raise(form.btnEdit, "Click")
+                     form.cmbDays.Text = "Daily"
+                     form.cmbStartTime.Text = Format(Now.AddHours(hours), "h:mm tt")
+                     form.cmbEndTime.Text = Format(Now.AddHours(hours + 1), "h:mm tt")
+                     form.cmbAttenuation.Text = "6"
+                     form.cmbDuration.Text = "10"
+                     form.cmbAdvanced.Text = "No"
+                     form.btnSave_Click(Nothing, EventArgs.Empty)
+                     Raise(main.TimerSchedules, "Tick")
+                 End Sub)
+            Dim expected = Enumerable.Range(1, 77).Where(Function(i) Module1.GainControlValues(i, 2) = -6).Select(Function(i) Module1.GainControlValues(i, 1)).First()
+            Assert.Equal("Daily", Module1.UserSchedules(1, 3))
+            Assert.Equal(CStr(expected), SnmpGet(ip, alcOid))
+        Finally
+            IO.File.WriteAllText(file, original)
+            OnUi(Sub() StartedMain().LoadSchedulesToArray())
+            SnmpSet(ip, "1.3.6.1.4.1.2680.1.1.10.1.6.0", 0)
+        End Try
     End Sub
 
     <Fact>
