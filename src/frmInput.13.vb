@@ -69,7 +69,7 @@ Partial Public Class frmInput
     ''' Steps the slider selected by iHighlighted up one pixel; the mirror of IncrementDown. The EQ
     ''' sliders stop at 27, the input levels at 42 and RecSliderLvl at 15.
     ''' </summary>
-    Sub IncrementUp()
+    Private Sub IncrementUp()
         Dim iMin As Integer = 27
         Dim shpSlider As Microsoft.VisualBasic.PowerPacks.RectangleShape
         If iHighlighted >= 1 And iHighlighted <= 24 Then
@@ -88,7 +88,7 @@ Partial Public Class frmInput
     ''' <summary>
     ''' Gives every slider its designer colours back.
     ''' </summary>
-    Sub ResetDefaultColor()
+    Private Sub ResetDefaultColor()
         Dim i As Integer
         Dim shpSliders() As Microsoft.VisualBasic.PowerPacks.RectangleShape = Sliders()
         For i = 1 To 24
@@ -144,9 +144,19 @@ Partial Public Class frmInput
     End Sub
 
     ''' <summary>
-    ''' Puts each DS3002/DS3008 slider on its track line (the slider is 8 wide, the line 2).
+    ''' Puts each slider on its track line (the slider is 8 wide, the line 2). Paint calls this for
+    ''' every model, so it also puts the DS8000 sliders back on their lines after GetInputs8000
+    ''' has placed them.
     ''' </summary>
-    Sub AlignSliders3008()
+    Private Sub AlignSliders3008()
+        RectangleShape2.Location = New Point(LineShape1.X1 - 4, RectangleShape2.Location.Y)
+        RectangleShape3.Location = New Point(LineShape2.X1 - 4, RectangleShape3.Location.Y)
+        RectangleShape4.Location = New Point(LineShape3.X1 - 4, RectangleShape4.Location.Y)
+        RectangleShape5.Location = New Point(LineShape4.X1 - 4, RectangleShape5.Location.Y)
+        RectangleShape6.Location = New Point(LineShape5.X1 - 4, RectangleShape6.Location.Y)
+        RectangleShape7.Location = New Point(LineShape6.X1 - 4, RectangleShape7.Location.Y)
+        RectangleShape8.Location = New Point(LineShape7.X1 - 4, RectangleShape8.Location.Y)
+        SliderInputLevel8000.Location = New Point(LineShape9.X1 - 4, SliderInputLevel8000.Location.Y)
         RectangleShape9.Location = New Point(LineShape20.X1 - 4, RectangleShape9.Location.Y)
         RectangleShape10.Location = New Point(LineShape19.X1 - 4, RectangleShape10.Location.Y)
         RectangleShape11.Location = New Point(LineShape18.X1 - 4, RectangleShape11.Location.Y)
@@ -174,7 +184,7 @@ Partial Public Class frmInput
     ''' <summary>
     ''' "Flat" on the DS3002/DS3008 EQ: every band to 0 dB (position 51).
     ''' </summary>
-    Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         Dim i As Integer
         For i = 9 To 14
             Sliders()(i).Location = New Point(Sliders()(i).Location.X, 51)
@@ -189,7 +199,7 @@ Partial Public Class frmInput
     ''' <summary>
     ''' "Flat" on the DS8000 EQ: every band to 0 dB (position 51).
     ''' </summary>
-    Sub Button2S_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2S.Click
+    Private Sub Button2S_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2S.Click
         Dim i As Integer
         For i = 1 To 7
             Sliders()(i).Location = New Point(Sliders()(i).Location.X, 51)

@@ -7,7 +7,7 @@ Partial Public Class frmInput
     ''' Writes the DS8000 v1 channel's six bands and level to the OIDs GetInputs8000 reads: band 1
     ''' of Network n at iBand(n), the other bands 6 apart, the level at 566 + n.
     ''' </summary>
-    Sub SetInputs8000v1()
+    Private Sub SetInputs8000v1()
         Dim iBand() As Integer = {0, 686, 650, 834, 798, 758, 722, 614, 578}
         Dim iLevel() As Integer = {0, 567, 568, 569, 570, 571, 572, 573, 574}
         SetInputs8000("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.", iBand, iLevel, 6)
@@ -16,7 +16,7 @@ Partial Public Class frmInput
     ''' <summary>
     ''' The same for the DS8000 v2: seven bands, levels 293 to 300.
     ''' </summary>
-    Sub SetInputs8000v2()
+    Private Sub SetInputs8000v2()
         Dim iBand() As Integer = {0, 734, 675, 616, 557, 498, 439, 380, 321}
         Dim iLevel() As Integer = {0, 293, 294, 295, 296, 297, 298, 299, 300}
         SetInputs8000("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.", iBand, iLevel, 7)
@@ -26,7 +26,7 @@ Partial Public Class frmInput
     ''' The same for the DS8000 v3: seven bands for Networks 1 to 6, levels 570 to 575; the pair 7
     ''' &amp; 8 has only its levels, 576 and 577.
     ''' </summary>
-    Sub SetInputs8000v3()
+    Private Sub SetInputs8000v3()
         Dim iBand() As Integer = {0, 845, 794, 743, 692, 641, 590, 0, 0}
         Dim iLevel() As Integer = {0, 570, 571, 572, 573, 574, 575, 576, 577}
         SetInputs8000("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.", iBand, iLevel, 7)
@@ -74,7 +74,7 @@ Partial Public Class frmInput
     ''' threshold index T: knee T+1, ratio T+2, attack T+3, release T+4, bypass T+5, band 1 T+9,
     ''' bands 2 to 6 T+15 to T+39 (6 apart), source T-3 (v2); the levels are separate.
     ''' </summary>
-    Sub SetInputLevels()
+    Private Sub SetInputLevels()
         Dim strPrefix As String
         Dim iT As Integer
         Dim iLevel As Integer

@@ -1,0 +1,290 @@
+Imports System.Reflection
+Imports System.Threading
+Imports GalmeVan
+
+' The input manager, the input and PoE limiters and the input filters, opened from the main window
+' for a device chosen in its list, with the values read back from the device stand-ins.
+Public Class InputTests
+    Private Const V1 As String = "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2."
+    Private Const V2 As String = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2."
+    Private Const V3 As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2."
+    Private Const DS300xV1 As String = "1.3.6.1.4.1.2680.1.4.2.19.39.4.53.31.1.2.1.2."
+    Private Const DS300xV2 As String = "1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2."
+    Private Const Plus6dB As Long = 1071198298
+    Private Const Flat As Long = 536870912
+    Private Const Threshold2dB As Long = 16777216
+
+    ''' <summary>Chooses the device in the main list; call inside OnUi.</summary>
+    Private Shared Function SelectDevice(ByVal ip As String) As frmMain
+        Dim main = StartedMain()
+        booShowLimiterControls = True ' as System Setup's "show limiter controls" sets it
+        main.ListBox_IP.SelectedItem = ip
+        ' Until the main list's selection handler lands (issue 4), the device is read as it will read it.
+        If strIP <> ip Then GetType(frmMain).GetMethod("GetDeviceValues", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, Nothing)
+        For Each item As ListViewItem In main.ListView1.Items
+            item.Selected = (item.Text = ip)
+        Next
+        Return main
+    End Function
+
+    ''' <summary>Opens the input manager from the menu; until its opener lands (issue 4), as it will open it.</summary>
+    Private Shared Function OpenInputManager(ByVal ip As String) As frmInput
+        Dim main = SelectDevice(ip)
+        main.InputManagerToolStripMenuItem1_Click(Nothing, EventArgs.Empty)
+        If Not booInputActive Then
+            booInputActive = True
+            main.myformInputMgr.Show()
+            main.myformInputMgr.SetupInput()
+        End If
+        Application.DoEvents()
+        Return main.myformInputMgr
+    End Function
+
+    ''' <summary>Clicks the menu item; until its opener lands (issue 4), the form is opened as the notes describe.</summary>
+    Private Shared Sub Open(ByVal menuItem As ToolStripMenuItem, ByVal form As Form, ByVal asTheOpenerWill As Action)
+        menuItem.PerformClick()
+        If Not form.Visible Then asTheOpenerWill()
+    End Sub
+
+    Private Shared Function OpenPoeLimiter(ByVal ip As String) As frmPoElimiter
+        Dim main = SelectDevice(ip)
+        Dim form = main.myformPoElimiter
+        Open(main.PoeLimitersToolStripMenuItem, form, Sub()
+                                                          booPoELimiterActive = True
+                                                          form.Show()
+                                                          form.GetPoECompressor8000()
+                                                          form.TimerPoECompMeter.Enabled = True
+                                                      End Sub)
+        Return form
+    End Function
+
+    Private Shared Function OpenInputLimiter(ByVal ip As String) As frmInputLimiter
+        Dim main = SelectDevice(ip)
+        Dim form As frmInputLimiter = GetType(frmMain).GetField("myformInputLimiter", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
+        Open(main.InputLimitersToolStripMenuItem1, form, Sub()
+                                                             booInputLimiterActive = True
+                                                             form.Show()
+                                                             form.TimerInCompMeter.Enabled = True
+                                                         End Sub)
+        Return form
+    End Function
+
+    ''' <summary>Raises a mouse event on a control as the mouse does.</summary>
+    Private Shared Sub Mouse(ByVal target As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    ''' <summary>Drags a slider dy pixels in its container.</summary>
+    Private Shared Sub Drag(ByVal container As Control, ByVal slider As Microsoft.VisualBasic.PowerPacks.RectangleShape, ByVal dy As Integer)
+        Dim p As New System.Drawing.Point(slider.Location.X + 4, slider.Location.Y + 7)
+        Mouse(container, "OnMouseDown", p.X, p.Y)
+        Mouse(container, "OnMouseMove", p.X, p.Y + dy)
+        Mouse(container, "OnMouseUp", p.X, p.Y + dy)
+    End Sub
+
+    ''' <summary>Moves a track bar as the user does.</summary>
+    Private Shared Sub Scroll(ByVal bar As TrackBar, ByVal value As Integer)
+        bar.Value = value
+        GetType(TrackBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Waits until the form's timer has sent what was changed.</summary>
+    Private Shared Sub WaitSent(ByVal dirty As Func(Of Boolean))
+        For i As Integer = 1 To 30
+            Thread.Sleep(100)
+            If Not OnUi(dirty) Then Return
+        Next
+    End Sub
+
+    ''' <summary>Runs the test and puts the listed stand-in values back.</summary>
+    Private Shared Sub Restoring(ByVal ip As String, ByVal oids As String(), ByVal test As Action)
+        Dim saved = oids.Select(Function(o) SnmpGet(ip, o)).ToList()
+        Try
+            test()
+        Finally
+            For i As Integer = 0 To oids.Length - 1
+                SnmpSet(ip, oids(i), CLng(saved(i)))
+            Next
+        End Try
+    End Sub
+
+    ' Input 2's first EQ band, level and (DS3002/DS3008) limiter threshold.
+    <Theory>
+    <InlineData("127.0.0.2", V1, 650, 568, 0)>
+    <InlineData("127.0.0.3", V2, 675, 294, 0)>
+    <InlineData("127.0.0.4", V3, 794, 571, 0)>
+    <InlineData("127.0.0.6", DS300xV1, 856, 574, 847)>
+    <InlineData("127.0.0.7", DS300xV1, 856, 574, 847)>
+    <InlineData("127.0.0.8", DS300xV2, 860, 564, 851)>
+    <InlineData("127.0.0.9", DS300xV2, 860, 564, 851)>
+    Public Sub ChoosingAnInputLoadsItsEqLevelAndLimiter(ByVal ip As String, ByVal table As String, ByVal band As Integer, ByVal level As Integer, ByVal threshold As Integer)
+        Dim oids = {table & band, table & level, table & If(threshold > 0, threshold, band)}
+        Restoring(ip, oids,
+            Sub()
+                SnmpSet(ip, oids(0), Plus6dB)
+                SnmpSet(ip, oids(1), 212721140L) ' +4.0 dB
+                If threshold > 0 Then SnmpSet(ip, oids(2), Threshold2dB)
+                Dim shown = OnUi(Function()
+                                     Dim form = OpenInputManager(ip)
+                                     Try
+                                         form.btn2.PerformClick()
+                                         If threshold = 0 Then Return {form.cmbInputNo.Text, form.txtEQ1S.Text, form.Label16.Text, ""}
+                                         Return {form.cmbInputNo.Text, form.txtEQ1.Text, form.lblInLevel.Text, form.TrkThreshold.Value.ToString()}
+                                     Finally
+                                         form.Close()
+                                     End Try
+                                 End Function)
+                Assert.Empty(Dialogs)
+                Assert.EndsWith(" 2", shown(0))
+                Assert.Equal({"6", "4.0", If(threshold > 0, "45", "")}, shown.Skip(1).ToArray())
+            End Sub)
+    End Sub
+
+    ' Input 1: "Flat", then a drag of the first band up 12 pixels (+6 dB), the level dragged to the
+    ' top (+10 dB) and lowered one step with the button (+9.5 dB), and the limiter threshold moved.
+    <Theory>
+    <InlineData("127.0.0.2", V1, 686, 567, 0)>
+    <InlineData("127.0.0.3", V2, 734, 293, 0)>
+    <InlineData("127.0.0.4", V3, 845, 570, 0)>
+    <InlineData("127.0.0.6", DS300xV1, 900, 573, 891)>
+    <InlineData("127.0.0.7", DS300xV1, 900, 573, 891)>
+    <InlineData("127.0.0.8", DS300xV2, 906, 563, 897)>
+    <InlineData("127.0.0.9", DS300xV2, 906, 563, 897)>
+    Public Sub MovingSlidersButtonsAndTrackBarsWritesTheInput(ByVal ip As String, ByVal table As String, ByVal band As Integer, ByVal level As Integer, ByVal threshold As Integer)
+        Dim oids = {table & band, table & (band + 6), table & level, table & If(threshold > 0, threshold, band)}
+        Restoring(ip, oids,
+            Sub()
+                SnmpSet(ip, oids(1), Plus6dB)
+                OnUi(Sub()
+                         Dim form = OpenInputManager(ip)
+                         If threshold = 0 Then
+                             form.Button2S.PerformClick()
+                             Drag(form.ShapeContainer2, form.RectangleShape2, -12)
+                             Drag(form.ShapeContainer2, form.SliderInputLevel8000, -100)
+                         Else
+                             form.Button2.PerformClick()
+                             Drag(form.ShapeContainer3, form.RectangleShape9, -12)
+                             Drag(form.ShapeContainer3, form.SliderInputLevel, -100)
+                             Scroll(form.TrkThreshold, 45)
+                         End If
+                         Mouse(form.Button1, "OnMouseDown", 5, 5)
+                         Mouse(form.Button1, "OnMouseUp", 5, 5)
+                     End Sub)
+                WaitSent(Function() booInDirty)
+                OnUi(Sub() StartedMain().myformInputMgr.Close())
+                Assert.Empty(Dialogs)
+                Assert.Equal(Plus6dB.ToString(), SnmpGet(ip, oids(0)))
+                Assert.Equal(Flat.ToString(), SnmpGet(ip, oids(1)))
+                Assert.Equal("400690383", SnmpGet(ip, oids(2)))
+                If threshold > 0 Then Assert.Equal(Threshold2dB.ToString(), SnmpGet(ip, oids(3)))
+            End Sub)
+    End Sub
+
+    ' DS8000 v3 lists channels 7 and 8 only as a pair: button 7 chooses it and a level set goes to both.
+    <Fact>
+    Public Sub ThePairSevenAndEightTakesTheLevelOnBothChannels()
+        Dim oids = {V3 & "576", V3 & "577"}
+        Restoring("127.0.0.4", oids,
+            Sub()
+                OnUi(Sub()
+                         Dim form = OpenInputManager("127.0.0.4")
+                         form.btn7.PerformClick()
+                         Drag(form.ShapeContainer2, form.SliderInputLevel8000, -100)
+                     End Sub)
+                WaitSent(Function() booInDirty)
+                OnUi(Sub() StartedMain().myformInputMgr.Close())
+                Assert.Empty(Dialogs)
+                Assert.Equal({"424432963", "424432963"}, oids.Select(Function(o) SnmpGet("127.0.0.4", o)).ToArray())
+            End Sub)
+    End Sub
+
+    ' Speaker 2's PoE limiter threshold: loaded on choosing the speaker, written when moved.
+    <Theory>
+    <InlineData("127.0.0.3", V2 & "917")>
+    <InlineData("127.0.0.4", V3 & "1040")>
+    Public Sub PoeLimiterLoadsAndWritesTheSpeakersThreshold(ByVal ip As String, ByVal oid As String)
+        Dim form As frmPoElimiter = Nothing
+        Restoring(ip, {oid},
+            Sub()
+                SnmpSet(ip, oid, Threshold2dB)
+                Dim loaded = OnUi(Function()
+                                      form = OpenPoeLimiter(ip)
+                                      form.cmbPoELimiterCh.Text = "Speaker 2"
+                                      Dim value = form.TrkThreshold.Value
+                                      Scroll(form.TrkThreshold, 41)
+                                      Return value
+                                  End Function)
+                WaitSent(Function() booPoEDirty)
+                OnUi(Sub() form.Button1.PerformClick())
+                Assert.Empty(Dialogs)
+                Assert.Equal(45, loaded)
+                Assert.Equal("0", SnmpGet(ip, oid))
+            End Sub)
+    End Sub
+
+    ' Network 2's input limiter threshold (DS8000 v2): loaded on choosing the input, written when moved.
+    <Fact>
+    Public Sub InputLimiterLoadsAndWritesTheInputsThreshold()
+        Dim oid = V2 & "666"
+        Dim form As frmInputLimiter = Nothing
+        Restoring("127.0.0.3", {oid},
+            Sub()
+                SnmpSet("127.0.0.3", oid, Threshold2dB)
+                Dim loaded = OnUi(Function()
+                                      form = OpenInputLimiter("127.0.0.3")
+                                      form.cmbInputLimiterCh.Text = "Network 2"
+                                      Dim value = form.TrkThreshold.Value
+                                      Scroll(form.TrkThreshold, 41)
+                                      Return value
+                                  End Function)
+                WaitSent(Function() booNetLimiterDirty)
+                OnUi(Sub() form.Button2.PerformClick())
+                Assert.Empty(Dialogs)
+                Assert.Equal(45, loaded)
+                Assert.Equal("0", SnmpGet("127.0.0.3", oid))
+            End Sub)
+    End Sub
+
+    ' The stand-in's meters read 512 (half scale; a Set cannot change them): in none of the bar
+    ' ranges, so both bars drop to 0, and "above" lights.
+    <Fact>
+    Public Sub PoeAndInputLimiterMetersFollowTheStandIn()
+        Dim poe As frmPoElimiter = Nothing
+        Dim limiter As frmInputLimiter = Nothing
+        OnUi(Sub()
+                 poe = OpenPoeLimiter("127.0.0.3")
+                 limiter = OpenInputLimiter("127.0.0.3")
+                 poe.PoEMeter.Height = 50
+                 poe.lblabove.ForeColor = System.Drawing.Color.Gray
+                 limiter.InLimiterMeter.Height = 50
+                 limiter.lblAbove.ForeColor = System.Drawing.Color.Gray
+             End Sub)
+        Thread.Sleep(400)
+        Dim shown = OnUi(Function() {poe.PoEMeter.Height, poe.lblabove.ForeColor.ToArgb(), limiter.InLimiterMeter.Height, limiter.lblAbove.ForeColor.ToArgb()})
+        OnUi(Sub()
+                 poe.Button1.PerformClick()
+                 limiter.Button2.PerformClick()
+             End Sub)
+        Assert.Empty(Dialogs)
+        Dim red = System.Drawing.Color.Red.ToArgb()
+        Assert.Equal({0, red, 0, red}, shown)
+    End Sub
+
+    ' DS8000 v3: "125 Hz" saves its coefficients to all six inputs (first coefficient of inputs 1 and 6).
+    <Fact>
+    Public Sub InputFiltersSaveTheChosenFrequency()
+        Restoring("127.0.0.4", {V3 & "836", V3 & "581"},
+            Sub()
+                OnUi(Sub()
+                         Dim main = SelectDevice("127.0.0.4")
+                         Dim form = GalmeVan.My.MyProject.Forms.frmInFilters
+                         Open(main.InputFiltersToolStripMenuItem1, form, AddressOf form.Show)
+                         form.cmbHz1.Text = "125 Hz"
+                         form.btnOK.PerformClick()
+                     End Sub)
+                Assert.Empty(Dialogs)
+                Assert.Equal("2083526559", SnmpGet("127.0.0.4", V3 & "836"))
+                Assert.Equal("2083526559", SnmpGet("127.0.0.4", V3 & "581"))
+            End Sub)
+    End Sub
+End Class
