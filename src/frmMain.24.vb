@@ -368,8 +368,9 @@ Partial Public Class frmMain
         Dim device As String
 
 
-        ' Create but close the file so we can open it in different ways
-        fn = Application.StartupPath & "\" & filename
+        ' Create but close the file so we can open it in different ways; a full path (a system
+        ' configuration file) is taken as it is.
+        fn = Path.Combine(Application.StartupPath, filename)
         ' Creating the file first empties any earlier preset of the same name before FileOpen
         ' writes to it.
         aFileStream = File.Create(fn)
