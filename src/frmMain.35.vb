@@ -421,8 +421,10 @@ Partial Public Class frmMain
         StartAdjustMode(True, False)
         lblZones.Text = "Group:"
         cmbZoneAdj.Items.Clear()
+        ' The groups of the list's choice box, without "All ..." and the loudspeaker zones (the demo
+        ' list names its groups "Zone n").
         For Each item As Object In ComboBox1.Items
-            If Mid(CStr(item), 1, 15) = "Control Group: " Then cmbZoneAdj.Items.Add(item)
+            If Mid(CStr(item), 1, 4) <> "All " And Mid(CStr(item), 1, 16) <> "Loudspeaker Zone" Then cmbZoneAdj.Items.Add(item)
         Next
         If cmbZoneAdj.Items.Count = 0 Then
             btnDone_Click(sender, e)
@@ -436,10 +438,8 @@ Partial Public Class frmMain
         End If
         ' The group shown in the list stays selected; otherwise the first group is taken.
         cmbZoneAdj.SelectedIndex = Math.Max(0, cmbZoneAdj.Items.IndexOf(ComboBox1.Text))
-        If ComboBox1.Text <> cmbZoneAdj.Text Then
-            ComboBox1.Text = cmbZoneAdj.Text
-            RefreshNetwork()
-        End If
+        ComboBox1.Text = cmbZoneAdj.Text
+        RefreshNetwork()
         If Not booDemoMode AndAlso ListBox_IP.Items.Count > 0 Then
             If Get_ALC_level(CStr(ListBox_IP.Items(0))) = "-100" Then
                 btnMuteZone.Text = "Unmute Control Group"

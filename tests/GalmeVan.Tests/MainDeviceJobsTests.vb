@@ -1,0 +1,221 @@
+Imports GalmeVan
+
+' The main window's jobs that change the devices (issue 5), run from the started program against the
+' device stand-ins and read back from them.
+Public Class MainDeviceJobsTests
+    Private Const Modified As String = "1.3.6.1.4.1.2680.1.1.10.1.2.0"
+    Private Const V3 As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2."
+    Private Const V4 As String = "1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2."
+
+    ''' <summary>Selects the device in the main list as a click on its row does.</summary>
+    Private Shared Sub SelectDevice(ByVal main As frmMain, ByVal ip As String)
+        main.ListBox_IP.SelectedItem = ip
+        If Module1.strIP <> ip Then
+            GetType(frmMain).GetMethod("GetDeviceValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Raises the Click of a button or menu item as a click on it does, shown or not. Most of these
+    ''' menu items start disabled in the designer and the program does not enable them yet, so the
+    ''' item is enabled first.
+    ''' </summary>
+    Private Shared Sub Click(ByVal item As Object)
+        If TypeOf item Is ToolStripItem Then item.Enabled = True
+        item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(item, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Runs the program's own sub that a file menu item runs with the file picked in its dialog (the
+    ''' dialogs cannot be answered here).
+    ''' </summary>
+    Private Shared Sub WithFile(ByVal main As frmMain, ByVal name As String, ByVal file As String)
+        GetType(frmMain).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {file})
+    End Sub
+
+    <Fact>
+    Public Sub SaveToDeviceMemoryClearsTheModifiedFlagThatAChangeSet()
+        OnUi(Sub() StartedMain().SetDirty("127.0.0.4"))
+        Assert.Equal("1", SnmpGet("127.0.0.4", Modified))
+        OnUi(Sub() Click(StartedMain().btnSaveFirm))
+        Assert.Equal("0", SnmpGet("127.0.0.4", Modified))
+    End Sub
+
+    <Fact>
+    Public Sub AProfileSavedThenLoadedRestoresTheMaskingLevels()
+        SnmpSet("127.0.0.4", V3 & "413", 10052981)
+        SnmpSet("127.0.0.5", V4 & "576", 8959729)
+        OnUi(Sub() Click(StartedMain().SavePreset3ToolStripMenuItem1))
+        SnmpSet("127.0.0.4", V3 & "413", 9490626)
+        SnmpSet("127.0.0.5", V4 & "576", 9490626)
+        OnUi(Sub() Click(StartedMain().LoadPreset3ToolStripMenuItem))
+        Assert.Equal("10052981", SnmpGet("127.0.0.4", V3 & "413"))
+        Assert.Equal("8959729", SnmpGet("127.0.0.5", V4 & "576"))
+    End Sub
+
+    <Fact>
+    Public Sub ADeviceConfigurationFileWrittenFromOneDeviceLoadsIntoAnother()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "issue5-device.cfg")
+        SnmpSet("127.0.0.4", "1.3.6.1.2.1.1.5.0", "Offices")
+        SnmpSet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.6.0", 3)
+        Dim location As String = SnmpGet("127.0.0.3", "1.3.6.1.2.1.1.6.0")
+        Dim notes As String = SnmpGet("127.0.0.3", "1.3.6.1.2.1.1.4.0")
+        Try
+            OnUi(Sub()
+                     Dim main = StartedMain()
+                     SelectDevice(main, "127.0.0.4")
+                     WithFile(main, "SaveDeviceConfigFile", file)
+                     SelectDevice(main, "127.0.0.3")
+                     Module1.booIncludeLocation = False   ' as Exclude Location ID sets it
+                     WithFile(main, "LoadDeviceConfigFile", file)
+                 End Sub)
+            Assert.Equal("Offices", SnmpGet("127.0.0.3", "1.3.6.1.2.1.1.5.0"))
+            Assert.Equal("3", SnmpGet("127.0.0.3", "1.3.6.1.4.1.2680.1.1.10.1.6.0"))
+            Assert.Equal(location, SnmpGet("127.0.0.3", "1.3.6.1.2.1.1.6.0"))
+            Assert.Equal("1", SnmpGet("127.0.0.3", Modified))
+        Finally
+            SnmpSet("127.0.0.3", "1.3.6.1.2.1.1.5.0", "Lobby")
+            SnmpSet("127.0.0.3", "1.3.6.1.2.1.1.4.0", notes)
+            SnmpSet("127.0.0.3", "1.3.6.1.4.1.2680.1.1.10.1.6.0", 0)
+            SnmpSet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.6.0", 0)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ASystemConfigurationFileRestoresTheLevelsItHolds()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "issue5-system.evralix")
+        SnmpSet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416", 10052981)
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 WithFile(main, "SavePreset", file)
+             End Sub)
+        SnmpSet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416", 9490626)
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 WithFile(main, "LoadSystemFile", file)
+             End Sub)
+        Assert.Equal("10052981", SnmpGet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416"))
+    End Sub
+
+    <Fact>
+    Public Sub MuteSetsTheMaskingAlcAndReleaseRestoresIt()
+        SnmpSet("127.0.0.4", V3 & "886", 536870912)
+        SnmpSet("127.0.0.5", V4 & "1116", 536870912)
+        OnUi(Sub() Click(StartedMain().MuteSoundMaskingToolStripMenuItem1))
+        Assert.Equal("0", SnmpGet("127.0.0.4", V3 & "886"))
+        Assert.Equal("0", SnmpGet("127.0.0.5", V4 & "1116"))
+        Assert.True(Module1.booMuted)
+        OnUi(Sub() Click(StartedMain().ReleaseMuteCommandToolStripMenuItem))
+        Assert.Equal("536870912", SnmpGet("127.0.0.4", V3 & "886"))
+        Assert.Equal("536870912", SnmpGet("127.0.0.5", V4 & "1116"))
+        Assert.False(Module1.booMuted)
+    End Sub
+
+    <Fact>
+    Public Sub EachAdjustModeChangesTheLevelsItNamesByTheChosenDecibels()
+        SnmpSet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416", 9490626)
+        SnmpSet("127.0.0.4", V3 & "413", 9490626)
+        SnmpSet("127.0.0.4", V3 & "988", 536870912)
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 ' All masking levels up 1 dB (two steps of 0.5 dB).
+                 Click(main.btnAdjustAllMasking)
+                 Click(main.btnMaskingUP)
+                 Click(main.btnMaskingUP)
+                 Click(main.btnSubmit)
+             End Sub)
+        Assert.Equal("10648658", SnmpGet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416"))
+        Assert.Equal("10648658", SnmpGet("127.0.0.4", V3 & "413"))
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 ' The Offices group down 1 dB: back to 0 dB there, the Lobby stays at +1 dB.
+                 main.ComboBox1.Text = "Control Group: Offices"
+                 Click(main.btnAdjustZone)
+                 Click(main.btnMaskingDOWN)
+                 Click(main.btnMaskingDOWN)
+                 Click(main.btnSubmit)
+                 main.ComboBox1.Text = "All Controllers"
+                 main.RefreshNetwork()
+             End Sub)
+        Assert.Equal("9490626", SnmpGet("127.0.0.4", V3 & "413"))
+        Assert.Equal("10648658", SnmpGet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416"))
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 ' Speaker 1 of the DS8000 v3 up 1.5 dB.
+                 SelectDevice(main, "127.0.0.4")
+                 Click(main.btnAdjustSpeaker)
+                 Click(main.btnMaskingUP)
+                 Click(main.btnMaskingUP)
+                 Click(main.btnMaskingUP)
+                 Click(main.btnSubmit)
+                 Click(main.btnDone)
+             End Sub)
+        Assert.Equal("638072152", SnmpGet("127.0.0.4", V3 & "988"))
+    End Sub
+
+    <Fact>
+    Public Sub ControlGroupOperationsSetSoftStartScheduleAndEqRangeOnTheGroupOnly()
+        Try
+            OnUi(Sub()
+                     Dim main = StartedMain()
+                     main.ComboBox1.Text = "Control Group: Offices"
+                     main.RefreshNetwork()
+                     Click(main.ClearSoftStartStatusForAllDevicesToolStripMenuItem)
+                     Click(main.TurnONMaskingScheduleForSelectedDS8000sToolStripMenuItem)
+                     Click(main.ToolStrip100to8k)
+                 End Sub)
+            Assert.Equal("1", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
+            Assert.Equal("1", SnmpGet("127.0.0.5", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
+            Assert.Equal("0", SnmpGet("127.0.0.2", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
+            Assert.Equal("1", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.6.0"))
+            Assert.Equal("2141049338", SnmpGet("127.0.0.4", V3 & "545"))
+            OnUi(Sub()
+                     Dim main = StartedMain()
+                     Click(main.TurnOffSoftStartForSelectedZoneToolStripMenuItem)
+                     Click(main.ToolStrip125to10k)
+                 End Sub)
+            Assert.Equal("0", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
+            Assert.Equal("1602741433", SnmpGet("127.0.0.4", V3 & "545"))
+        Finally
+            SnmpSet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.6.0", 0)
+            SnmpSet("127.0.0.5", "1.3.6.1.4.1.2680.1.1.10.1.6.0", 0)
+            OnUi(Sub()
+                     Dim main = StartedMain()
+                     main.ComboBox1.Text = "All Controllers"
+                     main.RefreshNetwork()
+                 End Sub)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ActiveEmitterAndDs1356SetTheSpeakerTypeSettingsOfTheGroup()
+        Try
+            OnUi(Sub()
+                     Dim main = StartedMain()
+                     main.ComboBox1.Text = "Control Group: Offices"
+                     main.RefreshNetwork()
+                     SelectDevice(main, "127.0.0.4")
+                     Click(main.ActiveEmitterToolStrip)
+                 End Sub, DialogResult.Yes)
+            Assert.Equal("111111111", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.3.0"))
+            Assert.Equal("1", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.5.0"))
+            Assert.Equal("130023424", SnmpGet("127.0.0.4", V3 & "998"))
+            Assert.Equal("2083526559", SnmpGet("127.0.0.4", V3 & "581"))
+            Assert.Equal("536870912", SnmpGet("127.0.0.4", V3 & "937"))   ' speaker 4 from generator D
+            Assert.Equal("5988180", SnmpGet("127.0.0.4", V3 & "2"))       ' generator D level
+            OnUi(Sub() Click(StartedMain().StandardSpeakerToolStrip), DialogResult.Yes)
+            Assert.Equal("100000000", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.3.0"))
+            Assert.Equal("0", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.5.0"))
+            Assert.Equal("150994944", SnmpGet("127.0.0.4", V3 & "998"))
+            Assert.Equal("0", SnmpGet("127.0.0.4", V3 & "937"))
+            Assert.Equal("536870912", SnmpGet("127.0.0.4", V3 & "935"))   ' speaker 4 from generator B
+            Assert.Equal("4239307", SnmpGet("127.0.0.4", V3 & "6"))       ' generator B level
+        Finally
+            OnUi(Sub()
+                     Dim main = StartedMain()
+                     main.ComboBox1.Text = "All Controllers"
+                     main.RefreshNetwork()
+                 End Sub)
+        End Try
+    End Sub
+End Class
