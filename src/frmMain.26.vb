@@ -551,6 +551,8 @@ Partial Public Class frmMain
 
             Try
                 ' "I" followed by a carriage return asks the unit for its current input state.
+                ' SerialPort1_DataReceived collects the reply in strSerialData.
+                strSerialData = ""
                 SerialPort1.Write("I" & Chr(13))
                 Dim intI As Long
                 ' This loop counts to 100,000,000 on the UI thread as a delay, so the reply to the
@@ -580,6 +582,7 @@ Partial Public Class frmMain
                                 booMuted = False
                                 ResetALClevels()
                                 booForceSync = False
+                                If booEnableRemoteControl Then UpdateCmdMute()
                                 ' booMuted was just set to False, so here this test depends only
                                 ' on booTimerMode.
                                 If booTimerMode = True And booMuted = False Then
@@ -680,6 +683,7 @@ Partial Public Class frmMain
                 booEnableContactClosure = False
                 booCCHardwareFound = False
                 TimerContactClosure.Enabled = False
+                If booEnableRemoteControl Then UpdateCmdCCTimers()
                 MsgBox("No Serial Device located. Contact Closure timers have been turned off.", MsgBoxStyle.Information, "Contact Closure Error")
 
             End Try
@@ -694,6 +698,7 @@ Partial Public Class frmMain
                 booEnableContactClosure = False
                 booCCHardwareFound = False
                 TimerContactClosure.Enabled = False
+                If booEnableRemoteControl Then UpdateCmdCCTimers()
                 MsgBox("No Serial Device located. Contact Closure timers have been turned off.", MsgBoxStyle.Information, "Contact Closure Error")
 
             End Try
@@ -724,8 +729,11 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
-
-        ReceivedText(SerialPort1.ReadExisting()) 'call to get text into textbox
+        Dim strReply As String = SerialPort1.ReadExisting()
+        ' Kept here on the serial thread as well: the Superlogics poll reads strSerialData while its
+        ' wait loop holds the UI thread, so the Invoke into txtSerialReply only runs after it.
+        strSerialData &= strReply
+        ReceivedText(strReply) 'call to get text into textbox
 
     End Sub
 

@@ -336,6 +336,7 @@ Partial Public Class frmNetSetup
             End If
 
             PutConfig()
+            If booEnableRemoteControl Then frmMain.UpdateCmdCCTimers()
         Catch ex As Exception
             MsgBox("error:" & Err.Description)
         End Try
