@@ -21,9 +21,9 @@ Partial Public Class frmMain
     Public Sub RemoteScreenAdjust()
         Dim booShowRemote As Boolean
 
-        RemoteCmdTimer.Interval = 1000 * sysCommandInterval
+        If booEnableRemoteControl Then RemoteCmdTimer.Interval = 1000 * sysCommandInterval
         RemoteCmdTimer.Enabled = booEnableRemoteControl
-        RemoteMonTimer.Interval = 60000 * sysMonitorInterval
+        If booEnableMonitorData Then RemoteMonTimer.Interval = 60000 * sysMonitorInterval
         RemoteMonTimer.Enabled = booEnableMonitorData
 
         booShowRemote = booEnableRemoteControl And booShowDebug
@@ -426,28 +426,6 @@ Partial Public Class frmMain
             frmTables.Dispose()
             MsgBox(ex.Message & " in View Monitor Tables", MsgBoxStyle.Critical, "Privacy Manager")
         End Try
-    End Sub
-
-    ' ************************************************************************
-    ' Contact closure
-    ' ************************************************************************
-
-    ''' <summary>
-    ''' At the start: opens the contact-closure port and runs its poll, as System Setup does when the
-    ''' contact-closure settings are saved. A port that does not open is reported by the first
-    ''' TimerContactClosure tick, which turns the poll off.
-    ''' </summary>
-    Public Sub StartContactClosure()
-        If booEnableContactClosure = True Then
-            TimerContactClosure.Interval = 1000 * iContactInterval
-            TimerContactClosure.Enabled = True
-            Try
-                SerialPort1.PortName = "COM" & Trim(Str(iCommPort))
-                SerialPort1.BaudRate = iBaudRate
-                SerialPort1.Open()
-            Catch ex As Exception
-            End Try
-        End If
     End Sub
 
 End Class
