@@ -71,12 +71,10 @@ Partial Public Class frmMain
         MeterControl()
 
         If booLoadProfileOnPowerUp Then
-            Dim iProfile As Integer = CInt(GetCurrentTimedProfile())
-            If iProfile > 0 Then
-                booAutoLoadProfile = True
-                LoadProfileFromButton(iProfile)
-                booAutoLoadProfile = False
-            End If
+            ' Profile 0 (no timed profile has passed) only reports that none is active.
+            booAutoLoadProfile = True
+            LoadProfileFromButton(CInt(GetCurrentTimedProfile()))
+            booAutoLoadProfile = False
         End If
         If booEnableRemoteControl Then
             Try

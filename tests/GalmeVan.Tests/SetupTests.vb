@@ -35,20 +35,34 @@ Public Class SetupTests
     End Sub
 
     <Fact>
-    Public Sub SavedMaskingScheduleIsAppliedByTheSchedulerToItsZone()
+    Public Sub SavedMaskingAndProfileSchedulesAreAppliedByTheScheduler()
         ' DS8000 v3 stand-in in timer zone 1; schedule 1 set to hold its full 6 dB attenuation now.
+        ' Profile 1 (saved with the DS8000 v4 generator level below) scheduled for this minute.
         Const ip As String = "127.0.0.4"
         Const alcOid As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.886"
         SnmpSet(ip, "1.3.6.1.4.1.2680.1.1.10.1.6.0", 1)
         SnmpSet(ip, alcOid, 536870912)
         Dim hours As Integer = If(Now.Hour >= 12, -3, 2)
+        Const levelOid As String = "1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.576"
         Dim file = IO.Path.Combine(Application.StartupPath, "maskingSchedules.dat")
         Dim original = IO.File.ReadAllText(file)
+        Dim profiles = IO.Path.Combine(Application.StartupPath, "Profiles.dat")
+        Dim originalProfiles = IO.File.ReadAllText(profiles)
+        SnmpSet("127.0.0.5", levelOid, 8959729)
+        If Now.Second > 50 Then Threading.Thread.Sleep((61 - Now.Second) * 1000)
         Try
             OnUi(Sub()
                      Dim main = StartedMain()
                      main.btnRefreshNetwork_Click(Nothing, EventArgs.Empty)
+                     Raise(main.SavePreset1ToolStripMenuItem1, "Click")
+                     SnmpSet("127.0.0.5", levelOid, 9490626)
                      Dim form = Setup()
+                     form.TabControl1.SelectedIndex = 2
+                     Raise(form.btnEditProfile, "Click")
+                     form.cmbProfileTime.Text = Format(Now, "h:mm tt")
+                     form.cmbProfileDay.Text = "Daily"
+                     form.cmbProfileEnabled.Text = "True"
+                     Raise(form.btnSaveProfile, "Click")
                      form.TabControl1.SelectedIndex = 1
                      Raise(form.btnEdit, "Click")
                      form.cmbDays.Text = "Daily"
@@ -63,9 +77,14 @@ Public Class SetupTests
             Dim expected = Enumerable.Range(1, 77).Where(Function(i) Module1.GainControlValues(i, 2) = -6).Select(Function(i) Module1.GainControlValues(i, 1)).First()
             Assert.Equal("Daily", Module1.UserSchedules(1, 3))
             Assert.Equal(CStr(expected), SnmpGet(ip, alcOid))
+            Assert.Equal("8959729", SnmpGet("127.0.0.5", levelOid))
         Finally
             IO.File.WriteAllText(file, original)
-            OnUi(Sub() StartedMain().LoadSchedulesToArray())
+            IO.File.WriteAllText(profiles, originalProfiles)
+            OnUi(Sub()
+                     StartedMain().LoadSchedulesToArray()
+                     StartedMain().LoadProfileSchedulesToArray()
+                 End Sub)
             SnmpSet(ip, "1.3.6.1.4.1.2680.1.1.10.1.6.0", 0)
         End Try
     End Sub
