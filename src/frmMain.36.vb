@@ -51,7 +51,7 @@ Partial Public Class frmMain
         VSToolStripMenuItem.Checked = booShowVirtualSpeakerZones
 
         ' Without passwords every user has full access; with them the program starts locked.
-        If booUsePasswords Then iSecurityLevel = 0 Else iSecurityLevel = 2
+        If booUsePasswords Then btnLock_Click(Me, EventArgs.Empty) Else SetAdminSecurity()
 
         If booTimerMode Then
             TimerSchedules.Enabled = True
