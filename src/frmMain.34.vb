@@ -317,7 +317,8 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' The configuration file items work on the selected device and the listed devices; they stay
-    ''' off in demo mode and while the output window has them off.
+    ''' off in demo mode and while the output window has them off; the profile menus follow the
+    ''' security level, as the profile buttons do.
     ''' </summary>
     Private Sub FileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FileToolStripMenuItem.Click
         Dim booFiles As Boolean = (booDemoMode = False And booOutActive = False)
@@ -325,6 +326,8 @@ Partial Public Class frmMain
         SaveConfigurationToFileToolStripMenuItem.Enabled = booFiles And booDeviceValid
         SaveSystemSettingsToDiskFileToolStripMenuItem.Enabled = booFiles
         RestoreSystemSettingsFromDiskFileToolStripMenuItem.Enabled = booFiles
+        LoadPreset1ToolStripMenuItem.Enabled = iSecurityLevel >= 1
+        ToolStripMenuItem7.Enabled = iSecurityLevel = 2
     End Sub
 
     Private Sub btnShowMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnShowMenu.Click

@@ -1,6 +1,9 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' True while RefreshNetwork searches, so that its own changes to ComboBox1 start no search.
+    Private booSearching As Boolean
+
     ''' <summary>
     ''' The start: settings, level tables, schedules, serial ports, menu checks, security level and
     ''' timers, then the first device search behind the splash screen.
@@ -92,6 +95,7 @@ Partial Public Class frmMain
     ''' settings.
     ''' </summary>
     Public Sub RefreshNetwork()
+        booSearching = True
         ' FillVirtualZones appends during the search, so the loudspeaker list starts empty.
         VirtualSpkrQty = 0
         If booDemoMode Then
@@ -104,6 +108,33 @@ Partial Public Class frmMain
             GetVirtualZoneIPs()
         End If
         booListUpdated = True
+        booSearching = False
+    End Sub
+
+    ''' <summary>
+    ''' Choosing a control group or loudspeaker zone (also through btnZoneUp/btnZoneDown) lists its
+    ''' devices; the search rebuilds this list itself, and those changes start no search.
+    ''' </summary>
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        If booSearching Then Exit Sub
+        btnRefreshNetwork_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' The control group items work on the group chosen in ComboBox1: they are offered only while
+    ''' one is chosen, at admin level and outside demo mode.
+    ''' </summary>
+    Private Sub NetworkToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NetworkToolStripMenuItem.Click
+        Dim booGroup As Boolean = Mid(ComboBox1.Text, 1, 14) = "Control Group:" And iSecurityLevel = 2 And Not booDemoMode
+        TurnONMaskingScheduleForSelectedDS8000sToolStripMenuItem.Enabled = booGroup
+        ClearSoftStartStatusForAllDevicesToolStripMenuItem.Enabled = booGroup
+        TurnOffSoftStartForSelectedZoneToolStripMenuItem.Enabled = booGroup
+        ToolStripBundle.Enabled = booGroup
+        ActiveEmitterToolStrip.Enabled = booGroup
+        StandardSpeakerToolStrip.Enabled = booGroup
+        SetModifiedStatusForAllDevicesToolStripMenuItem.Enabled = booGroup
+        ClearModifiedStatusToolStripMenuItem.Enabled = booGroup
+        ResyncToolStripMenuItem.Enabled = iSecurityLevel = 2 And Not booDemoMode
     End Sub
 
     Public Sub btnRefreshNetwork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshNetwork.Click

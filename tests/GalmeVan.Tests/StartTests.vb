@@ -32,4 +32,21 @@ Public Class StartTests
             SnmpSet("127.0.0.4", "1.3.6.1.2.1.1.5.0", "Offices")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ChoosingAControlGroupListsItsDevicesAndOffersTheGroupMenus()
+        Try
+            Dim listed = OnUi(Function()
+                                  Dim main = StartedMain()
+                                  main.ComboBox1.SelectedItem = "Control Group: Hallway"
+                                  Raise(main.NetworkToolStripMenuItem, "Click")
+                                  Return main.ListBox_IP.Items.Cast(Of String).ToList()
+                              End Function)
+            Assert.Equal(New String() {"127.0.0.8", "127.0.0.9", "127.0.0.10"}, listed)
+            Assert.True(OnUi(Function() StartedMain().ToolStripBundle.Enabled))
+        Finally
+            OnUi(Sub() StartedMain().ComboBox1.SelectedItem = "All Controllers")
+        End Try
+        Assert.Equal(standIns.Length, OnUi(Function() StartedMain().ListBox_IP.Items.Count))
+    End Sub
 End Class
