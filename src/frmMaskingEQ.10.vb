@@ -6,9 +6,9 @@ Partial Public Class frmMaskingEQ
     ''' <summary>
     ''' Builds one SNMP GET whose variables depend on DeviceMode and cmbGenNo.Text, sends it to
     ''' strIP, and on success copies the returned values into maskingCurve(1..n) in the order they
-    ''' were added. Generator branches read 30 values and speaker branches read 25. Slots above n
-    ''' are not cleared, so after switching from a generator to a speaker, slots 26 to 30 still hold
-    ''' the earlier generator's values.
+    ''' were added. Generator branches read 30 values and speaker branches read 27 (the lines of a
+    ''' DS8000 v4 curve file). Slots above n are not cleared, so after switching from a generator to a
+    ''' speaker, slots 28 to 30 still hold the earlier generator's values.
     ''' </summary>
     Private Sub maskingCurveToArray()
         ' Despite the name this is a GET request. This method only reads from the unit and writes
@@ -315,7 +315,7 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.459")) 'Lin Gain 326 Band 125
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.465")) 'Lin Gain 327 Band 160
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.471")) 'Lin Gain 328 Band 200
-                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.447")) 'Lin Gain 329 Band 250
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.477")) 'Lin Gain 329 Band 250
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.483")) 'Lin Gain 330 Band 315
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.489")) 'Lin Gain 331 Band 400
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.495")) 'Lin Gain 332 Band 500
@@ -486,6 +486,7 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.30")) 'Mute 365 63 Hz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.36")) 'Mute 366 80 Hz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.42")) 'Mute 367 100 Hz
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.48"))
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.54")) 'Fader 368 125 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.60")) 'Fader 369 160 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.66")) 'Fader 370 200 kHz
@@ -497,7 +498,6 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.102")) 'Fader 376 800 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.108")) 'Fader 377 1000 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.114")) 'Fader 378 1250 kHz
-                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.114")) 'Fader 379 1600 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.120")) 'Fader 380 2000 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.126")) 'Fader 381 2500 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.132")) 'Fader 382 3150 kHz
@@ -653,8 +653,9 @@ Partial Public Class frmMaskingEQ
         ElseIf DeviceMode = "DS8000 v4" Then
             ' On this model cmbGenNo.Text holds speaker names, so a "Generator ..." selection
             ' matches nothing and sends an empty request. Speaker slot layout: 1 = volume, 2 to 22
-            ' = band gains, 23 to 25 = delay rows. Speaker 3 differs from this layout.
-            If cmbGenNo.Text = "Speaker 1" Then
+            ' = band gains, 23 to 25 = delay rows, 26 = input channel, 27 = input level. Speaker 3
+            ' differs from this layout. "Speakers 1-8" reads speaker 1.
+            If cmbGenNo.Text = "Speaker 1" Or cmbGenNo.Text = "Speakers 1-8" Then
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.576")) 'Volume 834 Volume Normal  Loudspeaker Get
                 ' Slots 2 to 22 are this speaker's 21 band gains in band order.
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.850")) 'Lin Gain 897 Driver 1 Band 1 50 Hz
@@ -683,8 +684,10 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.580")) 'Delay 836 1 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.581")) 'Delay 837 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.582")) 'Delay 838 100 ms Delay Normal Loudspeaker Get
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444")) 'input channel
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.1127")) 'input level
             ElseIf cmbGenNo.Text = "Speaker 2" Then
-                ' Speaker 2 keeps the 25-slot layout.
+                ' Speaker 2 keeps the 27-slot layout.
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.6")) 'Volume 866 Volume Normal  Loudspeaker Get
                 ' Slots 2 to 21 hold only 20 driver bands.
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.452")) 'Lin Gain 869 Driver 2 Band 1 50 Hz
@@ -714,6 +717,8 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.56")) 'Delay 870 1 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.57")) 'Delay 871 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.58")) 'Delay 872 100 ms Delay Normal Loudspeaker Get
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444")) 'input channel
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.1136")) 'input level
             ElseIf cmbGenNo.Text = "Speaker 3" Then
                 ' Speaker 3 lays out its 25 slots differently: 1 = volume, 2 to 18 = 17 band rows
                 ' starting at band 5, 19 = an extra gain row, 20 to 25 = six delay rows. Code
@@ -748,8 +753,10 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.978")) 'Delay 918 Ch2 100 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.979")) 'Delay 918 Ch2 100 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.980")) 'Delay 918 Ch2 100 ms Delay Normal Loudspeaker Get
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444")) 'input channel
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.1145")) 'input level
             ElseIf cmbGenNo.Text = "Speaker 4" Then
-                ' Speaker 4 keeps the 25-slot layout: volume, 21 band rows in slots 2 to 22, and
+                ' Speaker 4 keeps the 27-slot layout: volume, 21 band rows in slots 2 to 22, and
                 ' delays in slots 23 to 25.
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.52")) 'Volume 920 Volume Normal  Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.724")) 'Lin Gain 873 Driver 2 Band 1 50 Hz
@@ -777,8 +784,10 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.718")) 'Delay 920 1 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.719")) 'Delay 921 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.720")) 'Delay 922 100 ms Delay Normal Loudspeaker Get
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444")) 'input channel
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.1154")) 'input level
             ElseIf cmbGenNo.Text = "Speaker 5" Then
-                ' Speaker 5 uses the standard 25-slot layout.
+                ' Speaker 5 uses the standard 27-slot layout.
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.4")) 'Volume 926 Volume Normal  Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.320")) 'Lin Gain 845 Driver 4 Band 1 50 Hz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.326")) 'Lin Gain 846 Driver 4 Band 2 72 Hz
@@ -805,8 +814,10 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.40")) 'Delay 924 1 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.41")) 'Delay 925 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.42")) 'Delay 926 100 ms Delay Normal Loudspeaker Get
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444")) 'input channel
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.1163")) 'input level
             ElseIf cmbGenNo.Text = "Speaker 6" Then
-                ' Speaker 6 uses the standard 25-slot layout.
+                ' Speaker 6 uses the standard 27-slot layout.
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.2")) 'Volume 912 Volume Normal  Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.194")) 'Lin Gain 818 Driver 3 Band 1 50 Hz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.200")) 'Lin Gain 843 Driver 3 Band 2 72 Hz
@@ -833,8 +844,10 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.46")) 'Delay 840 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.47")) 'Delay 841 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.48")) 'Delay 842 10 ms Delay Normal Loudspeaker Get
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444")) 'input channel
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.1172")) 'input level
             ElseIf cmbGenNo.Text = "Speaker 7" Then
-                ' Speaker 7 uses the standard 25-slot layout.
+                ' Speaker 7 uses the standard 27-slot layout.
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.50")) 'Volume 889 Volume Normal  Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.68")) 'Lin Gain 830 Driver 5 Band 1 50 Hz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.74")) 'Lin Gain 831 Driver 5 Band 2 72 Hz
@@ -861,8 +874,10 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.62")) 'Delay 834 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.63")) 'Delay 835 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.64")) 'Delay 836 10 ms Delay Normal Loudspeaker Get
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444")) 'input channel
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.1181")) 'input level
             ElseIf cmbGenNo.Text = "Speaker 8" Then
-                ' Speaker 8 uses the standard 25-slot layout. Its band rows fill slots 2 to 22 as
+                ' Speaker 8 uses the standard 27-slot layout. Its band rows fill slots 2 to 22 as
                 ' for the other speakers.
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.36")) 'Volume 844 Volume Normal  Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.592")) 'Lin Gain 803 DSP IO Board Ouput 1 Band 1 50 Hz
@@ -890,6 +905,8 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.586")) 'Delay 802 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.587")) 'Delay 803 10 ms Delay Normal Loudspeaker Get
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.588")) 'Delay 804 10 ms Delay Normal Loudspeaker Get
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444")) 'input channel
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.1190")) 'input level
             End If
         End If
 
@@ -904,7 +921,7 @@ Partial Public Class frmMaskingEQ
             ' Cycle through the variables in varReceive
             Dim count As Integer
             ' Filling starts at 1, so maskingCurve(0) is never written here. maskingCurve must
-            ' accept indexes up to 30 for the generator branches and up to 25 for the speaker
+            ' accept indexes up to 30 for the generator branches and up to 27 for the speaker
             ' branches.
             count = 1
             ' Values are taken strictly in response order. Slot n of maskingCurve gets the value

@@ -766,7 +766,7 @@ Partial Public Class frmMaskingEQ
         mouseDownY = e.Y + RecShapeInput.Location.Y
     End Sub
 
-    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1.Click
 
         ' This exact text is compared in TimerGenMeters_Tick to pick the meter to mirror.
         cmbGenNo.Text = "Speaker 1"
@@ -777,7 +777,7 @@ Partial Public Class frmMaskingEQ
         btn1.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2.Click
 
         cmbGenNo.Text = "Speaker 2"
         PreviousSpkSelection = "Speaker 2"
@@ -786,7 +786,7 @@ Partial Public Class frmMaskingEQ
         btn2.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn3.Click
 
         cmbGenNo.Text = "Speaker 3"
         PreviousSpkSelection = "Speaker 3"
@@ -795,7 +795,7 @@ Partial Public Class frmMaskingEQ
         btn3.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn4.Click
 
         cmbGenNo.Text = "Speaker 4"
         PreviousSpkSelection = "Speaker 4"
@@ -804,7 +804,7 @@ Partial Public Class frmMaskingEQ
         btn4.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5.Click
 
         cmbGenNo.Text = "Speaker 5"
         PreviousSpkSelection = "Speaker 5"
@@ -813,7 +813,7 @@ Partial Public Class frmMaskingEQ
         btn5.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub btn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn6.Click
 
         cmbGenNo.Text = "Speaker 6"
         PreviousSpkSelection = "Speaker 6"
@@ -822,7 +822,7 @@ Partial Public Class frmMaskingEQ
         btn6.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub btn7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn7.Click
 
         cmbGenNo.Text = "Speaker 7"
         PreviousSpkSelection = "Speaker 7"
@@ -831,7 +831,7 @@ Partial Public Class frmMaskingEQ
         btn7.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub btn8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn8.Click
 
         cmbGenNo.Text = "Speaker 8"
         PreviousSpkSelection = "Speaker 8"

@@ -145,7 +145,7 @@ Partial Public Class frmMaskingEQ
         End Try
 
     End Function
-    Public Sub btnAE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub btnAE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAE.Click
         'creates an equalizer curve to the amplifier
         maskingCurve(1) = CLng(5988180)
         maskingCurve(2) = CLng(1428465889)
@@ -248,7 +248,7 @@ Partial Public Class frmMaskingEQ
 
     End Function
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         'creates an equalizer curve
         maskingCurve(1) = CInt(4239307)
         maskingCurve(2) = CInt(1904889878)
@@ -354,7 +354,7 @@ Partial Public Class frmMaskingEQ
         End If
 
     End Sub
-    Private Sub chkVZSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkVZSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkVZSync.Click
         ' When sync is on, speaker 1's boxes stand for speakers 1 to 8. Boxes 2 to 8 are only
         ' disabled, not cleared, and keep their text.
         If chkVZSync.Checked = True Then
@@ -416,17 +416,17 @@ Partial Public Class frmMaskingEQ
         End If
     End Sub
 
-    Private Sub cbVZ1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ1.Click
 
         ' Any click on a zone or direction box enables saving, even if the value ends up
         ' unchanged.
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ1_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ1_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ1_A.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ2.Click
 
         btnSaveVzones.Enabled = True
     End Sub
@@ -434,89 +434,89 @@ Partial Public Class frmMaskingEQ
     ''' An empty or all-space zone resets its direction to a single space, the same blank written
     ''' when zones are not set up.
     ''' </summary>
-    Private Sub cbVZ2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ2.TextChanged
         'if the combo box is changed and is set to empty, then clear the direction
         If Len(Trim(cbVZ2.Text)) = 0 Then cbVZ2_A.Text = " "
     End Sub
-    Private Sub cbVZ3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ3.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ3.TextChanged
         'if the combo box is changed and is set to empty, then clear the direction
         If Len(Trim(cbVZ3.Text)) = 0 Then cbVZ3_A.Text = " "
     End Sub
-    Private Sub cbVZ4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ4.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ4.TextChanged
         'if the combo box is changed and is set to empty, then clear the direction
         If Len(Trim(cbVZ4.Text)) = 0 Then cbVZ4_A.Text = " "
     End Sub
-    Private Sub cbVZ5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ5.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ5.TextChanged
         'if the combo box is changed and is set to empty, then clear the direction
         If Len(Trim(cbVZ5.Text)) = 0 Then cbVZ5_A.Text = " "
     End Sub
-    Private Sub cbVZ6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ6.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ6.TextChanged
         'if the combo box is changed and is set to empty, then clear the direction
         If Len(Trim(cbVZ6.Text)) = 0 Then cbVZ6_A.Text = " "
     End Sub
-    Private Sub cbVZ7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ7.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ7.TextChanged
         'if the combo box is changed and is set to empty, then clear the direction
         If Len(Trim(cbVZ7.Text)) = 0 Then cbVZ7_A.Text = " "
     End Sub
-    Private Sub cbVZ8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ8.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ8.TextChanged
         'if the combo box is changed and is set to empty, then clear the direction
         If Len(Trim(cbVZ8.Text)) = 0 Then cbVZ8_A.Text = " "
     End Sub
 
 
-    Private Sub cbVZ2_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ2_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ2_A.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ3_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ3_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ3_A.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ4_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ4_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ4_A.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ5_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ5_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ5_A.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ6_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ6_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ6_A.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ7_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ7_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ7_A.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub cbVZ8_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbVZ8_A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVZ8_A.Click
 
         btnSaveVzones.Enabled = True
     End Sub
-    Private Sub btnSaveVzones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveVzones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveVzones.Click
         ' The flag is set before the call, so it is already true while the zones are written.
         booVirtualZonesAdded = True
         SetVirtualSpeakerZones()
