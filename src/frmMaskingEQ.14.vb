@@ -29,6 +29,22 @@ Partial Public Class frmMaskingEQ
         End If
     End Sub
 
+    Private Sub frmMaskingEQ_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        'closing hides the window, as the other editors do, so that frmMain can open it again; it
+        'closes when the program ends
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
+        booGenActive = False
+        e.Cancel = True
+        If booInputActive = False And booOutActive = False And booGenActive = False And booConfigActive = False And booPoELimiterActive = False Then
+            frmMain.txtConDevInfo.Text = ""
+            If booLinked = False And booMirrored = False Then
+                frmMain.UnLockNavigation()
+                frmMain.btnHideMeters_Click(sender, e)
+            End If
+        End If
+        Me.Hide()
+    End Sub
+
     Private Sub RectangleShape_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RectangleShape1.MouseDown, RectangleShape2.MouseDown, RectangleShape3.MouseDown, RectangleShape4.MouseDown, RectangleShape5.MouseDown, RectangleShape6.MouseDown, RectangleShape7.MouseDown, RectangleShape8.MouseDown, RectangleShape9.MouseDown, RectangleShape10.MouseDown, RectangleShape11.MouseDown, RectangleShape12.MouseDown, RectangleShape13.MouseDown, RectangleShape14.MouseDown, RectangleShape15.MouseDown, RectangleShape16.MouseDown, RectangleShape17.MouseDown, RectangleShape18.MouseDown, RectangleShape19.MouseDown, RectangleShape20.MouseDown, RectangleShape21.MouseDown, RectangleShape22.MouseDown, RectangleShape23.MouseDown
         Dim shpSlider As RectangleShape = sender
         ResetDefaultColor()

@@ -1456,19 +1456,19 @@ Partial Class frmMaskingEQ
         '
         'rb_12RollOff
         '
-        Me.rb_12RollOff.AutoSize = True
         Me.rb_12RollOff.Checked = True
         Me.rb_12RollOff.Location = New System.Drawing.Point(560, 132)
         Me.rb_12RollOff.Name = "rb_12RollOff"
+        Me.rb_12RollOff.Size = New System.Drawing.Size(78, 17)
         Me.rb_12RollOff.TabStop = True
         Me.rb_12RollOff.Text = "2nd order"
         Me.rb_12RollOff.TabIndex = 77
         '
         'rb_6RollOff
         '
-        Me.rb_6RollOff.AutoSize = True
         Me.rb_6RollOff.Location = New System.Drawing.Point(640, 132)
         Me.rb_6RollOff.Name = "rb_6RollOff"
+        Me.rb_6RollOff.Size = New System.Drawing.Size(78, 17)
         Me.rb_6RollOff.Text = "6th order"
         Me.rb_6RollOff.TabIndex = 78
         '
@@ -2258,9 +2258,9 @@ Partial Class frmMaskingEQ
         '
         'frmMaskingEQ
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(800, 350)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Controls.Add(Me.lbl100Hz)
         Me.Controls.Add(Me.lbl1)
         Me.Controls.Add(Me.lbl2)

@@ -1,0 +1,221 @@
+Imports GalmeVan
+
+' The masking generators and EQ window (frmMaskingEQ) on each kind of stand-in: generator A, or
+' speaker 1 on the DS8000 v4. The rows are those of the window's first generator (or speaker):
+' level, 125 Hz band, first high-pass value (none on the v4) and first low-pass value.
+Public Class MaskingEQTests
+    Implements IDisposable
+    Private Const Plus3dB As Integer = 758350319, Plus5dB As Integer = 954706488, ZerodB As Integer = 536870912
+
+    ''' <summary>
+    ''' Closes the window if it is open, selects the device in the main list and opens the window as
+    ''' frmMain's soundmasking menu does. Until that handler (issue 4) lands, GetDeviceValues and Show
+    ''' stand in for it.
+    ''' </summary>
+    Private Function OpenMasking(ByVal ip As String) As frmMaskingEQ
+        Dim main = StartedMain()
+        If main.myformMasking.Visible Then main.myformMasking.Close()
+        main.ListBox_IP.SelectedItem = ip
+        GetType(frmMain).GetMethod("GetDeviceValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+        main.NewEQToolStripMenuItem_Click(Nothing, EventArgs.Empty)
+        main.myformMasking.Show()
+        Return main.myformMasking
+    End Function
+
+    ''' <summary>Raises a protected mouse handler of a control, as the mouse does.</summary>
+    Private Sub Mouse(ByVal c As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    Private Sub Drag(ByVal f As frmMaskingEQ, ByVal slider As Microsoft.VisualBasic.PowerPacks.RectangleShape, ByVal toY As Integer)
+        Dim x = slider.Location.X + 3, y = slider.Location.Y + 3
+        Mouse(f.ShapeContainer1, "OnMouseDown", x, y)
+        Mouse(f.ShapeContainer1, "OnMouseMove", x, y + toY - slider.Location.Y)
+        Mouse(f.ShapeContainer1, "OnMouseUp", x, y + toY - slider.Location.Y)
+    End Sub
+
+    Private Sub Click(ByVal b As Control)
+        Mouse(b, "OnMouseDown", 3, 3)
+        Mouse(b, "OnMouseUp", 3, 3)
+    End Sub
+
+    ''' <summary>The value the device holds once the window's write timer has sent it.</summary>
+    Private Function ReadBack(ByVal ip As String, ByVal oid As String, ByVal expected As Integer) As String
+        Dim value As String = ""
+        For i = 1 To 30
+            value = SnmpGet(ip, oid)
+            If value = CStr(expected) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return value
+    End Function
+
+    ''' <summary>Types the path into the file dialog that opens meanwhile and presses its Save/Open button.</summary>
+    Private Sub InFileDialog(ByVal f As Form, ByVal path As String, ByVal action As Action)
+        Dim done As Boolean = False
+        Using t As New Threading.Timer(Sub() f.BeginInvoke(New Action(
+            Sub()
+                For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If d.Modal And Not done Then
+                        Dim name = d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.Text = "")
+                        name.Text = path
+                        done = True
+                        d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+                    End If
+                Next
+            End Sub)), Nothing, 50, 50)
+            OnUi(action)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Closes the window after each test, as its user does, and lets the main window repaint where it
+    ''' was: a paint still running when the tests are unloaded breaks Mono's unloading.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        OnUi(Sub() StartedMain().myformMasking.Close())
+        Threading.Thread.Sleep(300)
+        OnUi(Sub() Application.DoEvents())
+    End Sub
+
+    <Theory>
+    <InlineData("127.0.0.2", "10.6.10.62.54.3", 416, 435)>
+    <InlineData("127.0.0.3", "13.63.24.46.18.3", 142, 161)>
+    <InlineData("127.0.0.4", "8.4.58.63.18.4", 413, 432)>
+    <InlineData("127.0.0.5", "55.25.48.5.15.4", 576, 856)>
+    <InlineData("127.0.0.6", "19.39.4.53.31.1", 413, 432)>
+    <InlineData("127.0.0.9", "1.47.8.4.51.3", 413, 432)>
+    Public Sub OpensShowingTheSelectedCurveOfTheDevice(ByVal ip As String, ByVal table As String, ByVal level As Integer, ByVal band125 As Integer)
+        Dim rows = "1.3.6.1.4.1.2680.1.4.2." & table & ".2.1.2."
+        SnmpSet(ip, rows & band125, Plus3dB)
+        SnmpSet(ip, rows & level, 5988180)
+        Dim shown = OnUi(Function()
+                             Dim f = OpenMasking(ip)
+                             Return f.cmbGenNo.Text & " " & f.lbl125.Text & " " & f.RectangleShape1.Location.Y & " " & f.lblLevel.Text
+                         End Function)
+        Assert.Equal(If(ip = "127.0.0.5", "Speaker 1", "Generator A") & " 3 45 -4", shown)
+    End Sub
+
+    <Theory>
+    <InlineData("127.0.0.2", "10.6.10.62.54.3", 416, 435)>
+    <InlineData("127.0.0.3", "13.63.24.46.18.3", 142, 161)>
+    <InlineData("127.0.0.4", "8.4.58.63.18.4", 413, 432)>
+    <InlineData("127.0.0.5", "55.25.48.5.15.4", 576, 856)>
+    <InlineData("127.0.0.6", "19.39.4.53.31.1", 413, 432)>
+    <InlineData("127.0.0.9", "1.47.8.4.51.3", 413, 432)>
+    Public Sub DraggingABandAndTheLevelWritesThem(ByVal ip As String, ByVal table As String, ByVal level As Integer, ByVal band125 As Integer)
+        Dim rows = "1.3.6.1.4.1.2680.1.4.2." & table & ".2.1.2."
+        Dim shown = OnUi(Function()
+                             Dim f = OpenMasking(ip)
+                             Drag(f, f.RectangleShape1, 41)
+                             Drag(f, f.RectangleShape23, 58)
+                             Return f.lbl125.Text & " " & f.lblLevel.Text
+                         End Function)
+        Assert.Equal("5 -5", shown)
+        Assert.Equal(CStr(Plus5dB), ReadBack(ip, rows & band125, Plus5dB))
+        Assert.Equal("5336971", ReadBack(ip, rows & level, 5336971))
+    End Sub
+
+    <Theory>
+    <InlineData("127.0.0.2", "10.6.10.62.54.3", 420, 429)>
+    <InlineData("127.0.0.3", "13.63.24.46.18.3", 146, 155)>
+    <InlineData("127.0.0.4", "8.4.58.63.18.4", 417, 426)>
+    <InlineData("127.0.0.5", "55.25.48.5.15.4", 0, 580)>
+    <InlineData("127.0.0.6", "19.39.4.53.31.1", 417, 426)>
+    <InlineData("127.0.0.9", "1.47.8.4.51.3", 417, 426)>
+    Public Sub DraggingTheHighPassAndLowPassWritesThem(ByVal ip As String, ByVal table As String, ByVal highPass As Integer, ByVal lowPass As Integer)
+        Dim rows = "1.3.6.1.4.1.2680.1.4.2." & table & ".2.1.2."
+        SnmpSet(ip, rows & (lowPass + 2), 1) ' the 2nd order roll-off
+        Dim shown = OnUi(Function()
+                             Dim f = OpenMasking(ip)
+                             If highPass > 0 Then Drag(f, f.RectangleShape21, 72)
+                             Drag(f, f.RectangleShape22, 55)
+                             Return f.lblHpass.Text & " " & f.rb_12RollOff.Checked
+                         End Function)
+        If highPass > 0 Then
+            Assert.Equal("200 True", shown)
+            Assert.Equal("2069429025", ReadBack(ip, rows & highPass, 2069429025))
+        End If
+        Assert.Equal("1483049894", ReadBack(ip, rows & lowPass, 1483049894))
+        Assert.Equal("2k", OnUi(Function() StartedMain().myformMasking.lblLowPass.Text))
+    End Sub
+
+    <Theory>
+    <InlineData("127.0.0.2", "10.6.10.62.54.3", 435)>
+    <InlineData("127.0.0.3", "13.63.24.46.18.3", 161)>
+    <InlineData("127.0.0.4", "8.4.58.63.18.4", 432)>
+    <InlineData("127.0.0.5", "55.25.48.5.15.4", 856)>
+    <InlineData("127.0.0.6", "19.39.4.53.31.1", 432)>
+    <InlineData("127.0.0.9", "1.47.8.4.51.3", 432)>
+    Public Sub TheUpAndDownButtonsStepTheSelectedBand(ByVal ip As String, ByVal table As String, ByVal band125 As Integer)
+        Dim rows = "1.3.6.1.4.1.2680.1.4.2." & table & ".2.1.2."
+        SnmpSet(ip, rows & band125, ZerodB)
+        Dim shown = OnUi(Function()
+                             Dim f = OpenMasking(ip)
+                             Mouse(f.ShapeContainer1, "OnMouseDown", f.RectangleShape1.Location.X + 3, 54) ' a click on the slider selects it
+                             Mouse(f.ShapeContainer1, "OnMouseUp", f.RectangleShape1.Location.X + 3, 54)
+                             Click(f.Button2)
+                             Click(f.Button2)
+                             Click(f.Button1)
+                             Return f.lbl125.Text & " " & f.RectangleShape1.Location.Y
+                         End Function)
+        Assert.Equal("0.5 50", shown)
+        Assert.Equal("568682513", ReadBack(ip, rows & band125, 568682513))
+    End Sub
+
+    ''' <summary>The band sliders, 125 Hz to 10 kHz.</summary>
+    Private Function BandSliders(ByVal f As frmMaskingEQ) As Microsoft.VisualBasic.PowerPacks.RectangleShape()
+        Return {f.RectangleShape1, f.RectangleShape2, f.RectangleShape3, f.RectangleShape4, f.RectangleShape5, f.RectangleShape6, f.RectangleShape7, f.RectangleShape8, f.RectangleShape9, f.RectangleShape10,
+                f.RectangleShape11, f.RectangleShape12, f.RectangleShape13, f.RectangleShape14, f.RectangleShape15, f.RectangleShape16, f.RectangleShape17, f.RectangleShape18, f.RectangleShape19, f.RectangleShape20}
+    End Function
+
+    Private Function Bands(ByVal f As frmMaskingEQ) As String
+        Return String.Join(" ", BandSliders(f).Select(Function(b) b.Location.Y))
+    End Function
+
+    <Theory>
+    <InlineData("127.0.0.2")>
+    <InlineData("127.0.0.3")>
+    <InlineData("127.0.0.4")>
+    <InlineData("127.0.0.5")>
+    <InlineData("127.0.0.6")>
+    <InlineData("127.0.0.9")>
+    Public Sub ACurveSavedToAFileLoadsBack(ByVal ip As String)
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "maskingeq-" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim f = OnUi(Function() OpenMasking(ip))
+        Dim saved = OnUi(Function()
+                             For k = 0 To 19
+                                 Drag(f, BandSliders(f)(k), 30 + 2 * k)
+                             Next
+                             Return Bands(f)
+                         End Function)
+        Threading.Thread.Sleep(500)
+        InFileDialog(f, path, Sub() f.Button4.PerformClick())
+        OnUi(Sub()
+                 For Each b In BandSliders(f)
+                     Drag(f, b, 51)
+                 Next
+             End Sub)
+        Threading.Thread.Sleep(500)
+        InFileDialog(f, path, Sub() f.Button3.PerformClick())
+        Assert.Equal(saved, OnUi(Function() Bands(f)))
+        Assert.Equal(saved, OnUi(Function() Bands(OpenMasking(ip)))) ' as the device now holds them
+        IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub OnA100HzRangeDeviceThe10kHzSliderTakesTheFirstColumn()
+        Dim range = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.544"
+        SnmpSet("127.0.0.4", range, 2141049338)
+        Try
+            Dim shown = OnUi(Function()
+                                 Dim f = OpenMasking("127.0.0.4")
+                                 Return f.lbl20.Text & " " & f.RectangleShape20.Location.X & " " & f.line20.X1 & " " & f.RectangleShape1.Location.X
+                             End Function)
+            Assert.Equal("100 34 42 60", shown)
+        Finally
+            SnmpSet("127.0.0.4", range, 1602741433)
+            OnUi(Sub() OpenMasking("127.0.0.4"))
+        End Try
+    End Sub
+End Class
