@@ -209,13 +209,14 @@ Partial Public Class frmMaskingEQ
     ''' maskingCurve, or, while a curve file is being loaded or saved, taken from maskingCurve as it
     ''' is. Generators: 1 = level, 2 to 21 = bands 125 Hz to 10 kHz, 22 to 27 = high-pass, 28 to 30
     ''' = low-pass. Speakers: 1 = level, 2 to 22 = bands 100 Hz to 10 kHz, 23 to 25 = low-pass,
-    ''' 27 = input level. A value that no slider position gives leaves the slider at its last try.
+    ''' 27 = input level. A value that no slider position gives leaves the slider where it was.
     ''' </summary>
     Sub GetSoundmasking()
         Dim i As Integer
         Dim iPos As Integer
         Dim iFirst As Integer
         Dim iLowPass As Integer
+        Dim iOld As Integer
         Dim shpSliders() As RectangleShape = SliderShapes()
         Dim lblBands() As Label = BandLabels()
 
@@ -236,18 +237,28 @@ Partial Public Class frmMaskingEQ
                 lblBands(i - 1).Text = cnvEQSlider(iPos)
             Next
 
+            iOld = RectangleShape23.Location.Y
             For iPos = 24 To 100
                 RectangleShape23.Location = New Point(RectangleShape23.Location.X, iPos)
                 maskingLevel()
                 If Val(txtGenLevel.Text) = maskingCurve(1) Then Exit For
             Next
+            If iPos > 100 Then
+                RectangleShape23.Location = New Point(RectangleShape23.Location.X, iOld)
+                maskingLevel()
+            End If
 
             If DeviceMode <> "DS8000 v4" Then
+                iOld = RectangleShape21.Location.Y
                 For iPos = 27 To 87 Step 15
                     RectangleShape21.Location = New Point(RectangleShape21.Location.X, iPos)
                     highPassLevel()
                     If Val(txtA1.Text) = maskingCurve(22) Then Exit For
                 Next
+                If iPos > 87 Then
+                    RectangleShape21.Location = New Point(RectangleShape21.Location.X, iOld)
+                    highPassLevel()
+                End If
             End If
 
             'the third low-pass value is 0 for the steep roll-off
@@ -256,11 +267,16 @@ Partial Public Class frmMaskingEQ
             Else
                 rb_12RollOff.Checked = True
             End If
+            iOld = RectangleShape22.Location.Y
             For iPos = 27 To 87
                 RectangleShape22.Location = New Point(RectangleShape22.Location.X, iPos)
                 lowPassLevel()
                 If Val(txtLowPassLevel.Text) = maskingCurve(iLowPass) Then Exit For
             Next
+            If iPos > 87 Then
+                RectangleShape22.Location = New Point(RectangleShape22.Location.X, iOld)
+                lowPassLevel()
+            End If
 
             If DeviceMode = "DS8000 v4" And ValToPos(maskingCurve(27)) > 0 Then
                 iPos = ValToPos(maskingCurve(27))

@@ -116,6 +116,24 @@ Public Class MaskingEQTests
         Assert.Equal("5336971", ReadBack(ip, rows & level, 5336971))
     End Sub
 
+    <Fact>
+    Public Sub OnTheDS8000v4SpeakersOneToEightTakeTheDraggedBandTogether()
+        Dim rows = "1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2."
+        Dim speakers125() As Integer = {856, 458, 990, 730, 326, 200, 74, 598}
+        For Each band125 In speakers125
+            SnmpSet("127.0.0.5", rows & band125, ZerodB)
+        Next
+        OnUi(Sub()
+                 Dim f = OpenMasking("127.0.0.5")
+                 f.cmbGenNo.Text = "Speakers 1-8"
+                 Drag(f, f.RectangleShape1, 41)
+             End Sub)
+        For Each band125 In speakers125
+            Assert.Equal(CStr(Plus5dB), ReadBack("127.0.0.5", rows & band125, Plus5dB))
+        Next
+        OnUi(Sub() StartedMain().myformMasking.cmbGenNo.Text = "Speaker 1")
+    End Sub
+
     <Theory>
     <InlineData("127.0.0.2", "10.6.10.62.54.3", 420, 429)>
     <InlineData("127.0.0.3", "13.63.24.46.18.3", 146, 155)>
