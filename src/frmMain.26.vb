@@ -20,6 +20,7 @@ Partial Public Class frmMain
         If GrpAdjustAll.Text = "adjust speaker - Demo Mode" Then
             'get the current selected index, increment it and set it to that index
 
+            TimerButtonRepeat.Enabled = False
             btnDown_Click(sender, e)
             ' booOrderByIP decides which ListView column holds the IP and which holds the
             ' location, so the two columns are read the other way round in each branch.
@@ -29,8 +30,7 @@ Partial Public Class frmMain
                 lbl8000s.Text = ListView1.SelectedItems(0).Text 'display connected ip
                 txtLoc.Text = ListView1.SelectedItems(0).SubItems(1).Text  'display location of connected system
                 lblCurrentSpeaker.Text = "0"
-                ' This Exit Sub skips the cursor reset and the repeat-timer stop at the end of the
-                ' handler.
+                ' This Exit Sub skips the cursor reset at the end of the handler.
                 Exit Sub
             Else
                 lbl8000s.Text = ListView1.SelectedItems(0).SubItems(1).Text 'display connected ip
@@ -147,6 +147,15 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TimerButtonRepeat_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerButtonRepeat.Tick
+        ' Repeats the step of the button held down, as its mouse-down code names it.
+        Select Case iButtonPointer
+            Case 1 : btnUp_Click(sender, e)
+            Case 2 : btnDown_Click(sender, e)
+            Case 3 : btnSpkrUp.PerformClick()
+            Case 4 : btnSpkrDown.PerformClick()
+            Case 5 : btnMaskingUP.PerformClick()
+            Case 6 : btnMaskingDOWN.PerformClick()
+        End Select
     End Sub
 
 
@@ -156,6 +165,7 @@ Partial Public Class frmMain
         If GrpAdjustAll.Text = "adjust speaker - Demo Mode" Then
             'get the current selected index, increment it and set it to that index
 
+            TimerButtonRepeat.Enabled = False
             btnUp_Click(sender, e)
             If booOrderByIP = True Then
                 lbl8000s.Text = ListView1.SelectedItems(0).Text 'display connected ip
@@ -551,6 +561,8 @@ Partial Public Class frmMain
 
             Try
                 ' "I" followed by a carriage return asks the unit for its current input state.
+                ' SerialPort1_DataReceived collects the reply in strSerialData.
+                strSerialData = ""
                 SerialPort1.Write("I" & Chr(13))
                 Dim intI As Long
                 ' This loop counts to 100,000,000 on the UI thread as a delay, so the reply to the
@@ -580,6 +592,7 @@ Partial Public Class frmMain
                                 booMuted = False
                                 ResetALClevels()
                                 booForceSync = False
+                                If booEnableRemoteControl Then UpdateCmdMute()
                                 ' booMuted was just set to False, so here this test depends only
                                 ' on booTimerMode.
                                 If booTimerMode = True And booMuted = False Then
@@ -680,6 +693,7 @@ Partial Public Class frmMain
                 booEnableContactClosure = False
                 booCCHardwareFound = False
                 TimerContactClosure.Enabled = False
+                If booEnableRemoteControl Then UpdateCmdCCTimers()
                 MsgBox("No Serial Device located. Contact Closure timers have been turned off.", MsgBoxStyle.Information, "Contact Closure Error")
 
             End Try
@@ -694,6 +708,7 @@ Partial Public Class frmMain
                 booEnableContactClosure = False
                 booCCHardwareFound = False
                 TimerContactClosure.Enabled = False
+                If booEnableRemoteControl Then UpdateCmdCCTimers()
                 MsgBox("No Serial Device located. Contact Closure timers have been turned off.", MsgBoxStyle.Information, "Contact Closure Error")
 
             End Try
@@ -724,8 +739,11 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
-
-        ReceivedText(SerialPort1.ReadExisting()) 'call to get text into textbox
+        Dim strReply As String = SerialPort1.ReadExisting()
+        ' Kept here on the serial thread as well: the Superlogics poll reads strSerialData while its
+        ' wait loop holds the UI thread, so the Invoke into txtSerialReply only runs after it.
+        strSerialData &= strReply
+        ReceivedText(strReply) 'call to get text into textbox
 
     End Sub
 

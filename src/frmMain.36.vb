@@ -51,7 +51,7 @@ Partial Public Class frmMain
         VSToolStripMenuItem.Checked = booShowVirtualSpeakerZones
 
         ' Without passwords every user has full access; with them the program starts locked.
-        If booUsePasswords Then iSecurityLevel = 0 Else iSecurityLevel = 2
+        If booUsePasswords Then btnLock_Click(Me, EventArgs.Empty) Else SetAdminSecurity()
 
         If booTimerMode Then
             TimerSchedules.Enabled = True
@@ -71,17 +71,19 @@ Partial Public Class frmMain
         MeterControl()
 
         If booLoadProfileOnPowerUp Then
-            Dim iProfile As Integer = CInt(GetCurrentTimedProfile())
-            If iProfile > 0 Then
-                booAutoLoadProfile = True
-                LoadProfileFromButton(iProfile)
-                booAutoLoadProfile = False
-            End If
+            ' Profile 0 (no timed profile has passed) only reports that none is active.
+            booAutoLoadProfile = True
+            LoadProfileFromButton(CInt(GetCurrentTimedProfile()))
+            booAutoLoadProfile = False
         End If
         If booEnableRemoteControl Then
-            UpdateCmdMute()
-            UpdateCmdMTimers()
-            UpdateCmdCCTimers()
+            Try
+                UpdateCmdMute()
+                UpdateCmdMTimers()
+                UpdateCmdCCTimers()
+            Catch ex As Exception
+                MsgBox("error:" & Err.Description)
+            End Try
         End If
     End Sub
 
