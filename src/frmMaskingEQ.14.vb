@@ -18,14 +18,15 @@ Partial Public Class frmMaskingEQ
     End Function
 
     Private Sub frmMaskingEQ_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        'on opening, lay the sliders out for the device's EQ range and show the selected generator
-        '(a speaker on the DS8000 v4) as the device holds it
+        'on opening, lay the sliders out for the device's EQ range and select a generator (a speaker
+        'on the DS8000 v4) unless one is selected; frmMain's opener then reads it from the device
         If Not Me.Visible Then Exit Sub
+        booGenActive = True
         GetEQRange()
         If DeviceMode = "DS8000 v4" Then
-            If Mid(cmbGenNo.Text, 1, 7) = "Speaker" Then GetSoundmasking() Else cmbGenNo.Text = "Speaker 1"
-        Else
-            If Mid(cmbGenNo.Text, 1, 9) = "Generator" Then GetSoundmasking() Else cmbGenNo.Text = "Generator A"
+            If Mid(cmbGenNo.Text, 1, 7) <> "Speaker" Then cmbGenNo.Text = "Speaker 1"
+        ElseIf Mid(cmbGenNo.Text, 1, 9) <> "Generator" Then
+            cmbGenNo.Text = "Generator A"
         End If
     End Sub
 

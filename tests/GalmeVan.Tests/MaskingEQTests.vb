@@ -8,17 +8,14 @@ Public Class MaskingEQTests
     Private Const Plus3dB As Integer = 758350319, Plus5dB As Integer = 954706488, ZerodB As Integer = 536870912
 
     ''' <summary>
-    ''' Closes the window if it is open, selects the device in the main list and opens the window as
-    ''' frmMain's soundmasking menu does. Until that handler (issue 4) lands, GetDeviceValues and Show
-    ''' stand in for it.
+    ''' Closes the window if it is open, selects the device in the main list and opens the window from
+    ''' the soundmasking menu.
     ''' </summary>
     Private Function OpenMasking(ByVal ip As String) As frmMaskingEQ
         Dim main = StartedMain()
         If main.myformMasking.Visible Then main.myformMasking.Close()
         main.ListBox_IP.SelectedItem = ip
-        GetType(frmMain).GetMethod("GetDeviceValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
-        main.NewEQToolStripMenuItem_Click(Nothing, EventArgs.Empty)
-        main.myformMasking.Show()
+        main.NewEQToolStripMenuItem_Click(main.NewEQToolStripMenuItem, EventArgs.Empty)
         Return main.myformMasking
     End Function
 
