@@ -65,6 +65,13 @@ Public Module TestHost
         ui.IsBackground = True
         ui.Start()
         ready.WaitOne()
+        ' When the tests end, the windows close and the UI thread ends before the runner unloads
+        ' them; a window still painting during the unload stops Mono before the results are written.
+        AddHandler AppDomain.CurrentDomain.DomainUnload,
+            Sub()
+                invoker.BeginInvoke(New Action(AddressOf Application.ExitThread))
+                ui.Join(TimeSpan.FromSeconds(30))
+            End Sub
     End Sub
 
     ''' <summary>The main window, started (once) as the program starts it; call inside OnUi.</summary>
