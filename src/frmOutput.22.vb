@@ -4,8 +4,7 @@ Partial Public Class frmOutput
     ''' <summary>
     ''' Each time the window is shown: the channel list for the current model ("Speaker n" on the
     ''' DS8000, as the channel buttons name them, else "Output n"), then the levels of the chosen
-    ''' channel (channel 1 the first time) are loaded through cmbOutCh_SelectedIndexChanged, and the
-    ''' output meter starts.
+    ''' channel (channel 1 the first time) are loaded through cmbOutCh_SelectedIndexChanged.
     ''' </summary>
     Private Sub frmOutput_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         Dim strName As String
@@ -29,8 +28,6 @@ Partial Public Class frmOutput
             ' Same channel as last time, perhaps on another device: load it again.
             cmbOutCh_SelectedIndexChanged(sender, e)
         End If
-
-        TimerOutMeters.Enabled = True
     End Sub
 
     ''' <summary>

@@ -10,18 +10,8 @@ Public Class OutputManagerTests
         Dim main = StartedMain()
         main.ListBox_IP.SelectedIndex = main.ListBox_IP.Items.IndexOf(ip)
         main.OutputManagerToolStripMenuItem2_Click(Nothing, EventArgs.Empty)
-        If Not main.myformOutputMgr.Visible Then
-            ' Until the main window's list selection and menu item are written (issue 4): what they
-            ' are to do, read the selected device and show the window.
-            GetType(frmMain).GetMethod("GetDeviceValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
-            main.myformOutputMgr.Show()
-        End If
         Return main.myformOutputMgr
     End Function
-
-    Private Sub Mouse(ByVal target As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
-        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-    End Sub
 
     <Theory>
     <InlineData("127.0.0.2", "10.6.10.62.54.3.2.1.2.884", "Speaker 2")>
@@ -64,9 +54,9 @@ Public Class OutputManagerTests
                      f.btn2.PerformClick()
                      ' Press on the slider (at 0 dB, Y 38) and drag it 12 pixels down (-6 dB).
                      Dim x = f.SliderNet3.Location.X + 4
-                     Mouse(f.ShapeContainer1, "OnMouseDown", x, 40)
-                     Mouse(f.ShapeContainer1, "OnMouseMove", x, 52)
-                     Mouse(f.ShapeContainer1, "OnMouseUp", x, 52)
+                     Raise(f.ShapeContainer1, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, 40, 0))
+                     Raise(f.ShapeContainer1, "MouseMove", New MouseEventArgs(MouseButtons.Left, 0, x, 52, 0))
+                     Raise(f.ShapeContainer1, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, 52, 0))
                  End Sub)
             Threading.Thread.Sleep(600)
             OnUi(Sub() StartedMain().myformOutputMgr.Close())
@@ -79,15 +69,14 @@ Public Class OutputManagerTests
     <Fact>
     Public Sub InDemoModeTheWindowOpensAndItsTimersRunUntilItCloses()
         Try
-            ' The state the demo list leaves when its first DS8000 (demo device 2) is selected.
             Dim shown = OnUi(Function()
-                                 Dim f = StartedMain().myformOutputMgr
-                                 Module1.booDemoMode = True
-                                 Module1.DeviceMode = "DS8000 v3"
-                                 Module1.demoCurrentDevice = 2
-                                 f.Show()
+                                 Dim main = StartedMain()
+                                 main.DemoModeToolStripMenuItem.PerformClick()
+                                 ' 192.168.100.6, the first demo DS8000
+                                 main.ListBox_IP.SelectedIndex = 1
+                                 Dim f = OpenOutputs(main.ListBox_IP.Text)
                                  ' No window manager runs under Xvfb to activate the shown window.
-                                 GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+                                 Raise(f, "Activated")
                                  Return f.Visible & "|" & f.cmbOutCh.Text & "|" & f.TimerDemoVolume.Enabled & "|" & f.TimerMusicMeters.Enabled
                              End Function)
             Dim before = OnUi(Function() Module1.LevelMACounter)
@@ -104,8 +93,12 @@ Public Class OutputManagerTests
             Assert.Equal("False|False|False|False", closed)
         Finally
             OnUi(Sub()
-                     StartedMain().myformOutputMgr.Close()
+                     Dim main = StartedMain()
+                     main.myformOutputMgr.Close()
                      Module1.booDemoMode = False
+                     main.DemoModeToolStripMenuItem.Visible = True
+                     main.ExitDemoModeToolStripMenuItem.Visible = False
+                     main.btnRefreshNetwork_Click(main, EventArgs.Empty)
                  End Sub)
         End Try
     End Sub
