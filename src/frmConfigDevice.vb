@@ -315,7 +315,7 @@ Public Class frmConfigDevice
             strType = "string"
             tmpOID = "1.3.6.1.2.1.1.6.0"
             Call doSetRequest(tmpOID, strCurrentValue, strType, strDesc)
-            lblLocation.Text = tmpSetDeviceValue
+            lblLocation.Text = Mid(tmpSetDeviceValue, 1, 10)
         End If
     End Sub
 
