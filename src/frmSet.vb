@@ -85,7 +85,7 @@ Public Class frmSet
         Me.MinimizeBox = False
         Me.Name = "frmSet"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Set"
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -110,12 +110,13 @@ Public Class frmSet
             txtValue.SelectAll()
             Exit Sub
         End If
-        tmpSetDeviceValue = txtValue.Text
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub frmSet_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If Me.DialogResult <> System.Windows.Forms.DialogResult.OK Then
+        If Me.DialogResult = System.Windows.Forms.DialogResult.OK Then
+            tmpSetDeviceValue = txtValue.Text
+        Else
             tmpSetDeviceValue = strCurrentValue
         End If
     End Sub
