@@ -113,10 +113,11 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Choosing a control group or loudspeaker zone (also through btnZoneUp/btnZoneDown) lists its
-    ''' devices; the search rebuilds this list itself, and those changes start no search.
+    ''' devices; the search rebuilds this list itself, and those changes start no search. Removing
+    ''' the chosen item (mnuClearLoudspeakerZone) leaves none chosen, which starts none either.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        If booSearching Then Exit Sub
+        If booSearching Or ComboBox1.SelectedIndex = -1 Then Exit Sub
         btnRefreshNetwork_Click(sender, e)
     End Sub
 
@@ -135,6 +136,10 @@ Partial Public Class frmMain
         SetModifiedStatusForAllDevicesToolStripMenuItem.Enabled = booGroup
         ClearModifiedStatusToolStripMenuItem.Enabled = booGroup
         ResyncToolStripMenuItem.Enabled = iSecurityLevel = 2 And Not booDemoMode
+        ' The loudspeaker zone items need the zones option; removing one zone needs it chosen.
+        mnuAddControlGoupToLoudSpeakerZone.Enabled = booGroup And booVirtualZones
+        mnuClearLoudspeakerZone.Enabled = Mid(ComboBox1.Text, 1, 16) = "Loudspeaker Zone" And iSecurityLevel = 2 And Not booDemoMode
+        mnuRemoveAllLoudspeakerZone.Enabled = booVirtualZones And iSecurityLevel = 2 And Not booDemoMode
     End Sub
 
     Public Sub btnRefreshNetwork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshNetwork.Click

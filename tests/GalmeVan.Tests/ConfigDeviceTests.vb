@@ -12,16 +12,23 @@ Public Class ConfigDeviceTests
     Private Shared Function Connect(ByVal ip As String) As frmConfigDevice
         Dim main = StartedMain()
         main.ListBox_IP.SelectedItem = ip
-        If Module1.strIP <> ip Then ' the list's selection handler reads the device; until it exists, its sub does
-            GetType(frmMain).GetMethod("GetDeviceValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
-        End If
         main.btnConnect_Click(main.btnConnect, EventArgs.Empty)
         Return Application.OpenForms.OfType(Of frmConfigDevice)().Single(Function(f) f.Visible)
     End Function
 
+    ''' <summary>
+    ''' Closes the configuration window. Its closing disables the main window's Lock button, which
+    ''' the main window's tests use, so that is put back as it was.
+    ''' </summary>
+    Private Shared Sub Close(ByVal config As frmConfigDevice, ByVal closing As Action)
+        Dim lockEnabled As Boolean = StartedMain().btnLock.Enabled
+        closing()
+        Assert.False(config.Visible)
+        StartedMain().btnLock.Enabled = lockEnabled
+    End Sub
+
     ''' <summary>Raises a control's or menu item's event as the user's action does.</summary>
     Private Shared Sub Raise(ByVal item As Object, ByVal method As String)
-        If TypeOf item Is ToolStripItem Then item.Enabled = True ' the program never enables the zone menu items
         item.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(item, {EventArgs.Empty})
     End Sub
 
@@ -45,7 +52,7 @@ Public Class ConfigDeviceTests
                         Raise(target, "OnDoubleClick")
                         watch.Dispose()
                         Dim text = target.Text
-                        config.Close()
+                        Close(config, AddressOf config.Close)
                         Return text
                     End Function)
     End Function
@@ -103,13 +110,11 @@ Public Class ConfigDeviceTests
     Public Sub SaveWritesTheChannelOfADS8000v4AndClosesTheWindow()
         Const Channel As String = "1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.444"
         Try
-            Dim stillShown = OnUi(Function()
-                                      Dim config = Connect("127.0.0.5")
-                                      config.cbChannel.Text = "3"
-                                      config.btnSave.PerformClick()
-                                      Return config.Visible
-                                  End Function)
-            Assert.False(stillShown)
+            OnUi(Sub()
+                     Dim config = Connect("127.0.0.5")
+                     config.cbChannel.Text = "3"
+                     Close(config, AddressOf config.btnSave.PerformClick)
+                 End Sub)
             Assert.False(Module1.booConnected)
             Assert.Equal("3", SnmpGet("127.0.0.5", Channel))
         Finally
@@ -120,12 +125,14 @@ Public Class ConfigDeviceTests
     <Fact>
     Public Sub ALoudspeakerZoneIsAssignedToAControlGroupListedAndRemoved()
         Dim before() As String = {SnmpGet("127.0.0.4", Location), SnmpGet("127.0.0.5", Location), SnmpGet("127.0.0.2", Location)}
-        Module1.booVirtualZones = True
         Try
             OnUi(Sub()
                      Dim main = StartedMain()
+                     Module1.booVirtualZones = True ' the zones option of System Setup
                      main.ComboBox1.Text = "Control Group: Offices"
                      main.btnRefreshNetwork_Click(main.btnRefreshNetwork, EventArgs.Empty)
+                     Raise(main.NetworkToolStripMenuItem, "OnClick")
+                     Assert.True(main.mnuAddControlGoupToLoudSpeakerZone.Enabled)
                      Raise(main.mnuAddControlGoupToLoudSpeakerZone, "OnClick")
                      Dim zones = Application.OpenForms.OfType(Of frmSpeakerZones)().Single()
                      zones.cbVZ1.SelectedItem = "05"
@@ -147,6 +154,8 @@ Public Class ConfigDeviceTests
             OnUi(Sub()
                      Dim main = StartedMain()
                      main.ComboBox1.SelectedItem = "Loudspeaker Zone: 05B"
+                     Raise(main.NetworkToolStripMenuItem, "OnClick")
+                     Assert.True(main.mnuClearLoudspeakerZone.Enabled)
                      Raise(main.mnuClearLoudspeakerZone, "OnClick")
                  End Sub)
             Assert.Equal("OFFICE-003" & Space(24), SnmpGet("127.0.0.4", Location))
