@@ -10,8 +10,7 @@ Public Class ConfigDeviceTests
     ''' configuration window it shows. Call inside OnUi.
     ''' </summary>
     Private Shared Function Connect(ByVal ip As String) As frmConfigDevice
-        Dim main = StartedMain()
-        main.ListBox_IP.SelectedItem = ip
+        Dim main = SelectDevice(ip)
         main.btnConnect_Click(main.btnConnect, EventArgs.Empty)
         Return Application.OpenForms.OfType(Of frmConfigDevice)().Single(Function(f) f.Visible)
     End Function
@@ -28,9 +27,6 @@ Public Class ConfigDeviceTests
     End Sub
 
     ''' <summary>Raises a control's or menu item's event as the user's action does.</summary>
-    Private Shared Sub Raise(ByVal item As Object, ByVal method As String)
-        item.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(item, {EventArgs.Empty})
-    End Sub
 
     ''' <summary>
     ''' Double-clicks a label of the configuration window of the device; the frmSet it opens is
@@ -49,7 +45,7 @@ Public Class ConfigDeviceTests
                                                    answer(dialog)
                                                End Sub
                         watch.Start()
-                        Raise(target, "OnDoubleClick")
+                        Raise(target, "DoubleClick")
                         watch.Dispose()
                         Dim text = target.Text
                         Close(config, AddressOf config.Close)
@@ -131,9 +127,9 @@ Public Class ConfigDeviceTests
                      Module1.booVirtualZones = True ' the zones option of System Setup
                      main.ComboBox1.Text = "Control Group: Offices"
                      main.btnRefreshNetwork_Click(main.btnRefreshNetwork, EventArgs.Empty)
-                     Raise(main.NetworkToolStripMenuItem, "OnClick")
+                     Raise(main.NetworkToolStripMenuItem, "Click")
                      Assert.True(main.mnuAddControlGoupToLoudSpeakerZone.Enabled)
-                     Raise(main.mnuAddControlGoupToLoudSpeakerZone, "OnClick")
+                     Raise(main.mnuAddControlGoupToLoudSpeakerZone, "Click")
                      Dim zones = Application.OpenForms.OfType(Of frmSpeakerZones)().Single()
                      zones.cbVZ1.SelectedItem = "05"
                      zones.cbVZ1_A.SelectedItem = "B"
@@ -154,9 +150,9 @@ Public Class ConfigDeviceTests
             OnUi(Sub()
                      Dim main = StartedMain()
                      main.ComboBox1.SelectedItem = "Loudspeaker Zone: 05B"
-                     Raise(main.NetworkToolStripMenuItem, "OnClick")
+                     Raise(main.NetworkToolStripMenuItem, "Click")
                      Assert.True(main.mnuClearLoudspeakerZone.Enabled)
-                     Raise(main.mnuClearLoudspeakerZone, "OnClick")
+                     Raise(main.mnuClearLoudspeakerZone, "Click")
                  End Sub)
             Assert.Equal("OFFICE-003" & Space(24), SnmpGet("127.0.0.4", Location))
             Assert.Equal("OFFICE-004" & Space(24), SnmpGet("127.0.0.5", Location))

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Threading
 Imports GalmeVan
 
@@ -16,76 +15,32 @@ Public Class InputTests
 
     ''' <summary>Chooses the device in the main list; call inside OnUi.</summary>
     Private Shared Function SelectDevice(ByVal ip As String) As frmMain
-        Dim main = StartedMain()
         booShowLimiterControls = True ' as System Setup's "show limiter controls" sets it
-        main.ListBox_IP.SelectedItem = ip
-        ' Until the main list's selection handler lands (issue 4), the device is read as it will read it.
-        If strIP <> ip Then GetType(frmMain).GetMethod("GetDeviceValues", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, Nothing)
-        For Each item As ListViewItem In main.ListView1.Items
-            item.Selected = (item.Text = ip)
-        Next
-        Return main
+        Return TestHost.SelectDevice(ip)
     End Function
 
-    ''' <summary>Opens the input manager from the menu; until its opener lands (issue 4), as it will open it.</summary>
     Private Shared Function OpenInputManager(ByVal ip As String) As frmInput
         Dim main = SelectDevice(ip)
         main.InputManagerToolStripMenuItem1_Click(Nothing, EventArgs.Empty)
-        If Not booInputActive Then
-            booInputActive = True
-            main.myformInputMgr.Show()
-            main.myformInputMgr.SetupInput()
-        End If
         Application.DoEvents()
         Return main.myformInputMgr
     End Function
 
-    ''' <summary>Clicks the menu item; until its opener lands (issue 4), the form is opened as the notes describe.</summary>
-    Private Shared Sub Open(ByVal menuItem As ToolStripMenuItem, ByVal form As Form, ByVal asTheOpenerWill As Action)
-        menuItem.PerformClick()
-        If Not form.Visible Then asTheOpenerWill()
-    End Sub
-
     Private Shared Function OpenPoeLimiter(ByVal ip As String) As frmPoElimiter
         Dim main = SelectDevice(ip)
-        Dim form = main.myformPoElimiter
-        Open(main.PoeLimitersToolStripMenuItem, form, Sub()
-                                                          booPoELimiterActive = True
-                                                          form.Show()
-                                                          form.GetPoECompressor8000()
-                                                          form.TimerPoECompMeter.Enabled = True
-                                                      End Sub)
-        Return form
+        main.PoeLimitersToolStripMenuItem.PerformClick()
+        Return main.myformPoElimiter
     End Function
 
     Private Shared Function OpenInputLimiter(ByVal ip As String) As frmInputLimiter
-        Dim main = SelectDevice(ip)
-        Dim form As frmInputLimiter = GetType(frmMain).GetField("myformInputLimiter", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
-        Open(main.InputLimitersToolStripMenuItem1, form, Sub()
-                                                             booInputLimiterActive = True
-                                                             form.Show()
-                                                             form.TimerInCompMeter.Enabled = True
-                                                         End Sub)
-        Return form
+        SelectDevice(ip).InputLimitersToolStripMenuItem1.PerformClick()
+        Return Application.OpenForms.OfType(Of frmInputLimiter)().Single()
     End Function
-
-    ''' <summary>Raises a mouse event on a control as the mouse does.</summary>
-    Private Shared Sub Mouse(ByVal target As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-    End Sub
-
-    ''' <summary>Drags a slider dy pixels in its container.</summary>
-    Private Shared Sub Drag(ByVal container As Control, ByVal slider As Microsoft.VisualBasic.PowerPacks.RectangleShape, ByVal dy As Integer)
-        Dim p As New System.Drawing.Point(slider.Location.X + 4, slider.Location.Y + 7)
-        Mouse(container, "OnMouseDown", p.X, p.Y)
-        Mouse(container, "OnMouseMove", p.X, p.Y + dy)
-        Mouse(container, "OnMouseUp", p.X, p.Y + dy)
-    End Sub
 
     ''' <summary>Moves a track bar as the user does.</summary>
     Private Shared Sub Scroll(ByVal bar As TrackBar, ByVal value As Integer)
         bar.Value = value
-        GetType(TrackBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {EventArgs.Empty})
+        Raise(bar, "Scroll")
     End Sub
 
     ''' <summary>Waits until the form's timer has sent what was changed.</summary>
@@ -167,8 +122,8 @@ Public Class InputTests
                              Drag(form.ShapeContainer3, form.SliderInputLevel, -100)
                              Scroll(form.TrkThreshold, 45)
                          End If
-                         Mouse(form.Button1, "OnMouseDown", 5, 5)
-                         Mouse(form.Button1, "OnMouseUp", 5, 5)
+                         Raise(form.Button1, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                         Raise(form.Button1, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                      End Sub)
                 WaitSent(Function() booInDirty)
                 OnUi(Sub() StartedMain().myformInputMgr.Close())
@@ -277,8 +232,8 @@ Public Class InputTests
             Sub()
                 OnUi(Sub()
                          Dim main = SelectDevice("127.0.0.4")
+                         main.InputFiltersToolStripMenuItem1.PerformClick()
                          Dim form = GalmeVan.My.MyProject.Forms.frmInFilters
-                         Open(main.InputFiltersToolStripMenuItem1, form, AddressOf form.Show)
                          form.cmbHz1.Text = "125 Hz"
                          form.btnOK.PerformClick()
                      End Sub)

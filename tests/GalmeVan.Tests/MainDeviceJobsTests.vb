@@ -7,24 +7,6 @@ Public Class MainDeviceJobsTests
     Private Const V3 As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2."
     Private Const V4 As String = "1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2."
 
-    ''' <summary>Selects the device in the main list as a click on its row does.</summary>
-    Private Shared Sub SelectDevice(ByVal main As frmMain, ByVal ip As String)
-        main.ListBox_IP.SelectedItem = ip
-        If Module1.strIP <> ip Then
-            GetType(frmMain).GetMethod("GetDeviceValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
-        End If
-    End Sub
-
-    ''' <summary>
-    ''' Raises the Click of a button or menu item as a click on it does, shown or not. Most of these
-    ''' menu items start disabled in the designer and the program does not enable them yet, so the
-    ''' item is enabled first.
-    ''' </summary>
-    Private Shared Sub Click(ByVal item As Object)
-        If TypeOf item Is ToolStripItem Then item.Enabled = True
-        item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(item, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' Runs the program's own sub that a file menu item runs with the file picked in its dialog (the
     ''' dialogs cannot be answered here).
@@ -37,7 +19,7 @@ Public Class MainDeviceJobsTests
     Public Sub SaveToDeviceMemoryClearsTheModifiedFlagThatAChangeSet()
         OnUi(Sub() StartedMain().SetDirty("127.0.0.4"))
         Assert.Equal("1", SnmpGet("127.0.0.4", Modified))
-        OnUi(Sub() Click(StartedMain().btnSaveFirm))
+        OnUi(Sub() Raise(StartedMain().btnSaveFirm, "Click"))
         Assert.Equal("0", SnmpGet("127.0.0.4", Modified))
     End Sub
 
@@ -45,10 +27,10 @@ Public Class MainDeviceJobsTests
     Public Sub AProfileSavedThenLoadedRestoresTheMaskingLevels()
         SnmpSet("127.0.0.4", V3 & "413", 10052981)
         SnmpSet("127.0.0.5", V4 & "576", 8959729)
-        OnUi(Sub() Click(StartedMain().SavePreset3ToolStripMenuItem1))
+        OnUi(Sub() Raise(StartedMain().SavePreset3ToolStripMenuItem1, "Click"))
         SnmpSet("127.0.0.4", V3 & "413", 9490626)
         SnmpSet("127.0.0.5", V4 & "576", 9490626)
-        OnUi(Sub() Click(StartedMain().LoadPreset3ToolStripMenuItem))
+        OnUi(Sub() Raise(StartedMain().LoadPreset3ToolStripMenuItem, "Click"))
         Assert.Equal("10052981", SnmpGet("127.0.0.4", V3 & "413"))
         Assert.Equal("8959729", SnmpGet("127.0.0.5", V4 & "576"))
     End Sub
@@ -63,9 +45,9 @@ Public Class MainDeviceJobsTests
         Try
             OnUi(Sub()
                      Dim main = StartedMain()
-                     SelectDevice(main, "127.0.0.4")
+                     SelectDevice("127.0.0.4")
                      WithFile(main, "SaveDeviceConfigFile", file)
-                     SelectDevice(main, "127.0.0.3")
+                     SelectDevice("127.0.0.3")
                      Module1.booIncludeLocation = False   ' as Exclude Location ID sets it
                      WithFile(main, "LoadDeviceConfigFile", file)
                  End Sub)
@@ -101,11 +83,11 @@ Public Class MainDeviceJobsTests
     Public Sub MuteSetsTheMaskingAlcAndReleaseRestoresIt()
         SnmpSet("127.0.0.4", V3 & "886", 536870912)
         SnmpSet("127.0.0.5", V4 & "1116", 536870912)
-        OnUi(Sub() Click(StartedMain().MuteSoundMaskingToolStripMenuItem1))
+        OnUi(Sub() Raise(StartedMain().MuteSoundMaskingToolStripMenuItem1, "Click"))
         Assert.Equal("0", SnmpGet("127.0.0.4", V3 & "886"))
         Assert.Equal("0", SnmpGet("127.0.0.5", V4 & "1116"))
         Assert.True(Module1.booMuted)
-        OnUi(Sub() Click(StartedMain().ReleaseMuteCommandToolStripMenuItem))
+        OnUi(Sub() Raise(StartedMain().ReleaseMuteCommandToolStripMenuItem, "Click"))
         Assert.Equal("536870912", SnmpGet("127.0.0.4", V3 & "886"))
         Assert.Equal("536870912", SnmpGet("127.0.0.5", V4 & "1116"))
         Assert.False(Module1.booMuted)
@@ -119,10 +101,10 @@ Public Class MainDeviceJobsTests
         OnUi(Sub()
                  Dim main = StartedMain()
                  ' All masking levels up 1 dB (two steps of 0.5 dB).
-                 Click(main.btnAdjustAllMasking)
-                 Click(main.btnMaskingUP)
-                 Click(main.btnMaskingUP)
-                 Click(main.btnSubmit)
+                 Raise(main.btnAdjustAllMasking, "Click")
+                 Raise(main.btnMaskingUP, "Click")
+                 Raise(main.btnMaskingUP, "Click")
+                 Raise(main.btnSubmit, "Click")
              End Sub)
         Assert.Equal("10648658", SnmpGet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416"))
         Assert.Equal("10648658", SnmpGet("127.0.0.4", V3 & "413"))
@@ -130,10 +112,10 @@ Public Class MainDeviceJobsTests
                  Dim main = StartedMain()
                  ' The Offices group down 1 dB: back to 0 dB there, the Lobby stays at +1 dB.
                  main.ComboBox1.Text = "Control Group: Offices"
-                 Click(main.btnAdjustZone)
-                 Click(main.btnMaskingDOWN)
-                 Click(main.btnMaskingDOWN)
-                 Click(main.btnSubmit)
+                 Raise(main.btnAdjustZone, "Click")
+                 Raise(main.btnMaskingDOWN, "Click")
+                 Raise(main.btnMaskingDOWN, "Click")
+                 Raise(main.btnSubmit, "Click")
                  main.ComboBox1.Text = "All Controllers"
                  main.RefreshNetwork()
              End Sub)
@@ -142,13 +124,13 @@ Public Class MainDeviceJobsTests
         OnUi(Sub()
                  Dim main = StartedMain()
                  ' Speaker 1 of the DS8000 v3 up 1.5 dB.
-                 SelectDevice(main, "127.0.0.4")
-                 Click(main.btnAdjustSpeaker)
-                 Click(main.btnMaskingUP)
-                 Click(main.btnMaskingUP)
-                 Click(main.btnMaskingUP)
-                 Click(main.btnSubmit)
-                 Click(main.btnDone)
+                 SelectDevice("127.0.0.4")
+                 Raise(main.btnAdjustSpeaker, "Click")
+                 Raise(main.btnMaskingUP, "Click")
+                 Raise(main.btnMaskingUP, "Click")
+                 Raise(main.btnMaskingUP, "Click")
+                 Raise(main.btnSubmit, "Click")
+                 Raise(main.btnDone, "Click")
              End Sub)
         Assert.Equal("638072152", SnmpGet("127.0.0.4", V3 & "988"))
     End Sub
@@ -158,11 +140,13 @@ Public Class MainDeviceJobsTests
         Try
             OnUi(Sub()
                      Dim main = StartedMain()
-                     main.ComboBox1.Text = "Control Group: Offices"
-                     main.RefreshNetwork()
-                     Click(main.ClearSoftStartStatusForAllDevicesToolStripMenuItem)
-                     Click(main.TurnONMaskingScheduleForSelectedDS8000sToolStripMenuItem)
-                     Click(main.ToolStrip100to8k)
+                     main.ComboBox1.SelectedItem = "Control Group: Offices"
+                     Raise(main.NetworkToolStripMenuItem, "Click")
+                     Raise(main.ClearSoftStartStatusForAllDevicesToolStripMenuItem, "Click")
+                     Raise(main.TurnONMaskingScheduleForSelectedDS8000sToolStripMenuItem, "Click")
+                     ' The EQ range items are offered while the group is linked (a click checks Link).
+                     Raise(main.chkLinkZone, "Click")
+                     Raise(main.ToolStrip100to8k, "Click")
                  End Sub)
             Assert.Equal("1", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
             Assert.Equal("1", SnmpGet("127.0.0.5", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
@@ -171,8 +155,9 @@ Public Class MainDeviceJobsTests
             Assert.Equal("2141049338", SnmpGet("127.0.0.4", V3 & "545"))
             OnUi(Sub()
                      Dim main = StartedMain()
-                     Click(main.TurnOffSoftStartForSelectedZoneToolStripMenuItem)
-                     Click(main.ToolStrip125to10k)
+                     Raise(main.TurnOffSoftStartForSelectedZoneToolStripMenuItem, "Click")
+                     Raise(main.ToolStrip125to10k, "Click")
+                     Raise(main.chkLinkZone, "Click")
                  End Sub)
             Assert.Equal("0", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
             Assert.Equal("1602741433", SnmpGet("127.0.0.4", V3 & "545"))
@@ -181,8 +166,7 @@ Public Class MainDeviceJobsTests
             SnmpSet("127.0.0.5", "1.3.6.1.4.1.2680.1.1.10.1.6.0", 0)
             OnUi(Sub()
                      Dim main = StartedMain()
-                     main.ComboBox1.Text = "All Controllers"
-                     main.RefreshNetwork()
+                     main.ComboBox1.SelectedItem = "All Controllers"
                  End Sub)
         End Try
     End Sub
@@ -192,10 +176,10 @@ Public Class MainDeviceJobsTests
         Try
             OnUi(Sub()
                      Dim main = StartedMain()
-                     main.ComboBox1.Text = "Control Group: Offices"
-                     main.RefreshNetwork()
-                     SelectDevice(main, "127.0.0.4")
-                     Click(main.ActiveEmitterToolStrip)
+                     main.ComboBox1.SelectedItem = "Control Group: Offices"
+                     Raise(main.NetworkToolStripMenuItem, "Click")
+                     SelectDevice("127.0.0.4")
+                     Raise(main.ActiveEmitterToolStrip, "Click")
                  End Sub, DialogResult.Yes)
             Assert.Equal("111111111", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.3.0"))
             Assert.Equal("1", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.5.0"))
@@ -203,7 +187,7 @@ Public Class MainDeviceJobsTests
             Assert.Equal("2083526559", SnmpGet("127.0.0.4", V3 & "581"))
             Assert.Equal("536870912", SnmpGet("127.0.0.4", V3 & "937"))   ' speaker 4 from generator D
             Assert.Equal("5988180", SnmpGet("127.0.0.4", V3 & "2"))       ' generator D level
-            OnUi(Sub() Click(StartedMain().StandardSpeakerToolStrip), DialogResult.Yes)
+            OnUi(Sub() Raise(StartedMain().StandardSpeakerToolStrip, "Click"), DialogResult.Yes)
             Assert.Equal("100000000", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.3.0"))
             Assert.Equal("0", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.5.0"))
             Assert.Equal("150994944", SnmpGet("127.0.0.4", V3 & "998"))
@@ -213,8 +197,7 @@ Public Class MainDeviceJobsTests
         Finally
             OnUi(Sub()
                      Dim main = StartedMain()
-                     main.ComboBox1.Text = "All Controllers"
-                     main.RefreshNetwork()
+                     main.ComboBox1.SelectedItem = "All Controllers"
                  End Sub)
         End Try
     End Sub

@@ -14,26 +14,20 @@ Public Class MaskingEQTests
     Private Function OpenMasking(ByVal ip As String) As frmMaskingEQ
         Dim main = StartedMain()
         If main.myformMasking.Visible Then main.myformMasking.Close()
-        main.ListBox_IP.SelectedItem = ip
+        SelectDevice(ip)
         main.NewEQToolStripMenuItem_Click(main.NewEQToolStripMenuItem, EventArgs.Empty)
         Return main.myformMasking
     End Function
 
-    ''' <summary>Raises a protected mouse handler of a control, as the mouse does.</summary>
-    Private Sub Mouse(ByVal c As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer)
-        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-    End Sub
-
+    ''' <summary>Drags a slider to the given height.</summary>
     Private Sub Drag(ByVal f As frmMaskingEQ, ByVal slider As Microsoft.VisualBasic.PowerPacks.RectangleShape, ByVal toY As Integer)
-        Dim x = slider.Location.X + 3, y = slider.Location.Y + 3
-        Mouse(f.ShapeContainer1, "OnMouseDown", x, y)
-        Mouse(f.ShapeContainer1, "OnMouseMove", x, y + toY - slider.Location.Y)
-        Mouse(f.ShapeContainer1, "OnMouseUp", x, y + toY - slider.Location.Y)
+        Events.Drag(f.ShapeContainer1, slider, toY - slider.Location.Y)
     End Sub
 
+    ''' <summary>Presses and releases a button whose handlers act on the mouse.</summary>
     Private Sub Click(ByVal b As Control)
-        Mouse(b, "OnMouseDown", 3, 3)
-        Mouse(b, "OnMouseUp", 3, 3)
+        Raise(b, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0))
+        Raise(b, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0))
     End Sub
 
     ''' <summary>The value the device holds once the window's write timer has sent it.</summary>
@@ -54,7 +48,7 @@ Public Class MaskingEQTests
             Sub()
                 For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If d.Modal And Not done Then
-                        Dim name = d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.Text = "")
+                        Dim name = d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                         name.Text = path
                         done = True
                         d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
@@ -167,8 +161,8 @@ Public Class MaskingEQTests
         SnmpSet(ip, rows & band125, ZerodB)
         Dim shown = OnUi(Function()
                              Dim f = OpenMasking(ip)
-                             Mouse(f.ShapeContainer1, "OnMouseDown", f.RectangleShape1.Location.X + 3, 54) ' a click on the slider selects it
-                             Mouse(f.ShapeContainer1, "OnMouseUp", f.RectangleShape1.Location.X + 3, 54)
+                             Raise(f.ShapeContainer1, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, f.RectangleShape1.Location.X + 3, 54, 0)) ' a click on the slider selects it
+                             Raise(f.ShapeContainer1, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, f.RectangleShape1.Location.X + 3, 54, 0))
                              Click(f.Button2)
                              Click(f.Button2)
                              Click(f.Button1)
@@ -196,7 +190,9 @@ Public Class MaskingEQTests
     <InlineData("127.0.0.6")>
     <InlineData("127.0.0.9")>
     Public Sub ACurveSavedToAFileLoadsBack(ByVal ip As String)
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "maskingeq-" & Guid.NewGuid().ToString("N") & ".txt")
+        ' The folder beside the program where the curve dialogs open, as the program's build makes it.
+        Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "files")).FullName
+        Dim path = IO.Path.Combine(folder, "maskingeq-" & Guid.NewGuid().ToString("N") & ".txt")
         Dim f = OnUi(Function() OpenMasking(ip))
         Dim saved = OnUi(Function()
                              For k = 0 To 19

@@ -7,8 +7,7 @@ Public Class OutputManagerTests
 
     ''' <summary>Selects the device in the main list and opens the output manager from the menu.</summary>
     Private Function OpenOutputs(ByVal ip As String) As frmOutput
-        Dim main = StartedMain()
-        main.ListBox_IP.SelectedIndex = main.ListBox_IP.Items.IndexOf(ip)
+        Dim main = SelectDevice(ip)
         main.OutputManagerToolStripMenuItem2_Click(Nothing, EventArgs.Empty)
         Return main.myformOutputMgr
     End Function

@@ -81,6 +81,13 @@ Public Module TestHost
         Return main
     End Function
 
+    ''' <summary>Selects a device in the main list, as a click on it does; call inside OnUi.</summary>
+    Public Function SelectDevice(ByVal ip As String) As GalmeVan.frmMain
+        Dim main = StartedMain()
+        main.ListBox_IP.SelectedItem = ip
+        Return main
+    End Function
+
     ''' <summary>Reads one value from a device stand-in.</summary>
     Public Function SnmpGet(ByVal ip As String, ByVal oid As String) As String
         Dim message As New GetMessage()
@@ -111,5 +118,13 @@ Public Module Events
     Public Sub Raise(ByVal target As Object, ByVal eventName As String, Optional ByVal args As EventArgs = Nothing)
         Dim method = target.GetType().GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(m) m.Name = "On" & eventName AndAlso m.GetParameters().Length = 1)
         method.Invoke(target, New Object() {If(args, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Drags a slider dy pixels through its container's mouse events, as the mouse does.</summary>
+    Public Sub Drag(ByVal container As Control, ByVal slider As Microsoft.VisualBasic.PowerPacks.RectangleShape, ByVal dy As Integer)
+        Dim x = slider.Location.X + 3, y = slider.Location.Y + 3
+        Raise(container, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Raise(container, "MouseMove", New MouseEventArgs(MouseButtons.Left, 1, x, y + dy, 0))
+        Raise(container, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y + dy, 0))
     End Sub
 End Module
