@@ -36,7 +36,7 @@ Friend Class ModelTable
         Next
     End Sub
 
-    ''' <summary>Adds parameters .2.1.2.1 to the highest N and meters .4.1.2.1 to the highest N (read-only).</summary>
+    ''' <summary>Adds parameters .2.1.2.1 to the highest N and meters .4.1.2.1 to the highest N; a Set of a meter stands for the level the device would measure.</summary>
     Public Sub Fill(ByVal values As Dictionary(Of String, SimpleType), ByVal readOnlyOids As HashSet(Of String))
         For n As Integer = 1 To highestParameter
             Dim value As Long
@@ -45,7 +45,6 @@ Friend Class ModelTable
         Next
         For n As Integer = 1 To highestMeter
             values(prefix & ".4.1.2." & n) = New SimpleType.Integer(MeterDefault)
-            readOnlyOids.Add(prefix & ".4.1.2." & n)
         Next
     End Sub
 

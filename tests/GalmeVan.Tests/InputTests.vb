@@ -204,25 +204,33 @@ Public Class InputTests
     ' ranges, so both bars drop to 0, and "above" lights.
     <Fact>
     Public Sub PoeAndInputLimiterMetersFollowTheStandIn()
+        ' DS8000 v2 speaker 1: PoE gain reduction 230 (1050000000 draws 50 of 100), knee state 229.
+        Const poeMeter As String = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.4.1.2."
         Dim poe As frmPoElimiter = Nothing
         Dim limiter As frmInputLimiter = Nothing
-        OnUi(Sub()
-                 poe = OpenPoeLimiter("127.0.0.3")
-                 limiter = OpenInputLimiter("127.0.0.3")
-                 poe.PoEMeter.Height = 50
-                 poe.lblabove.ForeColor = System.Drawing.Color.Gray
-                 limiter.InLimiterMeter.Height = 50
-                 limiter.lblAbove.ForeColor = System.Drawing.Color.Gray
-             End Sub)
-        Thread.Sleep(400)
-        Dim shown = OnUi(Function() {poe.PoEMeter.Height, poe.lblabove.ForeColor.ToArgb(), limiter.InLimiterMeter.Height, limiter.lblAbove.ForeColor.ToArgb()})
-        OnUi(Sub()
-                 poe.Button1.PerformClick()
-                 limiter.Button2.PerformClick()
-             End Sub)
-        Assert.Empty(Dialogs)
-        Dim red = System.Drawing.Color.Red.ToArgb()
-        Assert.Equal({0, red, 0, red}, shown)
+        SnmpSet("127.0.0.3", poeMeter & "230", 1050000000)
+        Try
+            OnUi(Sub()
+                     poe = OpenPoeLimiter("127.0.0.3")
+                     poe.cmbPoELimiterCh.Text = "Speaker 1"
+                     limiter = OpenInputLimiter("127.0.0.3")
+                     poe.PoEMeter.Height = 0
+                     poe.lblabove.ForeColor = System.Drawing.Color.Gray
+                     limiter.InLimiterMeter.Height = 50
+                     limiter.lblAbove.ForeColor = System.Drawing.Color.Gray
+                 End Sub)
+            Thread.Sleep(400)
+            Dim shown = OnUi(Function() {poe.PoEMeter.Height, poe.lblabove.ForeColor.ToArgb(), limiter.InLimiterMeter.Height, limiter.lblAbove.ForeColor.ToArgb()})
+            OnUi(Sub()
+                     poe.Button1.PerformClick()
+                     limiter.Button2.PerformClick()
+                 End Sub)
+            Assert.Empty(Dialogs)
+            Dim red = System.Drawing.Color.Red.ToArgb()
+            Assert.Equal({50, red, 0, red}, shown)
+        Finally
+            SnmpSet("127.0.0.3", poeMeter & "230", 512)
+        End Try
     End Sub
 
     ' DS8000 v3: "125 Hz" saves its coefficients to all six inputs (first coefficient of inputs 1 and 6).

@@ -118,21 +118,27 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub MetersShowTheStandInsLevels()
-        Dim level As Integer = CInt(SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.4.1.2.250"))
-        OnUi(Sub()
-                 Dim main = StartedMain()
-                 main.ListBox_IP.SelectedIndex = 2
-                 main.vuOut1.Width = 0
-                 main.btnShowVU.PerformClick()
-             End Sub)
-        Threading.Thread.Sleep(1500)
-        Dim width = OnUi(Function()
-                             Dim main = StartedMain()
-                             main.btnHideMeters_Click(main, EventArgs.Empty)
-                             Return main.vuOut1.Width
-                         End Function)
-        Assert.Equal(level * 100 \ 1024, width)
+    Public Sub MetersFollowTheLevelsSetOnTheStandIn()
+        Const meter As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.4.1.2.250"   ' DS8000 v3 output 1
+        Try
+            Dim widths As New List(Of Integer)
+            For Each level As Integer In {256, 768}
+                SnmpSet("127.0.0.4", meter, level)
+                OnUi(Sub()
+                         SelectDevice("127.0.0.4")
+                         StartedMain().btnShowVU.PerformClick()
+                     End Sub)
+                Threading.Thread.Sleep(1500)
+                widths.Add(OnUi(Function()
+                                    Dim main = StartedMain()
+                                    main.btnHideMeters_Click(main, EventArgs.Empty)
+                                    Return main.vuOut1.Width
+                                End Function))
+            Next
+            Assert.Equal({25, 75}, widths)
+        Finally
+            SnmpSet("127.0.0.4", meter, 512)
+        End Try
     End Sub
 
     <Fact>
