@@ -601,7 +601,7 @@ Partial Public Class frmMaskingEQ
     ''' Inverse of dBtoValOut and needs an exact match. A device value between table entries returns
     ''' 0, which is not a slider position. Any change to one table must be made in the other.
     ''' </summary>
-    Private Function ValToPos(ByVal ltmpvalue As Long) As Integer
+    Friend Shared Function ValToPos(ByVal ltmpvalue As Long) As Integer
 
 
         If ltmpvalue = 536870912 Then
