@@ -105,61 +105,19 @@ Partial Public Class frmMain
         Dim LPFreq() As Single = {250, 280, 315, 355, 400, 450, 500, 560, 630, 710, 800, 900, 1000, 1120, 1250, 1400, 1600, 1800, 2000, 2240, 2500, 2800, 3150, 3550, 4000, 4500, 5000, 5600, 6300, 7100, 8000, 9000, 10000}
         Dim LPValue0() As Integer = {-2078332718, -2070182230, -2060712234, -2049940228, -2037885889, -2024570955, -2011337926, -1995564952, -1977307994, -1956630562, -1933602961, -1908301482, -1883292613, -1853658160, -1822004187, -1786043297, -1738997969, -1692939602, -1647822159, -1594862106, -1538865019, -1475924620, -1404604886, -1325665801, -1239850262, -1147853924, -1059021738, -956121321, -840508898, -713332172, -575416509, -427161056, -282721585}
         Dim LPValue1() As Integer = {2050362754, 2039007415, 2025838980, 2010893447, 1994211482, 1975838233, 1957634275, 1936010798, 1911085142, 1882991469, 1851879573, 1817913573, 1784570914, 1745366618, 1703867693, 1657210811, 1596987371, 1538959524, 1483049894, 1418650242, 1352064304, 1279157642, 1199142714, 1113965272, 1025621547, 936104009, 855025540, 768021668, 679558019, 594150495, 516272690, 450360301, 404468153}
-        Dim strPrefix As String = "", strIndexes As String = "", f As Integer
+        Dim f As Integer
         Dim DeviceType As String = GetDeviceType(GenIP)
 
-        ' Final arcs in TuneGetCurrentEQ's order: 1 master level, 2-21 band gains 125 to 10000,
-        ' 22-30 filter entries (24 decodes the high pass, 28 the low pass, 30 picks its table).
-        If DeviceType = "DS3002 v2" Or DeviceType = "DS3008 v2" Or DeviceType = "DS3008 v1" Or DeviceType = "DS3002 v1" Then
-            If DeviceType = "DS3002 v2" Or DeviceType = "DS3008 v2" Then
-                strPrefix = "1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2."
-            Else
-                strPrefix = "1.3.6.1.4.1.2680.1.4.2.19.39.4.53.31.1.2.1.2."
-            End If
-            If (GenName = "Generator A" Or GenName = "Generators A & B") Then
-                strIndexes = "413,432,438,444,450,456,462,468,474,480,486,492,498,504,510,516,522,528,534,540,546,417,420,418,421,419,422,426,427,428"
-            ElseIf GenName = "Generator B" Then
-                strIndexes = "6,295,301,307,313,319,325,331,337,343,349,355,361,367,373,379,385,391,397,403,409,280,283,281,284,282,285,289,290,291"
-            ElseIf GenName = "Generator C" Then
-                strIndexes = "4,160,166,172,178,184,190,196,202,208,214,220,226,232,238,244,250,256,262,268,274,145,148,146,149,147,150,154,155,156"
-            ElseIf GenName = "Generator D" Then
-                strIndexes = "2,25,31,37,43,49,55,61,67,73,79,85,91,97,103,109,115,121,127,133,139,10,13,11,14,12,15,19,20,21"
-            End If
-        ElseIf DeviceType = "DS8000 v1" Then
-            strPrefix = "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2."
-            If (GenName = "Generator A" Or GenName = "Generators A & B") Then
-                strIndexes = "416,435,441,447,453,459,465,471,477,483,489,495,501,507,513,519,525,531,537,543,549,420,423,421,424,422,425,429,430,431"
-            ElseIf GenName = "Generator B" Then
-                strIndexes = "6,298,304,310,316,322,328,334,340,346,352,358,364,370,376,382,388,394,400,406,412,154,157,155,158,156,159,292,293,294"
-            ElseIf GenName = "Generator C" Then
-                strIndexes = "4,34,40,46,52,58,64,70,76,82,88,94,100,106,112,118,124,130,136,142,148,19,22,20,23,21,24,28,29,30"
-            ElseIf GenName = "Generator D" Then
-                strIndexes = "2,169,175,181,187,193,199,205,211,217,223,229,235,241,247,253,259,265,271,277,283,10,13,11,14,12,15,163,164,165"
-            End If
-        ElseIf DeviceType = "DS8000 v2" Then
-            strPrefix = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2."
-            If (GenName = "Generator A" Or GenName = "Generators A & B") Then
-                strIndexes = "142,161,167,173,179,185,197,203,209,215,221,227,233,239,245,251,257,263,269,275,281,146,149,147,150,158,151,155,156,157"
-            ElseIf GenName = "Generator B" Then
-                strIndexes = "2,24,30,36,42,48,54,60,66,72,78,84,90,96,102,108,114,120,126,132,138,146,149,147,150,148,151,18,19,20"
-            End If
-        ElseIf DeviceType = "DS8000 v3" Then
-            strPrefix = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2."
-            If (GenName = "Generator A" Or GenName = "Generators A & B") Then
-                strIndexes = "413,432,438,444,450,456,462,468,474,480,486,492,498,504,510,516,522,528,534,540,546,417,420,418,421,419,422,426,427,428"
-            ElseIf GenName = "Generator B" Then
-                strIndexes = "6,295,301,307,313,319,325,331,337,343,349,355,361,367,373,379,385,391,397,403,409,154,157,155,158,156,159,289,290,291"
-            ElseIf GenName = "Generator C" Then
-                strIndexes = "4,34,40,46,52,58,64,70,76,82,88,94,100,106,112,118,124,130,136,142,148,19,22,20,23,21,24,28,29,30"
-            ElseIf GenName = "Generator D" Then
-                strIndexes = "2,169,175,181,187,193,199,205,211,217,223,229,235,241,247,253,259,265,271,277,283,10,13,11,14,12,15,163,164,165"
-            End If
-        End If
-        If strIndexes = "" Then
+        ' The generator's block of MaskingOIDs, the rows TuneGetCurrentEQ reads: 1 master level, 2-21
+        ' band gains 125 to 10000, 22-30 filter entries (24 decodes the high pass, 28 the low pass, 30
+        ' picks its table). The DS8000 v4 has speakers, not generators.
+        Dim iGen As Integer = Array.IndexOf(New String() {"Generator A", "Generator B", "Generator C", "Generator D"}, If(GenName = "Generators A & B", "Generator A", GenName))
+        Dim oids() As String = MaskingOIDs(DeviceType)
+        If iGen < 0 OrElse oids Is Nothing OrElse DeviceType = "DS8000 v4" OrElse (iGen + 1) * 30 > oids.Length Then
             MsgBox("There was an error with the Tune - Set operation: no generator " & GenName & " on " & DeviceType)
             Exit Sub
         End If
-        Dim sIndex() As String = Split(strIndexes, ",")
+        Dim sIndex() As String = oids.Skip(iGen * 30).Take(30).ToArray()
 
         Try
             Using NewSQLConnection As New SqlConnection("Data Source=" & strRemoteDataPath & ";Initial Catalog=soldevan;Integrated Security=True;MultipleActiveResultSets=True")
@@ -187,25 +145,25 @@ Partial Public Class frmMain
             ' of each MaskinglevelValues row).
             For f = 1 To 77
                 If Val(GlobalChangeChoices(f)) = EQVal(0) Then
-                    oSet.Variables.Add(New Variable(strPrefix & sIndex(0), New SimpleType.Integer(MaskinglevelValues(f))))
+                    oSet.Variables.Add(New Variable(sIndex(0), New SimpleType.Integer(MaskinglevelValues(f))))
                     Exit For
                 End If
             Next
             For f = 1 To 20
-                oSet.Variables.Add(New Variable(strPrefix & sIndex(f), New SimpleType.Integer(Eq_dBtoVal(EQVal(f)))))
+                oSet.Variables.Add(New Variable(sIndex(f), New SimpleType.Integer(Eq_dBtoVal(EQVal(f)))))
             Next
             f = Array.IndexOf(HPFreq, sngHighPass)
             If f >= 0 Then
-                oSet.Variables.Add(New Variable(strPrefix & sIndex(23), New SimpleType.Integer(HPValue(f))))
+                oSet.Variables.Add(New Variable(sIndex(23), New SimpleType.Integer(HPValue(f))))
             End If
             f = Array.IndexOf(LPFreq, sngLowPass)
             If f >= 0 Then
                 If booLP12 Then
-                    oSet.Variables.Add(New Variable(strPrefix & sIndex(27), New SimpleType.Integer(LPValue1(f))))
-                    oSet.Variables.Add(New Variable(strPrefix & sIndex(29), New SimpleType.Integer(1)))
+                    oSet.Variables.Add(New Variable(sIndex(27), New SimpleType.Integer(LPValue1(f))))
+                    oSet.Variables.Add(New Variable(sIndex(29), New SimpleType.Integer(1)))
                 Else
-                    oSet.Variables.Add(New Variable(strPrefix & sIndex(27), New SimpleType.Integer(LPValue0(f))))
-                    oSet.Variables.Add(New Variable(strPrefix & sIndex(29), New SimpleType.Integer(0)))
+                    oSet.Variables.Add(New Variable(sIndex(27), New SimpleType.Integer(LPValue0(f))))
+                    oSet.Variables.Add(New Variable(sIndex(29), New SimpleType.Integer(0)))
                 End If
             End If
 
