@@ -185,23 +185,19 @@ Partial Public Class frmInput
     ''' "Flat" on the DS3002/DS3008 EQ: every band to 0 dB (position 51).
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
-        Dim i As Integer
-        For i = 9 To 14
-            Sliders()(i).Location = New Point(Sliders()(i).Location.X, 51)
-            ShowSliderValue(i)
-        Next
-        If booInputLoaded Then
-            booInDirty = True
-            TimerIn1.Enabled = True
-        End If
+        FlattenBands(9, 14)
     End Sub
 
     ''' <summary>
     ''' "Flat" on the DS8000 EQ: every band to 0 dB (position 51).
     ''' </summary>
     Private Sub Button2S_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2S.Click
-        Dim i As Integer
-        For i = 1 To 7
+        FlattenBands(1, 7)
+    End Sub
+
+    ''' <summary>Moves the band sliders iFirst to iLast to 0 dB; TimerIn1 sends them once an input is loaded.</summary>
+    Private Sub FlattenBands(ByVal iFirst As Integer, ByVal iLast As Integer)
+        For i As Integer = iFirst To iLast
             Sliders()(i).Location = New Point(Sliders()(i).Location.X, 51)
             ShowSliderValue(i)
         Next
