@@ -82,6 +82,7 @@ Partial Public Class frmMain
         Me.ListView1.BackColor = System.Drawing.Color.White
         Me.ListView1.CausesValidation = False
         Me.ListView1.CheckBoxes = True
+        Me.ListView1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeaderVS, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader10, Me.ColumnHeader12, Me.ColumnHeader9, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader11, Me.ColumnHeaderErrors, Me.ColumnErCode, Me.ColumnUpTime, Me.ColumnConductor, Me.ColumnAE})
         Me.ListView1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListView1.ForeColor = System.Drawing.Color.Black
@@ -590,14 +591,6 @@ Partial Public Class frmMain
         Me.GroupBoxIn.Controls.Add(Me.VUin3)
         Me.GroupBoxIn.Controls.Add(Me.VUin2)
         Me.GroupBoxIn.Controls.Add(Me.VUin1)
-        Me.GroupBoxIn.Controls.Add(Me.lblIn8)
-        Me.GroupBoxIn.Controls.Add(Me.lblIn7)
-        Me.GroupBoxIn.Controls.Add(Me.lblIn6)
-        Me.GroupBoxIn.Controls.Add(Me.lblIn5)
-        Me.GroupBoxIn.Controls.Add(Me.lblIn4)
-        Me.GroupBoxIn.Controls.Add(Me.lblIn3)
-        Me.GroupBoxIn.Controls.Add(Me.lblIn2)
-        Me.GroupBoxIn.Controls.Add(Me.lblIn1)
         Me.GroupBoxIn.Controls.Add(Me.Label11)
         Me.GroupBoxIn.Controls.Add(Me.Label12)
         Me.GroupBoxIn.Controls.Add(Me.Label14)
@@ -619,6 +612,14 @@ Partial Public Class frmMain
         Me.GroupBoxIn.Controls.Add(Me.PictureBox14)
         Me.GroupBoxIn.Controls.Add(Me.PictureBox15)
         Me.GroupBoxIn.Controls.Add(Me.PictureBox16)
+        Me.GroupBoxIn.Controls.Add(Me.lblIn8)
+        Me.GroupBoxIn.Controls.Add(Me.lblIn7)
+        Me.GroupBoxIn.Controls.Add(Me.lblIn6)
+        Me.GroupBoxIn.Controls.Add(Me.lblIn5)
+        Me.GroupBoxIn.Controls.Add(Me.lblIn4)
+        Me.GroupBoxIn.Controls.Add(Me.lblIn3)
+        Me.GroupBoxIn.Controls.Add(Me.lblIn2)
+        Me.GroupBoxIn.Controls.Add(Me.lblIn1)
         Me.GroupBoxIn.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBoxIn.ForeColor = System.Drawing.Color.Black
         Me.GroupBoxIn.Location = New System.Drawing.Point(171, 195)

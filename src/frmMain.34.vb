@@ -373,6 +373,8 @@ Partial Public Class frmMain
         btnLock.Visible = False
         btnUnlock.Visible = True
         txtSecLevel.Text = "locked"
+        ' The password field lies under txtDirty and txtSecLevel; it comes to the front while locked.
+        txtKey.BringToFront()
     End Sub
 
     ''' <summary>
@@ -392,6 +394,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         txtKey.Text = ""
+        txtKey.SendToBack()
         EnableButtons()
         btnUnlock.Visible = False
         btnLock.Visible = True

@@ -529,6 +529,7 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub btnDone_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDone.Click
         GrpAdjustAll.Visible = False
+        GrpAdjustAll.Text = ""
         btnSubmit.Enabled = False
         boo8000sOnly = False
         booVirtualZones = booVirtualZonesTmp

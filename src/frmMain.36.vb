@@ -65,6 +65,8 @@ Partial Public Class frmMain
             txtTime.Text = " Timers OFF"
         End If
         RemoteScreenAdjust()
+        ' An empty caption marks "no adjustment going on"; the search enables the device buttons only then.
+        GrpAdjustAll.Text = ""
 
         mySplashScreen.Show()
         mySplashScreen.Refresh()

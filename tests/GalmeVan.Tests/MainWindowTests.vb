@@ -4,6 +4,12 @@ Public Class MainWindowTests
     Private ReadOnly standIns() As String = {"127.0.0.2", "127.0.0.3", "127.0.0.4", "127.0.0.5", "127.0.0.6", "127.0.0.7", "127.0.0.8", "127.0.0.9", "127.0.0.10"}
 
     <Fact>
+    Public Sub DeviceButtonsAreOfferedRightAfterTheStart()
+        OnUi(Function() StartedMain())
+        Assert.Equal("True|True|True|True|True|True", TestHost.DeviceButtonsAtStart)
+    End Sub
+
+    <Fact>
     Public Sub SelectingEachDeviceShowsThatDevicesValues()
         Dim models() As String = {"DS8000 v1", "DS8000 v2", "DS8000 v3", "DS8000 v4", "DS3002 v1", "DS3008 v1", "DS3002 v2", "DS3008 v2", "DS3008 v3"}
         Dim seen = OnUi(Function()
@@ -12,7 +18,7 @@ Public Class MainWindowTests
                             main.ListBox_IP.SelectedIndex = 0
                             For i As Integer = 1 To standIns.Length
                                 rows.Add(Module1.strIP & "|" & Module1.DeviceMode & "|" & Module1.strLocCode & "|" & main.ListView1.SelectedItems(0).Text)
-                                main.btnDown_Click(main.btnDown, EventArgs.Empty)
+                                main.btnDown.PerformClick()
                             Next
                             Return rows
                         End Function)
@@ -50,13 +56,32 @@ Public Class MainWindowTests
         Dim seen = OnUi(Function()
                             Dim main = StartedMain()
                             main.ListBox_IP.SelectedIndex = 3
-                            main.btnConnect_Click(main.btnConnect, EventArgs.Empty)
+                            main.btnConnect.PerformClick()
                             Dim config = Application.OpenForms.OfType(Of frmConfigDevice)().Single()
                             Dim opened As String = Module1.booConnected & "|" & config.Visible & "|" & config.Text & "|" & config.lblIP.Text & "|" & main.btnUp.Enabled
                             config.Close()
                             Return opened & "|" & Module1.booConnected & "|" & main.btnUp.Enabled
                         End Function)
         Assert.Equal("True|True|DS8000 v4|127.0.0.5|False|False|True", seen)
+    End Sub
+
+    <Fact>
+    Public Sub TheListsMenuOpensTheWindowsOfTheSelectedDevice()
+        Dim seen = OnUi(Function()
+                            Dim main = SelectDevice("127.0.0.4")
+                            Dim rows As New List(Of String)
+                            For Each item As String In {"ToolStripGenerators", "ToolStripInputs", "ToolStripOutputs", "ToolStripDeviceConfig"}
+                                Dim shown = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).ToList()
+                                ' A right-click on the list opens its menu.
+                                main.ListView1.ContextMenuStrip.Show(main.ListView1, New Drawing.Point(60, 40))
+                                main.ListView1.ContextMenuStrip.Items(item).PerformClick()
+                                Dim opened = Application.OpenForms.Cast(Of Form).First(Function(f) f.Visible AndAlso Not shown.Contains(f))
+                                rows.Add(opened.GetType().Name & "|" & main.txtConDevInfo.Text)
+                                opened.Close()
+                            Next
+                            Return rows
+                        End Function)
+        Assert.Equal({"frmMaskingEQ|connected to: 127.0.0.4  DS8000 v3", "frmInput|connected to: 127.0.0.4  DS8000 v3", "frmOutput|connected to: 127.0.0.4  DS8000 v3", "frmConfigDevice|connected to: 127.0.0.4  DS8000 v3"}, seen)
     End Sub
 
     <Fact>
@@ -77,6 +102,9 @@ Public Class MainWindowTests
         Dim locked = OnUi(Function()
                               Dim main = StartedMain()
                               main.btnLock.PerformClick()
+                              ' The field the user clicks to type into is the password field.
+                              Dim key = main.txtKey
+                              Assert.Same(key, main.GetChildAtPoint(New Drawing.Point(key.Left + key.Width \ 2, key.Top + key.Height \ 2)))
                               main.txtKey.Text = "wrong"
                               main.btnUnlock.PerformClick()
                               Return Module1.iSecurityLevel & "|" & main.btnConnect.Enabled & "|" & main.btnUnlock.Visible
@@ -120,24 +148,29 @@ Public Class MainWindowTests
     <Fact>
     Public Sub MetersFollowTheLevelsSetOnTheStandIn()
         Const meter As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.4.1.2.250"   ' DS8000 v3 output 1
+        Const inMeter As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.4.1.2.214"   ' and input 1
         Try
-            Dim widths As New List(Of Integer)
+            Dim widths As New List(Of String)
             For Each level As Integer In {256, 768}
                 SnmpSet("127.0.0.4", meter, level)
+                SnmpSet("127.0.0.4", inMeter, level)
                 OnUi(Sub()
                          SelectDevice("127.0.0.4")
                          StartedMain().btnShowVU.PerformClick()
                      End Sub)
                 Threading.Thread.Sleep(1500)
+                ' The input bar is seen on the screen, not hidden behind its black box.
                 widths.Add(OnUi(Function()
                                     Dim main = StartedMain()
+                                    Dim shown = ScreenColor(main.VUin1, main.VUin1.Width - 2, 4).ToArgb() = Drawing.Color.Lime.ToArgb()
                                     main.btnHideMeters_Click(main, EventArgs.Empty)
-                                    Return main.vuOut1.Width
+                                    Return main.vuOut1.Width & "|" & main.VUin1.Width & "|" & shown
                                 End Function))
             Next
-            Assert.Equal({25, 75}, widths)
+            Assert.Equal({"25|25|True", "75|75|True"}, widths)
         Finally
             SnmpSet("127.0.0.4", meter, 512)
+            SnmpSet("127.0.0.4", inMeter, 512)
         End Try
     End Sub
 

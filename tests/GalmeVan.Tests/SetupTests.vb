@@ -102,7 +102,9 @@ Public Class SetupTests
                                     Raise(advanced.btnSave, "Click")
                                     Raise(advanced.btnClose, "Click")
                                     Raise(form.btnAdvanced, "Click")
-                                    Return advanced.dgvSchedules.Rows(0).Cells(5).Value
+                                    Dim value = advanced.dgvSchedules.Rows(0).Cells(5).Value
+                                    Raise(advanced.btnClose, "Click")
+                                    Return value
                                 End Function)
             Assert.Equal("7", reloaded)
             Assert.StartsWith("1,Schedule 1,Monday,7:00 AM,7:00 AM,7,10,0", IO.File.ReadAllText(file))

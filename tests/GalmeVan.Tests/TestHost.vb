@@ -74,11 +74,29 @@ Public Module TestHost
             End Sub
     End Sub
 
+    ''' <summary>Enabled state of up, down, Connect, masking, inputs and outputs right after the start.</summary>
+    Public DeviceButtonsAtStart As String
+
     ''' <summary>The main window, started (once) as the program starts it; call inside OnUi.</summary>
     Public Function StartedMain() As GalmeVan.frmMain
         Dim main As GalmeVan.frmMain = GalmeVan.My.MyProject.Forms.frmMain
-        If Not main.Visible Then main.Show()
+        If Not main.Visible Then
+            main.Show()
+            DeviceButtonsAtStart = String.Join("|", {main.btnUp, main.btnDown, main.btnConnect, main.btnMaskingGen, main.btnInput, main.btnOutput}.Select(Function(b) b.Enabled))
+        End If
         Return main
+    End Function
+
+    ''' <summary>The colour shown on the screen at a point of a control; call inside OnUi.</summary>
+    Public Function ScreenColor(ByVal c As Control, ByVal x As Integer, ByVal y As Integer) As Drawing.Color
+        c.FindForm().BringToFront()
+        c.FindForm().Refresh()
+        Using bmp As New Drawing.Bitmap(1, 1)
+            Using g = Drawing.Graphics.FromImage(bmp)
+                g.CopyFromScreen(c.PointToScreen(New Drawing.Point(x, y)), Drawing.Point.Empty, New Drawing.Size(1, 1))
+            End Using
+            Return bmp.GetPixel(0, 0)
+        End Using
     End Function
 
     ''' <summary>Selects a device in the main list, as a click on it does; call inside OnUi.</summary>
