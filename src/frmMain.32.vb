@@ -17,10 +17,10 @@ Partial Public Class frmMain
         End If
         Dim booSet As Boolean
         Dim thisManager As New ManagerSlave(Manager1)
-        Dim pSetMessage As New SetMessage
-        ' The write community is set once and shared by every controller in the loop.
-        pSetMessage.Community = "Private"
         For i = 0 To ListBox_IP.Items.Count - 1
+            ' Each controller is sent a message of its own, with the write community.
+            Dim pSetMessage As New SetMessage
+            pSetMessage.Community = "Private"
             tmpIP = ListBox_IP.Items.Item(i)
             Dim strDevice As String = GetDeviceType(tmpIP)
             txtStatusBar.ForeColor = Color.Red

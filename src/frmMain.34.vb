@@ -117,7 +117,8 @@ Partial Public Class frmMain
         btnRefreshNetwork.Enabled = False
         ComboBox1.Enabled = False
         ListView1.Enabled = False
-        NetworkToolStripMenuItem.Enabled = False
+        ' A linked zone keeps the System menu, whose EQ range items the link offers.
+        NetworkToolStripMenuItem.Enabled = booLinked
         ViewToolStripMenuItem.Enabled = False
     End Sub
 

@@ -504,6 +504,7 @@ Partial Public Class frmMain
         lblCurrent2.Visible = booSpeaker
         lblCurrentSpeaker.Visible = booSpeaker
         btnMuteSpkr.Visible = booSpeaker
+        btnMuteSpkr.Enabled = True
         chkAllEight.Checked = False
 
         ' The change starts at 0 dB: index 41 of SpeakerLevelChoices for a speaker, index 53 of

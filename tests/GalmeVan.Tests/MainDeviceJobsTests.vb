@@ -15,6 +15,12 @@ Public Class MainDeviceJobsTests
         GetType(frmMain).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {file})
     End Sub
 
+    ''' <summary>Shows the adjustment buttons as the user does: the View option on, then a click on the picture.</summary>
+    Private Shared Sub ShowAdjustmentButtons(ByVal main As frmMain)
+        If Not main.ShowAdjustmentButtonsOnHomeScreenToolStripMenuItem.Checked Then ClickMenu(main.ViewToolStripMenuItem, main.ShowAdjustmentButtonsOnHomeScreenToolStripMenuItem)
+        Raise(main.PboxAtlanta, "Click")
+    End Sub
+
     <Fact>
     Public Sub SaveToDeviceMemoryClearsTheModifiedFlagThatAChangeSet()
         OnUi(Sub() StartedMain().SetDirty("127.0.0.4"))
@@ -136,17 +142,63 @@ Public Class MainDeviceJobsTests
     End Sub
 
     <Fact>
+    Public Sub MutingOneSpeakerWritesZeroThenItsMuteHoldLevelToThatSpeakerOnly()
+        Const contact As String = "1.3.6.1.2.1.1.4.0"   ' notes and mute-hold slots
+        Dim original = SnmpGet("127.0.0.4", contact)
+        SnmpSet("127.0.0.4", V3 & "988", 638072152)   ' speaker 1 at +1.5 dB
+        SnmpSet("127.0.0.4", V3 & "989", 536870912)
+        Try
+            Dim seen = OnUi(Function()
+                                Dim main = SelectDevice("127.0.0.4")
+                                ShowAdjustmentButtons(main)
+                                main.btnAdjustSpeaker.PerformClick()
+                                main.btnMuteSpkr.PerformClick()
+                                Dim muted = SnmpGet("127.0.0.4", V3 & "988") & "|" & main.btnMuteSpkr.Text
+                                main.btnMuteSpkr.PerformClick()
+                                Dim unmuted = SnmpGet("127.0.0.4", V3 & "988") & "|" & main.btnMuteSpkr.Text
+                                main.btnDone.PerformClick()
+                                Return {muted, unmuted}
+                            End Function)
+            Assert.Equal({"0|unmute", "638072152|mute"}, seen)
+            Assert.Equal("536870912", SnmpGet("127.0.0.4", V3 & "989"))
+        Finally
+            SnmpSet("127.0.0.4", contact, original)
+            SnmpSet("127.0.0.4", V3 & "988", 536870912)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MutingAGroupOfADS8000v3AndAv4MutesBothAndUnmutingRestoresThem()
+        Try
+            Dim seen = OnUi(Function()
+                                Dim main = StartedMain()
+                                main.ComboBox1.SelectedItem = "Control Group: Offices"
+                                ShowAdjustmentButtons(main)
+                                main.btnAdjustZone.PerformClick()
+                                main.btnMuteZone.PerformClick()
+                                Dim muted = SnmpGet("127.0.0.4", V3 & "886") & "|" & SnmpGet("127.0.0.5", V4 & "1116")
+                                main.btnMuteZone.PerformClick()
+                                Dim unmuted = SnmpGet("127.0.0.4", V3 & "886") & "|" & SnmpGet("127.0.0.5", V4 & "1116")
+                                main.btnDone.PerformClick()
+                                Return {muted, unmuted}
+                            End Function)
+            Assert.Equal({"0|0", "536870912|536870912"}, seen)
+        Finally
+            OnUi(Sub() StartedMain().ComboBox1.SelectedItem = "All Controllers")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ControlGroupOperationsSetSoftStartScheduleAndEqRangeOnTheGroupOnly()
         Try
             OnUi(Sub()
                      Dim main = StartedMain()
                      main.ComboBox1.SelectedItem = "Control Group: Offices"
-                     Raise(main.NetworkToolStripMenuItem, "Click")
-                     Raise(main.ClearSoftStartStatusForAllDevicesToolStripMenuItem, "Click")
-                     Raise(main.TurnONMaskingScheduleForSelectedDS8000sToolStripMenuItem, "Click")
+                     ClickMenu(main.NetworkToolStripMenuItem, main.ClearSoftStartStatusForAllDevicesToolStripMenuItem)
+                     ClickMenu(main.NetworkToolStripMenuItem, main.TurnONMaskingScheduleForSelectedDS8000sToolStripMenuItem)
                      ' The EQ range items are offered while the group is linked (a click checks Link).
                      Raise(main.chkLinkZone, "Click")
-                     Raise(main.ToolStrip100to8k, "Click")
+                     ClickMenu(main.NetworkToolStripMenuItem, main.ToolStrip100to8k)
                  End Sub)
             Assert.Equal("1", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
             Assert.Equal("1", SnmpGet("127.0.0.5", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))
@@ -155,8 +207,8 @@ Public Class MainDeviceJobsTests
             Assert.Equal("2141049338", SnmpGet("127.0.0.4", V3 & "545"))
             OnUi(Sub()
                      Dim main = StartedMain()
-                     Raise(main.TurnOffSoftStartForSelectedZoneToolStripMenuItem, "Click")
-                     Raise(main.ToolStrip125to10k, "Click")
+                     ClickMenu(main.NetworkToolStripMenuItem, main.TurnOffSoftStartForSelectedZoneToolStripMenuItem)
+                     ClickMenu(main.NetworkToolStripMenuItem, main.ToolStrip125to10k)
                      Raise(main.chkLinkZone, "Click")
                  End Sub)
             Assert.Equal("0", SnmpGet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.1.0"))

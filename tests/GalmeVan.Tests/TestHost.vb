@@ -138,6 +138,17 @@ Public Module Events
         method.Invoke(target, New Object() {If(args, EventArgs.Empty)})
     End Sub
 
+    ''' <summary>
+    ''' Clicks a menu item the way the user reaches it: the menus above it are clicked open in turn
+    ''' (their openers run), and a disabled one on the way fails the test.
+    ''' </summary>
+    Public Sub ClickMenu(ByVal ParamArray path() As ToolStripMenuItem)
+        For Each item In path
+            If Not item.Enabled Then Throw New Exception(item.Text & " can't be clicked: it is disabled")
+            item.PerformClick()
+        Next
+    End Sub
+
     ''' <summary>Drags a slider dy pixels through its container's mouse events, as the mouse does.</summary>
     Public Sub Drag(ByVal container As Control, ByVal slider As Microsoft.VisualBasic.PowerPacks.RectangleShape, ByVal dy As Integer)
         Dim x = slider.Location.X + 3, y = slider.Location.Y + 3
