@@ -60,8 +60,8 @@ Partial Public Class frmMaskingEQ
             Catch ex As Exception
                 MessageBox.Show("Error loading soundmasking curve: " & ex.Message)
             End Try
-            booLoadingCurve = False
         End If
+        booLoadingCurve = False
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -111,9 +111,9 @@ Partial Public Class frmMaskingEQ
 
 
                 GetSoundmasking()
-                booLoadingCurve = False
             End If
         End If
+        booLoadingCurve = False
     End Sub
 
     ''' <summary>

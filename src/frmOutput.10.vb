@@ -314,6 +314,12 @@ Partial Public Class frmOutput
         ElseIf cmbOutCh.Text = "Output 8" Or cmbOutCh.Text = "Speaker 8" Then
             btn8.BackColor = Color.LightSlateGray
         End If
+        ' The window is reused: every level control is shown again, then the DS3002/DS3008 branches
+        ' below hide those the model lacks.
+        For Each c As Object In New Object() {SliderNetOut, LineShape14, lblNetwork, lblLevelNet, SliderAnalOut, LineShapeAnalOut, Label26, lblAnLevel, lblAnalogOut, lblLevelAnal}
+            c.Visible = True
+        Next
+        lblAnalogOut.Text = "analog"
         ' Demo mode is checked before any device model, so no device read happens while demo mode
         ' is on.
         If booDemoMode = True Then
@@ -348,8 +354,7 @@ Partial Public Class frmOutput
                 End If
 
             ElseIf DeviceMode = "DS3002 v1" Or DeviceMode = "DS3008 v1" Then
-                ' These models have the network level controls hidden, and no branch of this
-                ' handler makes them visible again.
+                ' These models have no network level controls.
                 SliderNetOut.Visible = False
                 LineShape14.Visible = False
                 lblNetwork.Visible = False

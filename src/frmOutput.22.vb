@@ -82,7 +82,7 @@ Partial Public Class frmOutput
         End If
     End Sub
 
-    Private Sub cbVZ1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbVZ1.TextChanged
+    Private Sub cbVZ1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbVZ1.TextChanged, cbVZ1.SelectedIndexChanged
         'if the combo box is changed and is set to empty, then clear the direction
         If Len(Trim(cbVZ1.Text)) = 0 Then cbVZ1_A.Text = " "
         If chkVZSync.Checked Then
@@ -92,7 +92,7 @@ Partial Public Class frmOutput
         End If
     End Sub
 
-    Private Sub cbVZ1_A_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbVZ1_A.TextChanged
+    Private Sub cbVZ1_A_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbVZ1_A.TextChanged, cbVZ1_A.SelectedIndexChanged
         If chkVZSync.Checked Then
             For Each cb As ComboBox In New ComboBox() {cbVZ2_A, cbVZ3_A, cbVZ4_A, cbVZ5_A, cbVZ6_A, cbVZ7_A, cbVZ8_A}
                 cb.Text = cbVZ1_A.Text

@@ -9,13 +9,14 @@ Public Class MaskingEQTests
 
     ''' <summary>
     ''' Closes the window if it is open, selects the device in the main list and opens the window from
-    ''' the soundmasking menu.
+    ''' the list's menu (the Device menu has no masking item for the DS8000 v4).
     ''' </summary>
     Private Function OpenMasking(ByVal ip As String) As frmMaskingEQ
         Dim main = StartedMain()
         If main.myformMasking.Visible Then main.myformMasking.Close()
         SelectDevice(ip)
-        main.NewEQToolStripMenuItem_Click(main.NewEQToolStripMenuItem, EventArgs.Empty)
+        main.ListView1.ContextMenuStrip.Show(main.ListView1, New Drawing.Point(60, 40))
+        main.ListView1.ContextMenuStrip.Items("ToolStripGenerators").PerformClick()
         Return main.myformMasking
     End Function
 
@@ -212,6 +213,30 @@ Public Class MaskingEQTests
         Assert.Equal(saved, OnUi(Function() Bands(f)))
         Assert.Equal(saved, OnUi(Function() Bands(OpenMasking(ip)))) ' as the device now holds them
         IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub AfterACancelledLoadCurveAnotherGeneratorShowsAndWritesItsOwnCurve()
+        Dim rows = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2."
+        SnmpSet("127.0.0.4", rows & 432, ZerodB)   ' generator A, 125 Hz
+        SnmpSet("127.0.0.4", rows & 169, Plus3dB)   ' generator D, 125 Hz
+        Try
+            Dim f = OnUi(Function() OpenMasking("127.0.0.4"))
+            OnUi(Sub() f.Button3.PerformClick(), DialogResult.Cancel)
+            Dim shown = OnUi(Function()
+                                 f.cmbGenNo.Text = "Generator D"
+                                 Dim band125 = f.lbl125.Text
+                                 Drag(f, f.RectangleShape2, 41)
+                                 Return band125
+                             End Function)
+            Assert.Equal("3", shown)
+            Assert.Equal(CStr(Plus5dB), ReadBack("127.0.0.4", rows & 175, Plus5dB))
+            Assert.Equal(CStr(Plus3dB), SnmpGet("127.0.0.4", rows & 169))
+        Finally
+            SnmpSet("127.0.0.4", rows & 169, ZerodB)
+            SnmpSet("127.0.0.4", rows & 175, ZerodB)
+            OnUi(Sub() StartedMain().myformMasking.cmbGenNo.Text = "Generator A")
+        End Try
     End Sub
 
     <Fact>

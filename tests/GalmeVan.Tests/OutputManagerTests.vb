@@ -5,10 +5,10 @@ Public Class OutputManagerTests
     Private Const ZeroDb As Integer = 536870912
     Private Const Minus6Db As Integer = 269072847
 
-    ''' <summary>Selects the device in the main list and opens the output manager from the menu.</summary>
+    ''' <summary>Selects the device in the main list and opens the output manager from the Device menu.</summary>
     Private Function OpenOutputs(ByVal ip As String) As frmOutput
         Dim main = SelectDevice(ip)
-        main.OutputManagerToolStripMenuItem2_Click(Nothing, EventArgs.Empty)
+        ClickMenu(main.SoundmaskingToolStripMenuItem, main.OutputManagerToolStripMenuItem2)
         Return main.myformOutputMgr
     End Function
 
@@ -62,6 +62,60 @@ Public Class OutputManagerTests
             Assert.Equal(CStr(Minus6Db), SnmpGet(ip, oid))
         Finally
             SnmpSet(ip, oid, ZeroDb)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AfterModelsWithoutThemEachModelGetsBackItsLevelSliders()
+        Const speaker1 As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.988"    ' DS8000 v3 speaker 1 level
+        Const netOut1 As String = "1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.1039"    ' DS3008 v2 output 1 network out
+        Try
+            OnUi(Sub()
+                     ' A DS3002 v2 has no analog out on output 3, a DS3002 v1 no network out.
+                     Dim f = OpenOutputs("127.0.0.8")
+                     f.btn3.PerformClick()
+                     f.Close()
+                     OpenOutputs("127.0.0.6").Close()
+                     f = OpenOutputs("127.0.0.4")
+                     Events.Drag(f.ShapeContainer1, f.SliderAnalOut, 12)
+                 End Sub)
+            Threading.Thread.Sleep(600)
+            OnUi(Sub()
+                     StartedMain().myformOutputMgr.Close()
+                     Dim f = OpenOutputs("127.0.0.9")
+                     Events.Drag(f.ShapeContainer1, f.SliderNetOut, 12)
+                 End Sub)
+            Threading.Thread.Sleep(600)
+            OnUi(Sub() StartedMain().myformOutputMgr.Close())
+            Assert.NotEqual(CStr(ZeroDb), SnmpGet("127.0.0.4", speaker1))
+            Assert.NotEqual(CStr(ZeroDb), SnmpGet("127.0.0.9", netOut1))
+        Finally
+            SnmpSet("127.0.0.4", speaker1, ZeroDb)
+            SnmpSet("127.0.0.9", netOut1, ZeroDb)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WithOneToEightSameZoneSpeakerOnesZoneIsCopiedAndSaved()
+        Const location As String = "1.3.6.1.2.1.1.6.0"
+        Dim before = SnmpGet("127.0.0.4", location)
+        Module1.booVirtualZones = True ' the zones option of System Setup
+        Try
+            OnUi(Sub()
+                     Dim f = OpenOutputs("127.0.0.4")
+                     ' No window manager runs under Xvfb to activate the shown window.
+                     Raise(f, "Activated")
+                     Raise(f.chkVZSync, "Click")
+                     Raise(f.cbVZ1, "Click")
+                     f.cbVZ1.SelectedItem = "05"
+                     f.cbVZ1_A.SelectedItem = "C"
+                     f.btnSaveVzones.PerformClick()
+                     f.Close()
+                 End Sub)
+            Assert.Equal("OFFICE-003" & "05C05C05C05C05C05C05C05C", SnmpGet("127.0.0.4", location))
+        Finally
+            Module1.booVirtualZones = False
+            SnmpSet("127.0.0.4", location, before)
         End Try
     End Sub
 
