@@ -337,14 +337,7 @@ Partial Public Class frmOutput
             If DeviceMode = "DS3002 v2" Then
                 ' On DS3002 v2 the analog level controls are shown only for outputs 1 and 2. For
                 ' every other channel they are hidden.
-                If cmbOutCh.Text = "Output 1" Or cmbOutCh.Text = "Output 2" Then
-                    SliderAnalOut.Visible = True
-                    LineShapeAnalOut.Visible = True
-                    Label26.Visible = True
-                    lblAnLevel.Visible = True
-                    lblAnalogOut.Visible = True
-                    lblLevelAnal.Visible = True
-                Else
+                If cmbOutCh.Text <> "Output 1" And cmbOutCh.Text <> "Output 2" Then
                     SliderAnalOut.Visible = False
                     LineShapeAnalOut.Visible = False
                     Label26.Visible = False
