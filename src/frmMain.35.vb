@@ -631,6 +631,7 @@ Partial Public Class frmMain
         booAdjustAllEight = chkAllEight.Checked
         btnSpkrUp.Enabled = Not chkAllEight.Checked
         btnSpkrDown.Enabled = Not chkAllEight.Checked
+        btnMuteSpkr.Enabled = Not chkAllEight.Checked
     End Sub
 
     Private Sub chkAllEight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAllEight.Click

@@ -152,14 +152,19 @@ Public Class MainDeviceJobsTests
                                 Dim main = SelectDevice("127.0.0.4")
                                 ShowAdjustmentButtons(main)
                                 main.btnAdjustSpeaker.PerformClick()
+                                ' With "Speakers 1-8" ticked the label reads "1-8": mute can't be clicked.
+                                Raise(main.chkAllEight, "Click")
+                                Dim allEight = main.btnMuteSpkr.Enabled
+                                main.btnMuteSpkr.PerformClick()
+                                Raise(main.chkAllEight, "Click")
                                 main.btnMuteSpkr.PerformClick()
                                 Dim muted = SnmpGet("127.0.0.4", V3 & "988") & "|" & main.btnMuteSpkr.Text
                                 main.btnMuteSpkr.PerformClick()
                                 Dim unmuted = SnmpGet("127.0.0.4", V3 & "988") & "|" & main.btnMuteSpkr.Text
                                 main.btnDone.PerformClick()
-                                Return {muted, unmuted}
+                                Return {allEight.ToString(), muted, unmuted}
                             End Function)
-            Assert.Equal({"0|unmute", "638072152|mute"}, seen)
+            Assert.Equal({"False", "0|unmute", "638072152|mute"}, seen)
             Assert.Equal("536870912", SnmpGet("127.0.0.4", V3 & "989"))
         Finally
             SnmpSet("127.0.0.4", contact, original)
