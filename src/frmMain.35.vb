@@ -450,7 +450,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnAdjustSpeaker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdjustSpeaker.Click
+        Dim strConnectedIP As String = strIP
         StartAdjustMode(False, True)
+        ' The DS8000 arrows step through the list, which the search now fills with the DS8000s
+        ' only (boo8000sOnly); the connected one stays chosen, else the first DS8000.
+        RefreshNetwork()
+        ListBox_IP.SelectedItem = strConnectedIP
         lbl8000s.Text = strIP
         txtLoc.Text = strLocCode
         lblSpeakerNo.Text = "1"

@@ -137,6 +137,7 @@ Public Class MainDeviceJobsTests
                  Raise(main.btnMaskingUP, "Click")
                  Raise(main.btnSubmit, "Click")
                  Raise(main.btnDone, "Click")
+                 main.RefreshNetwork()   ' the speaker mode listed the DS8000s only
              End Sub)
         Assert.Equal("638072152", SnmpGet("127.0.0.4", V3 & "988"))
     End Sub
@@ -162,6 +163,7 @@ Public Class MainDeviceJobsTests
                                 main.btnMuteSpkr.PerformClick()
                                 Dim unmuted = SnmpGet("127.0.0.4", V3 & "988") & "|" & main.btnMuteSpkr.Text
                                 main.btnDone.PerformClick()
+                                main.RefreshNetwork()
                                 Return {allEight.ToString(), muted, unmuted}
                             End Function)
             Assert.Equal({"False", "0|unmute", "638072152|mute"}, seen)
@@ -170,6 +172,22 @@ Public Class MainDeviceJobsTests
             SnmpSet("127.0.0.4", contact, original)
             SnmpSet("127.0.0.4", V3 & "988", 536870912)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheSpeakerModeKeepsTheConnectedDs8000AndItsArrowsStepThroughDs8000sOnly()
+        Dim seen = OnUi(Function()
+                            Dim main = SelectDevice("127.0.0.5")   ' a DS3002 follows it in the list
+                            ShowAdjustmentButtons(main)
+                            main.btnAdjustSpeaker.PerformClick()
+                            Dim shown = main.lbl8000s.Text
+                            Raise(main.btn8000down, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                            shown &= "|" & main.lbl8000s.Text
+                            main.btnDone.PerformClick()
+                            main.RefreshNetwork()
+                            Return shown
+                        End Function)
+        Assert.Equal("127.0.0.5|127.0.0.5", seen)
     End Sub
 
     <Fact>
