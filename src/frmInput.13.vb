@@ -216,7 +216,7 @@ Partial Public Class frmInput
         End If
     End Sub
 
-    Private Sub Button1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseUp
+    Private Sub Button1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseUp, Button3.MouseUp
         Me.TimerButtons.Enabled = False
     End Sub
 
@@ -225,10 +225,6 @@ Partial Public Class frmInput
             booKillClick = True
             IncrementUp()
         End If
-    End Sub
-
-    Private Sub Button3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button3.MouseUp
-        Me.TimerButtons.Enabled = False
     End Sub
 
     ''' <summary>
@@ -244,7 +240,7 @@ Partial Public Class frmInput
         End If
     End Sub
 
-    Private Sub btnSelectLeft_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnSelectLeft.MouseUp
+    Private Sub btnSelectLeft_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnSelectLeft.MouseUp, btnSelectRight.MouseUp
         iTimerButtonID = 0
         Me.TimerButtons.Enabled = False
     End Sub
@@ -267,11 +263,6 @@ Partial Public Class frmInput
             Me.TimerButtons.Enabled = True
             StepHighlight(1)
         End If
-    End Sub
-
-    Private Sub btnSelectRight_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnSelectRight.MouseUp
-        iTimerButtonID = 0
-        Me.TimerButtons.Enabled = False
     End Sub
 
     Private Sub btnSelectRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectRight.Click

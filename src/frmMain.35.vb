@@ -739,16 +739,7 @@ Partial Public Class frmMain
             values = {150994944, -2126008811, 201326592, 715708}
         End If
         ' One base per speaker, as in SetDeviceValuesFromConfigFile.
-        Dim bases() As Integer = {1060, 1040, 1033, 1026, 1019, 1012, 1005, 998}
-        Dim offsets() As Integer = {0, 2, 1, 4}
-        Dim setMsg1 As New SetMessage
-        setMsg1.Community = "Private"
-        For Each b As Integer In bases
-            For n As Integer = 0 To 3
-                setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2." & (b + offsets(n)), New SimpleType.Integer(values(n))))
-            Next
-        Next
-        SendZoneSet(setMsg1, tIP, "PoE limiters")
+        SendZoneBlocks(tIP, {1060, 1040, 1033, 1026, 1019, 1012, 1005, 998}, {0, 2, 1, 4}, values, "PoE limiters")
     End Sub
 
     ''' <summary>
@@ -764,16 +755,21 @@ Partial Public Class frmMain
         Else
             values = {2116543617, 2138894959, 2147454210, 2147454210, 1, 1}   ' 60 Hz
         End If
-        Dim bases() As Integer = {836, 785, 734, 683, 632, 581}
-        Dim offsets() As Integer = {0, 3, 1, 4, 2, 5}
+        SendZoneBlocks(tIP, {836, 785, 734, 683, 632, 581}, {0, 3, 1, 4, 2, 5}, values, "input filters")
+    End Sub
+
+    ''' <summary>
+    ''' Sets, in one DS8000 v3 message, values(n) at the OID base + offsets(n) of every base.
+    ''' </summary>
+    Private Sub SendZoneBlocks(ByVal tIP As String, ByVal bases() As Integer, ByVal offsets() As Integer, ByVal values() As Integer, ByVal strWhat As String)
         Dim request As New SetMessage
         request.Community = "Private"
         For Each b As Integer In bases
-            For n As Integer = 0 To 5
+            For n As Integer = 0 To offsets.Length - 1
                 request.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2." & (b + offsets(n)), New SimpleType.Integer(values(n))))
             Next
         Next
-        SendZoneSet(request, tIP, "input filters")
+        SendZoneSet(request, tIP, strWhat)
     End Sub
 
     ''' <summary>
