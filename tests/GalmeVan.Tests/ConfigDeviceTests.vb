@@ -30,7 +30,8 @@ Public Class ConfigDeviceTests
 
     ''' <summary>
     ''' Double-clicks a label of the configuration window of the device; the frmSet it opens is
-    ''' answered by the given action once it shows. Returns the label's text afterwards.
+    ''' answered by the given action once it shows (OnUi, told None, leaves it open for that).
+    ''' Returns the label's text afterwards.
     ''' </summary>
     Private Shared Function Edit(ByVal ip As String, ByVal label As String, ByVal answer As Action(Of frmSet)) As String
         Return OnUi(Function()
@@ -50,7 +51,7 @@ Public Class ConfigDeviceTests
                         Dim text = target.Text
                         Close(config, AddressOf config.Close)
                         Return text
-                    End Function)
+                    End Function, DialogResult.None)
     End Function
 
     <Theory>
