@@ -42,7 +42,10 @@ Public Class MaskingEQTests
         Return value
     End Function
 
-    ''' <summary>Types the path into the file dialog that opens meanwhile and presses its Save/Open button.</summary>
+    ''' <summary>
+    ''' Types the path into the file dialog that opens meanwhile and presses its Save/Open button
+    ''' (OnUi, told None, leaves the dialog open for that).
+    ''' </summary>
     Private Sub InFileDialog(ByVal f As Form, ByVal path As String, ByVal action As Action)
         Dim done As Boolean = False
         Using t As New Threading.Timer(Sub() f.BeginInvoke(New Action(
@@ -56,7 +59,7 @@ Public Class MaskingEQTests
                     End If
                 Next
             End Sub)), Nothing, 50, 50)
-            OnUi(action)
+            OnUi(action, DialogResult.None)
         End Using
     End Sub
 
