@@ -54,7 +54,15 @@ Public Module TestHost
         Dim ready As New ManualResetEvent(False)
         Dim ui As New Thread(
             Sub()
-                Dim c As New Control()
+                Dim c As Control = Nothing
+                Try
+                    c = New Control()
+                Catch ex As TypeInitializationException
+                    ' Now and then Mono's X11 start opens no display under xvfb-run, and no window
+                    ' can open in this process then: it ends without results, which .ci/run runs again.
+                    Console.Error.WriteLine(ex.ToString())
+                    Environment.Exit(1)
+                End Try
                 c.CreateControl()
                 Dim handle = c.Handle
                 invoker = c
