@@ -56,12 +56,21 @@ Partial Public Class frmMain
             ' The v4 choice follows Module1.DeviceMode, not the type of the device in lbl8000s,
             ' and no speaker number is passed.
             If Module1.DeviceMode = "DS8000 v4" Then
-                AutoAdjustSpeaker_v4(sngChange)
+                If lblSpeakerNo.Text = "1-8" Then
+                    ' AutoAdjustSpeaker_v4 takes its speaker from lblSpeakerNo and its change from
+                    ' lbldBChange, which it signs after a set, so each speaker gets both again.
+                    For iDirection = 1 To 8
+                        lblSpeakerNo.Text = iDirection
+                        lbldBChange.Text = sngChange
+                        AutoAdjustSpeaker_v4(sngChange)
+                    Next
+                    lblSpeakerNo.Text = 1
+                Else
+                    AutoAdjustSpeaker_v4(sngChange)
+                End If
                 ' Only the speaker branches zero the pending dB change; the masking, group and
                 ' zone branches leave lbldBChange as it was.
                 lbldBChange.Text = 0
-                ' This needs a numeric lblSpeakerNo; the v4 path does not reset a "1-8" label the
-                ' way the branch below does.
                 lblCurrentSpeaker.Text = GetSpeakerLevel(lbl8000s.Text, CInt(lblSpeakerNo.Text))
             ElseIf lblSpeakerNo.Text = "1-8" Then
 

@@ -140,6 +140,25 @@ Public Class MainDeviceJobsTests
                  main.RefreshNetwork()   ' the speaker mode listed the DS8000s only
              End Sub)
         Assert.Equal("638072152", SnmpGet("127.0.0.4", V3 & "988"))
+        ' The DS8000 v4's speakers 1-8 up 1 dB, each by the chosen change; the label goes back to 1.
+        Dim speakers = {"576", "6", "974", "52", "4", "2", "50", "36"}
+        For Each speaker In speakers
+            SnmpSet("127.0.0.5", V4 & speaker, 9490626)
+        Next
+        Dim label = OnUi(Function()
+                             Dim main = SelectDevice("127.0.0.5")
+                             Raise(main.btnAdjustSpeaker, "Click")
+                             Raise(main.chkAllEight, "Click")
+                             Raise(main.btnMaskingUP, "Click")
+                             Raise(main.btnMaskingUP, "Click")
+                             Raise(main.btnSubmit, "Click")
+                             Dim shown = main.lblSpeakerNo.Text
+                             Raise(main.btnDone, "Click")
+                             main.RefreshNetwork()
+                             Return shown
+                         End Function)
+        Assert.Equal("1", label)
+        Assert.All(speakers, Sub(speaker) Assert.Equal("10648658", SnmpGet("127.0.0.5", V4 & speaker)))
     End Sub
 
     <Fact>
