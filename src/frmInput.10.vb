@@ -460,6 +460,7 @@ Partial Public Class frmInput
         Dim lgbrush As Brush
         lgbrush = New LinearGradientBrush(rec, Color.WhiteSmoke, Color.SteelBlue, LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(lgbrush, rec)
+        lgbrush.Dispose()
 
         ' Runs before the labels are placed, because their positions are read from the line shapes
         ' that this call may move.
@@ -831,7 +832,10 @@ Partial Public Class frmInput
     Private Sub btnDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDefault.Click
         TrkThreshold.Value = 49
         trkRatio.Value = 50
+        TxtRatio.Text = " " & trkRatio.Value & ":1"
+        txtRatioMon.Text = RatioPos2Val(trkRatio.Value)
         trkSoftKnee.Value = 6
+        txtSoftKnee.Text = Format(trkSoftKnee.Value / 2, "##.#") & " dB"
         trkAttack.Value = 1
         txtAttack.Text = "1 ms"
 
