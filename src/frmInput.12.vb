@@ -150,7 +150,7 @@ Partial Public Class frmInput
             End If
             txt4EQ6.Text = cnvEQSlider(Rec6.Location.Y)
         ElseIf dragging = 23 Then
-            If Rec7.Location.Y >= 27 And Rec6.Location.Y <= 87 Then
+            If Rec7.Location.Y >= 27 And Rec7.Location.Y <= 87 Then
                 Rec7.Location = New Point(oldShapePosition.X, oldShapePosition.Y + MouseDownY1)
             End If
             If Rec7.Location.Y <= 27 Then
