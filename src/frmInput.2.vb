@@ -38,10 +38,11 @@ Partial Public Class frmInput
         End If
     End Sub
     ''' <summary>
-    ''' Closing is cancelled and the form hidden, so the same instance and its control values
+    ''' A user close is cancelled and the form hidden, so the same instance and its control values
     ''' survive for the next show.
     ''' </summary>
     Private Sub frmInput_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Return
         ' cancel closing form and hide
         TimerIn1.Enabled = False
         ' This flag must be cleared before the all-forms-inactive test below, or that test could
