@@ -432,8 +432,8 @@ Partial Public Class frmInput
         Catch ex As Exception
             ' Any exception ends here, including a converted value outside a trackbar's Minimum to
             ' Maximum range. Controls set earlier in the list keep their new values, and the
-            ' exception text is not shown.
-            MsgBox("There was an error in GetInputs: ")
+            ' exception text is shown.
+            MsgBox("There was an error in GetInputs: " & ex.Message)
         End Try
 
     End Sub
