@@ -242,7 +242,7 @@ Partial Public Class frmInput
         ElseIf ltmpValue = 4 Then
             RatioPos2Val = -1610612736
         ElseIf ltmpValue = 5 Then
-            RatioPos2Val = -1789569706
+            RatioPos2Val = -1717986918
         ElseIf ltmpValue = 6 Then
             RatioPos2Val = -1789569706
         ElseIf ltmpValue = 7 Then
@@ -250,7 +250,7 @@ Partial Public Class frmInput
         ElseIf ltmpValue = 8 Then
             RatioPos2Val = -1879048192
         ElseIf ltmpValue = 9 Then
-            RatioPos2Val = 37748736
+            RatioPos2Val = -1908874353
         ElseIf ltmpValue = 10 Then
             RatioPos2Val = -1932735283
         ElseIf ltmpValue = 11 Then

@@ -106,7 +106,7 @@ Public Class InputTests
     <InlineData("127.0.0.8", DS300xV2, 906, 563, 897)>
     <InlineData("127.0.0.9", DS300xV2, 906, 563, 897)>
     Public Sub MovingSlidersButtonsAndTrackBarsWritesTheInput(ByVal ip As String, ByVal table As String, ByVal band As Integer, ByVal level As Integer, ByVal threshold As Integer)
-        Dim oids = {table & band, table & (band + 6), table & level, table & If(threshold > 0, threshold, band)}
+        Dim oids = {table & band, table & (band + 6), table & level, table & If(threshold > 0, threshold, band), table & If(threshold > 0, threshold + 2, band)}
         Restoring(ip, oids,
             Sub()
                 SnmpSet(ip, oids(1), Plus6dB)
@@ -121,6 +121,7 @@ Public Class InputTests
                              Drag(form.ShapeContainer3, form.RectangleShape9, -12)
                              Drag(form.ShapeContainer3, form.SliderInputLevel, -100)
                              Scroll(form.TrkThreshold, 45)
+                             Scroll(form.trkRatio, 5)
                          End If
                          Raise(form.Button1, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                          Raise(form.Button1, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
@@ -132,6 +133,7 @@ Public Class InputTests
                 Assert.Equal(Flat.ToString(), SnmpGet(ip, oids(1)))
                 Assert.Equal("400690383", SnmpGet(ip, oids(2)))
                 If threshold > 0 Then Assert.Equal(Threshold2dB.ToString(), SnmpGet(ip, oids(3)))
+                If threshold > 0 Then Assert.Equal("-1717986918", SnmpGet(ip, oids(4)))   ' 5:1
             End Sub)
     End Sub
 
