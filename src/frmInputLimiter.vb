@@ -275,10 +275,10 @@ Public Class frmInputLimiter
                     InLimiterMeter.Height = 20
                 ElseIf CurrentValue >= 1375559788 And CurrentValue <= 1605325156 Then
                     InLimiterMeter.Height = 35
-                ElseIf CurrentValue >= 1116475416 And CurrentValue <= 1459937659 Then
-                    InLimiterMeter.Height = 40
                 ElseIf CurrentValue >= 1157788064 And CurrentValue <= 1288222996 Then
                     InLimiterMeter.Height = 45
+                ElseIf CurrentValue >= 1116475416 And CurrentValue <= 1459937659 Then
+                    InLimiterMeter.Height = 40
                 ElseIf CurrentValue >= 1035459648 And CurrentValue <= 1129075565 Then
                     InLimiterMeter.Height = 50
                 ElseIf CurrentValue >= 939323429 And CurrentValue <= 1121901173 Then
@@ -325,9 +325,12 @@ Public Class frmInputLimiter
 
         Catch ex As Exception
             ' Any exception, such as a failed send or an index past thevalue, ends here with a
-            ' message box. The polling timer keeps running, so a lasting fault shows the message
-            ' again on later ticks.
+            ' message box. The polling timer is paused while the box is open and then resumes, so
+            ' a lasting fault shows the message again on later ticks.
+            Dim booMeterWasOn As Boolean = TimerInCompMeter.Enabled
+            TimerInCompMeter.Enabled = False
             MsgBox("Catch error with Get PoE Meter operation: " & Err.Description)
+            TimerInCompMeter.Enabled = booMeterWasOn
         End Try
     End Sub
 
@@ -600,10 +603,10 @@ Public Class frmInputLimiter
             ThresholdPos2Val = &H0
             txtThreshHold.Text = "0 dB"
         ElseIf ltmpValue = 42 Then
-            ThresholdPos2Val = &H800000
+            ThresholdPos2Val = &H400000
             txtThreshHold.Text = "0.5 dB"
         ElseIf ltmpValue = 43 Then
-            ThresholdPos2Val = &HC00000
+            ThresholdPos2Val = &H800000
             txtThreshHold.Text = "1.0 dB"
         ElseIf ltmpValue = 44 Then
             ThresholdPos2Val = &HC00000
@@ -790,7 +793,7 @@ Public Class frmInputLimiter
             txtThreshHold.Text = "-14.5 dB"
         ElseIf ltmpValue = &HF9000000 Then
             ThresholdVal2Pos = 13
-            txtThreshHold.Text = "-14.0dB"
+            txtThreshHold.Text = "-14.0 dB"
         ElseIf ltmpValue = &HF9400000 Then
             ThresholdVal2Pos = 14
             txtThreshHold.Text = "-13.5 dB"
@@ -875,10 +878,10 @@ Public Class frmInputLimiter
         ElseIf ltmpValue = &H0 Then
             ThresholdVal2Pos = 41
             txtThreshHold.Text = "0 dB"
-        ElseIf ltmpValue = &H800000 Then
+        ElseIf ltmpValue = &H400000 Then
             ThresholdVal2Pos = 42
             txtThreshHold.Text = "0.5 dB"
-        ElseIf ltmpValue = &HC00000 Then
+        ElseIf ltmpValue = &H800000 Then
             ThresholdVal2Pos = 43
             txtThreshHold.Text = "1.0 dB"
         ElseIf ltmpValue = &HC00000 Then

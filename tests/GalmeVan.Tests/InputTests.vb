@@ -195,10 +195,14 @@ Public Class InputTests
                                       Return value
                                   End Function)
                 WaitSent(Function() booNetLimiterDirty)
+                Dim atZero = SnmpGet("127.0.0.3", oid)
+                OnUi(Sub() Scroll(form.TrkThreshold, 43))   ' 1.0 dB, two half-decibel steps up
+                WaitSent(Function() booNetLimiterDirty)
                 OnUi(Sub() form.Button2.PerformClick())
                 Assert.Empty(Dialogs)
                 Assert.Equal(45, loaded)
-                Assert.Equal("0", SnmpGet("127.0.0.3", oid))
+                Assert.Equal("0", atZero)
+                Assert.Equal(CStr(&H800000), SnmpGet("127.0.0.3", oid))
             End Sub)
     End Sub
 
