@@ -114,7 +114,7 @@ Partial Public Class frmMain
                 sysErrorCount = sysErrorCount + 1
             End If
         Catch ex As Exception
-
+            sysErrorCount = sysErrorCount + 1
         End Try
 
     End Sub
@@ -227,7 +227,7 @@ Partial Public Class frmMain
                 sysErrorCount = sysErrorCount + 1
             End If
         Catch ex As Exception
-
+            sysErrorCount = sysErrorCount + 1
         End Try
 
     End Sub
