@@ -14,8 +14,8 @@ Partial Public Class frmMain
         Dim request As GetMessage, response As ResponseMessage
         Dim appms As Integer
         Dim inpksoft As Integer
-        ' Any exception in the poll is caught and dropped. The meters keep their last widths, and
-        ' sysErrorCount is not incremented, unlike the SNMP error-status path.
+        ' Any exception in the poll is caught and counted in sysErrorCount, as the SNMP
+        ' error-status path is. The meters keep their last widths.
         Try
             'Read Meters From Connected Device
             Manager = New Dart.Snmp.ManagerSlave(Me.Manager1)
@@ -287,10 +287,10 @@ Partial Public Class frmMain
                         myformInputMgr.CompMeter.Height = 20     '3.67 1dB
                     ElseIf appms >= 1375559788 And appms <= 1605325156 Then
                         myformInputMgr.CompMeter.Height = 35     '3.67 1dB
-                    ElseIf appms >= 1116475416 And appms <= 1459937659 Then
-                        myformInputMgr.CompMeter.Height = 40     '3.67 1dB
                     ElseIf appms >= 1157788064 And appms <= 1288222996 Then
                         myformInputMgr.CompMeter.Height = 45     '3.67 1dB
+                    ElseIf appms >= 1116475416 And appms <= 1459937659 Then
+                        myformInputMgr.CompMeter.Height = 40     '3.67 1dB
                     ElseIf appms >= 1035459648 And appms <= 1129075565 Then
                         myformInputMgr.CompMeter.Height = 50     '3.67 1dB
                     ElseIf appms >= 939323429 And appms <= 1121901173 Then
@@ -324,7 +324,7 @@ Partial Public Class frmMain
                 sysErrorCount = sysErrorCount + 1
             End If
         Catch ex As Exception
-
+            sysErrorCount = sysErrorCount + 1
         End Try
     End Sub
 
