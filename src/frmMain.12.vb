@@ -195,10 +195,10 @@ Partial Public Class frmMain
                         myformInputMgr.CompMeter.Height = 20
                     ElseIf privReduction >= 1375559788 And privReduction <= 1605325156 Then
                         myformInputMgr.CompMeter.Height = 35
-                    ElseIf privReduction >= 1116475416 And privReduction <= 1459937659 Then
-                        myformInputMgr.CompMeter.Height = 40
                     ElseIf privReduction >= 1157788064 And privReduction <= 1288222996 Then
                         myformInputMgr.CompMeter.Height = 45
+                    ElseIf privReduction >= 1116475416 And privReduction <= 1459937659 Then
+                        myformInputMgr.CompMeter.Height = 40
                     ElseIf privReduction >= 1035459648 And privReduction <= 1129075565 Then
                         myformInputMgr.CompMeter.Height = 50
                     ElseIf privReduction >= 939323429 And privReduction <= 1121901173 Then
@@ -229,14 +229,14 @@ Partial Public Class frmMain
                 End If
 
             Else
-                ' Only a response that carries an error status is counted here, and the meters
-                ' keep their last drawn sizes. An exception anywhere in the poll goes to the empty
-                ' Catch below and is not counted.
+                ' A response that carries an error status is counted here, and the meters
+                ' keep their last drawn sizes. An exception anywhere in the poll goes to the
+                ' Catch below and is counted there.
                 sysErrorCount = sysErrorCount + 1
             End If
 
         Catch ex As Exception
-
+            sysErrorCount = sysErrorCount + 1
         End Try
 
     End Sub
@@ -349,10 +349,10 @@ Partial Public Class frmMain
                         myformInputMgr.CompMeter.Height = 20
                     ElseIf privReduction >= 1375559788 And privReduction <= 1605325156 Then
                         myformInputMgr.CompMeter.Height = 35
-                    ElseIf privReduction >= 1116475416 And privReduction <= 1459937659 Then
-                        myformInputMgr.CompMeter.Height = 40
                     ElseIf privReduction >= 1157788064 And privReduction <= 1288222996 Then
                         myformInputMgr.CompMeter.Height = 45
+                    ElseIf privReduction >= 1116475416 And privReduction <= 1459937659 Then
+                        myformInputMgr.CompMeter.Height = 40
                     ElseIf privReduction >= 1035459648 And privReduction <= 1129075565 Then
                         myformInputMgr.CompMeter.Height = 50
                     ElseIf privReduction >= 939323429 And privReduction <= 1121901173 Then
@@ -381,13 +381,13 @@ Partial Public Class frmMain
                 End If
 
             Else
-                ' Only responses with an error status are counted, and exceptions end the poll in
-                ' the empty Catch.
+                ' Responses with an error status are counted here, and exceptions end the poll in
+                ' the Catch, which counts them too.
                 sysErrorCount = sysErrorCount + 1
             End If
 
         Catch ex As Exception
-
+            sysErrorCount = sysErrorCount + 1
         End Try
 
     End Sub
