@@ -219,8 +219,8 @@ Partial Public Class frmMain
                 End If
 
                 If booInputActive = True Then
-                    vb = iMeterLevels(29)
-                    vc = iMeterLevels(30)
+                    vb = iMeterLevels(23)
+                    vc = iMeterLevels(24)
                     ' vc picks which range label is lit: 0 lights Below in green, 1 lights Knee in
                     ' yellow, and any other value lights Above in red. The other two labels go
                     ' grey.
@@ -253,10 +253,10 @@ Partial Public Class frmMain
                         myformInputMgr.compMeter.Height = 20
                     ElseIf vb >= 1375559788 And vb <= 1605325156 Then
                         myformInputMgr.compMeter.Height = 35
-                    ElseIf vb >= 1116475416 And vb <= 1459937659 Then
-                        myformInputMgr.compMeter.Height = 40
                     ElseIf vb >= 1157788064 And vb <= 1288222996 Then
                         myformInputMgr.compMeter.Height = 45
+                    ElseIf vb >= 1116475416 And vb <= 1459937659 Then
+                        myformInputMgr.compMeter.Height = 40
                     ElseIf vb >= 1035459648 And vb <= 1129075565 Then
                         myformInputMgr.compMeter.Height = 50
                     ElseIf vb >= 939323429 And vb <= 1121901173 Then
