@@ -792,7 +792,7 @@ Partial Public Class frmMain
                 SetRequest2.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.836", New SimpleType.Integer(newOutPutValues(62))))
                 SetRequest2.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.837", New SimpleType.Integer(newOutPutValues(63))))
                 SetRequest2.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.838", New SimpleType.Integer(newOutPutValues(64))))
-                SetRequest2.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.829", New SimpleType.Integer(newOutPutValues(65))))
+                SetRequest2.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.839", New SimpleType.Integer(newOutPutValues(65))))
                 ' Index 66 maps to arc 870, the last binding of batch 2.
                 SetRequest2.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.870", New SimpleType.Integer(newOutPutValues(66))))
 
@@ -1043,9 +1043,10 @@ Partial Public Class frmMain
 
         Catch
 
-            ' Any exception from the branches above ends here. It only shows a message:
-            ' booFileLoadError is not set, and nothing undoes batches that were already answered.
+            ' Any exception from the branches above ends here. It shows a message and sets
+            ' booFileLoadError, and nothing undoes batches that were already answered.
             MsgBox("error in Output file to values " & Err.Description)
+            booFileLoadError = True
         End Try
 
     End Sub

@@ -4,6 +4,7 @@ Imports GalmeVan
 ' device stand-ins and read back from them.
 Public Class MainDeviceJobsTests
     Private Const Modified As String = "1.3.6.1.4.1.2680.1.1.10.1.2.0"
+    Private Const V2 As String = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2."
     Private Const V3 As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2."
     Private Const V4 As String = "1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2."
 
@@ -30,15 +31,36 @@ Public Class MainDeviceJobsTests
     End Sub
 
     <Fact>
-    Public Sub AProfileSavedThenLoadedRestoresTheMaskingLevels()
+    Public Sub AProfileSavedThenLoadedRestoresTheLevels()
+        ' Besides masking levels: the last output level of the DS8000 v2 (.839), one of its inputs
+        ' (.711) and one DS3002 v2 input (.567), each only on its own object.
+        Const ds3002v2Input As String = "1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.567"
         SnmpSet("127.0.0.4", V3 & "413", 10052981)
         SnmpSet("127.0.0.5", V4 & "576", 8959729)
+        SnmpSet("127.0.0.3", V2 & "839", 8959729)
+        SnmpSet("127.0.0.3", V2 & "711", 8959729)
+        SnmpSet("127.0.0.8", ds3002v2Input, 8959729)
         OnUi(Sub() Raise(StartedMain().SavePreset3ToolStripMenuItem1, "Click"))
         SnmpSet("127.0.0.4", V3 & "413", 9490626)
         SnmpSet("127.0.0.5", V4 & "576", 9490626)
-        OnUi(Sub() Raise(StartedMain().LoadPreset3ToolStripMenuItem, "Click"))
-        Assert.Equal("10052981", SnmpGet("127.0.0.4", V3 & "413"))
-        Assert.Equal("8959729", SnmpGet("127.0.0.5", V4 & "576"))
+        For Each oid In {V2 & "839", V2 & "711"}
+            SnmpSet("127.0.0.3", oid, 536870912)
+        Next
+        SnmpSet("127.0.0.8", ds3002v2Input, 536870912)
+        Try
+            OnUi(Sub() Raise(StartedMain().LoadPreset3ToolStripMenuItem, "Click"))
+            Assert.Equal("10052981", SnmpGet("127.0.0.4", V3 & "413"))
+            Assert.Equal("8959729", SnmpGet("127.0.0.5", V4 & "576"))
+            Assert.Equal("8959729", SnmpGet("127.0.0.3", V2 & "839"))
+            Assert.Equal("536870912", SnmpGet("127.0.0.3", V2 & "829"))
+            Assert.Equal("8959729", SnmpGet("127.0.0.3", V2 & "711"))
+            Assert.Equal("8959729", SnmpGet("127.0.0.8", ds3002v2Input))
+        Finally
+            For Each oid In {V2 & "829", V2 & "839", V2 & "711"}
+                SnmpSet("127.0.0.3", oid, 536870912)
+            Next
+            SnmpSet("127.0.0.8", ds3002v2Input, 536870912)
+        End Try
     End Sub
 
     <Fact>
