@@ -89,7 +89,7 @@ Partial Public Class frmMain
             Else
                 ' MsgBox is modal, so the next batch is not requested until the message is closed.
                 ' A rejected batch shows one message, so this branch can show up to four.
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseD.ErrorStatus.ToString())
             End If
             ' Second batch: 26 OIDs into slots 29-54. The 9th OID (.1035) goes to slot 37 and the
             ' 22nd (.1036) to slot 50.
@@ -135,7 +135,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseH.ErrorStatus.ToString())
             End If
             ' Third batch: 26 OIDs into slots 57-82. .1037 goes to slot 65 and .1038 to slot 78.
             Dim responseP As Dart.Snmp.ResponseMessage
@@ -178,7 +178,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseP.ErrorStatus.ToString())
             End If
             ' Fourth batch: 26 OIDs into slots 85-110. .1039 goes to slot 93 and .1040 to slot
             ' 106.
@@ -222,7 +222,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseL.ErrorStatus.ToString())
             End If
         ElseIf tmpDeviceMode = "DS3008 v2" Or tmpDeviceMode = "DS3002 v2" Then
             Dim responseA As Dart.Snmp.ResponseMessage
@@ -269,7 +269,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseA.ErrorStatus.ToString())
             End If
             ' Slots 29-56. The out-of-run OIDs .1065, .1041, .1066 and .1042 land in slots 37, 42,
             ' 51 and 56.
@@ -315,7 +315,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseB.ErrorStatus.ToString())
             End If
             ' Slots 57-84. The out-of-run OIDs .1067, .1043, .1068 and .1044 land in slots 65, 70,
             ' 79 and 84.
@@ -361,7 +361,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseC.ErrorStatus.ToString())
             End If
             ' Slots 85-112. The out-of-run OIDs .1069, .1045, .1070 and .1046 land in slots 93,
             ' 98, 107 and 112.
@@ -407,7 +407,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseD.ErrorStatus.ToString())
             End If
         ElseIf tmpDeviceMode = "DS8000 v1" Then
             Dim responseP As Dart.Snmp.ResponseMessage
@@ -452,7 +452,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseP.ErrorStatus.ToString())
             End If
             ' Slots 29-54. .977 goes to slot 41 and .978 to slot 54, and .907 is not requested.
             Dim responseA As Dart.Snmp.ResponseMessage
@@ -495,7 +495,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseA.ErrorStatus.ToString())
             End If
             ' Slots 57-82. .979 goes to slot 69 and .980 to slot 82, and .933 is not requested.
             Dim responseB As Dart.Snmp.ResponseMessage
@@ -538,7 +538,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseB.ErrorStatus.ToString())
             End If
             ' Slots 85-110. .981 goes to slot 97 and .982 to slot 110, and .959 is not requested.
             Dim responseC As Dart.Snmp.ResponseMessage
@@ -581,7 +581,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseC.ErrorStatus.ToString())
             End If
         ElseIf tmpDeviceMode = "DS8000 v2" Then
             Dim responseP As Dart.Snmp.ResponseMessage
@@ -633,7 +633,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseP.ErrorStatus.ToString())
             End If
             ' Slots 34-66. .868, .869 and .870 land in slots 44, 55 and 66.
             Dim responseA As Dart.Snmp.ResponseMessage
@@ -686,7 +686,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseA.ErrorStatus.ToString())
             End If
             ' Slots 67-88. .871 goes to slot 77 and .872 to slot 88.
             Dim responseB As Dart.Snmp.ResponseMessage
@@ -725,7 +725,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseB.ErrorStatus.ToString())
             End If
         ElseIf tmpDeviceMode = "DS8000 v3" Then
             Dim responseP As Dart.Snmp.ResponseMessage
@@ -783,7 +783,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseP.ErrorStatus.ToString())
             End If
             ' Slots 40-78. .991, .992 and .993 land in slots 52, 65 and 78.
             Dim responseA As Dart.Snmp.ResponseMessage
@@ -841,7 +841,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseA.ErrorStatus.ToString())
             End If
             ' Slots 79-104. .994 goes to slot 91 and .995 to slot 104.
             Dim responseB As Dart.Snmp.ResponseMessage
@@ -885,7 +885,7 @@ Partial Public Class frmMain
                     holdOIDValues = holdOIDValues + 1
                 Next
             Else
-                MsgBox("Error in OutputValues to Array " & Err.Description)
+                MsgBox("Error in OutputValues to Array " & responseB.ErrorStatus.ToString())
             End If
         End If
     End Sub
