@@ -369,7 +369,7 @@ Partial Public Class frmMain
                 SetMessage3.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.715", New Dart.Snmp.SimpleType.Integer(newInputValues(66))))
                 SetMessage3.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.714", New Dart.Snmp.SimpleType.Integer(newInputValues(67))))
                 SetMessage3.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.718", New Dart.Snmp.SimpleType.Integer(newInputValues(68))))
-                SetMessage3.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.767", New Dart.Snmp.SimpleType.Integer(newInputValues(69))))
+                SetMessage3.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.567", New Dart.Snmp.SimpleType.Integer(newInputValues(69))))
                 SetMessage3.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.710", New Dart.Snmp.SimpleType.Integer(newInputValues(70))))
                 SetMessage3.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.682", New Dart.Snmp.SimpleType.Integer(newInputValues(71))))
                 SetMessage3.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.688", New Dart.Snmp.SimpleType.Integer(newInputValues(72))))
@@ -565,7 +565,8 @@ Partial Public Class frmMain
                 SetMessage1.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.675", New Dart.Snmp.SimpleType.Integer(newInputValues(9))))
                 SetMessage1.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.681", New Dart.Snmp.SimpleType.Integer(newInputValues(10))))
                 SetMessage1.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.687", New Dart.Snmp.SimpleType.Integer(newInputValues(11))))
-                SetMessage1.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.687", New Dart.Snmp.SimpleType.Integer(newInputValues(12))))
+                ' .711 takes slot 12, which repeated .687 before, so saved files keep slots 13-15.
+                SetMessage1.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.711", New Dart.Snmp.SimpleType.Integer(newInputValues(12))))
                 SetMessage1.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.693", New Dart.Snmp.SimpleType.Integer(newInputValues(13))))
                 SetMessage1.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.699", New Dart.Snmp.SimpleType.Integer(newInputValues(14))))
                 SetMessage1.Variables.Add(New Dart.Snmp.Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.705", New Dart.Snmp.SimpleType.Integer(newInputValues(15))))
@@ -745,6 +746,7 @@ Partial Public Class frmMain
             ' Reached from any batch in any branch, so this message cannot say which batch failed.
             ' Batches sent before the exception stay applied on the device.
             MsgBox("error in input file to variables " + Err.Description)
+            booFileLoadError = True
 
         End Try
 
