@@ -92,7 +92,7 @@ Partial Public Class frmMain
             Else
                 ' Reports the failed batch and carries on. No exception leaves this method from
                 ' here, and the caller gets no other sign that this block was not refreshed.
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response.ErrorStatus.ToString())
             End If
 
             ' Second batch, 26 OIDs in the same grouping pattern as the first. It is written from
@@ -140,7 +140,7 @@ Partial Public Class frmMain
                     iCounter2 = iCounter2 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response2.ErrorStatus.ToString())
             End If
 
             ' Third batch of 26, written from slot 57.
@@ -187,7 +187,7 @@ Partial Public Class frmMain
                     iCounter3 = iCounter3 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response3.ErrorStatus.ToString())
             End If
 
             ' Fourth batch of 26, written from slot 85. It is the last block for these models and
@@ -235,7 +235,7 @@ Partial Public Class frmMain
                     iCounter4 = iCounter4 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response4.ErrorStatus.ToString())
             End If
 
         ElseIf tmpDeviceMode = "DS3008 v2" Or tmpDeviceMode = "DS3002 v2" Then
@@ -294,7 +294,7 @@ Partial Public Class frmMain
 
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response1.ErrorStatus.ToString())
             End If
 
             ' Second batch of 28, written to slots 29-56.
@@ -344,7 +344,7 @@ Partial Public Class frmMain
                     iCounter2 = iCounter2 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response2.ErrorStatus.ToString())
             End If
 
             ' Third batch of 28, written to slots 57-84.
@@ -363,7 +363,7 @@ Partial Public Class frmMain
             _Message3.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.715"))
             _Message3.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.714"))
             _Message3.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.718"))
-            _Message3.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.767"))
+            _Message3.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.567"))
             _Message3.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.710"))
             _Message3.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.682"))
             _Message3.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.688"))
@@ -392,7 +392,7 @@ Partial Public Class frmMain
                     iCounter3 = iCounter3 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response3.ErrorStatus.ToString())
             End If
 
             ' Fourth and last batch of 28, written to slots 85-112. Slot 112 is the highest index
@@ -441,7 +441,7 @@ Partial Public Class frmMain
                     iCounter4 = iCounter4 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response4.ErrorStatus.ToString())
             End If
         ElseIf tmpDeviceMode = "DS8000 v1" Then
             ' Layout for this model: two batches of 28 values, written to slots 1-28 and 29-56.
@@ -494,7 +494,7 @@ Partial Public Class frmMain
                     iCounter1 = iCounter1 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response1.ErrorStatus.ToString())
             End If
 
             ' Second and last batch for this model, 28 values written to slots 29-56.
@@ -544,7 +544,7 @@ Partial Public Class frmMain
                     iCounter2 = iCounter2 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response2.ErrorStatus.ToString())
             End If
 
         ElseIf tmpDeviceMode = "DS8000 v2" Then
@@ -567,7 +567,8 @@ Partial Public Class frmMain
             _Message1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.675"))
             _Message1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.681"))
             _Message1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.687"))
-            _Message1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.687"))
+            ' .711 takes slot 12, which repeated .687 before, so saved files keep slots 13-15.
+            _Message1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.711"))
             _Message1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.693"))
             _Message1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.699"))
             _Message1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.705"))
@@ -603,7 +604,7 @@ Partial Public Class frmMain
 
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response1.ErrorStatus.ToString())
             End If
 
             ' Second batch of 32 values, written to slots 33-64.
@@ -661,7 +662,7 @@ Partial Public Class frmMain
                     iCounter2 = iCounter2 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response2.ErrorStatus.ToString())
             End If
         ElseIf tmpDeviceMode = "DS8000 v3" Then
             ' Layout for this model: a batch of 32 values written to slots 1-32, then a batch of
@@ -717,7 +718,7 @@ Partial Public Class frmMain
 
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response1.ErrorStatus.ToString())
             End If
 
             ' Second batch of 18 values, written to slots 33-50.
@@ -758,7 +759,7 @@ Partial Public Class frmMain
                     iCounter2 = iCounter2 + 1
                 Next
             Else
-                MsgBox("Error in InputValues to Array " & Err.Description)
+                MsgBox("Error in InputValues to Array " & _Response2.ErrorStatus.ToString())
             End If
 
         End If
