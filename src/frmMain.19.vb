@@ -109,8 +109,7 @@ Partial Public Class frmMain
             'write to programming file
             SetDirty(strCurrent8000value)
 
-            If (InStr(lbldBChange.Text, "-") <> 0) Then
-                lbldBChange.Text = "-" & lbldBChange.Text
+            If (InStr(lbldBChange.Text, "-") <> 0) Or (InStr(lbldBChange.Text, "+") <> 0) Then
             Else
                 lbldBChange.Text = "+" & lbldBChange.Text
             End If
@@ -145,6 +144,7 @@ Partial Public Class frmMain
         For i = 0 To Me.ListBox_IP.Items.Count - 1
             ' Slot numbers are counted per device, so the counter starts again for each address.
             intCounter = 0
+            strCurrent8000value = ""
             strIP8000value = ListBox_IP.Items(i)
 
             'get 8000 internal data
@@ -185,6 +185,7 @@ Partial Public Class frmMain
                     'Create a new response variable in order to get the value
                     mgr2 = New ManagerSlave(Me.Manager1)
                     msg = New GetMessage
+                    strMuteFlag = "00"
 
                     ' intCounter runs from 1 to 8, one branch for each of the eight object IDs in
                     ' this table.
@@ -217,7 +218,7 @@ Partial Public Class frmMain
 
                         ' The first row of SpeakerLevelValues whose column 1 equals the level
                         ' supplies the row number to store. If no row matches, strMuteFlag keeps
-                        ' its last value, which is "00" before any match.
+                        ' the value "00" set for this slot.
                         For Counter = 1 To 77
                             If SpeakerLevelValues(Counter, 1) = lngCurrentValue Then
                                 strMuteFlag = Counter
@@ -295,6 +296,7 @@ Partial Public Class frmMain
 
         For i = 0 To Me.ListBox_IP.Items.Count - 1
             intCounter = 0
+            strCurrent8000value = ""
             strIP8000value = ListBox_IP.Items(i)
 
             'get 8000 internal data
@@ -397,6 +399,7 @@ Partial Public Class frmMain
 
         For i = 0 To Me.ListBox_IP.Items.Count - 1
             intCounter = 0
+            strCurrent8000value = ""
             strIP8000value = ListBox_IP.Items(i)
 
             'get 8000 internal data
