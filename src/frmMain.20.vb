@@ -40,6 +40,7 @@ Partial Public Class frmMain
             ' Only one variable is requested, so the loop below yields a single zone list.
             gm1.Variables.Add(Manager1.Mib.CreateVariable(CType(48, NodeName)))
             resp1 = m1.GetResponse(gm1, IPofZoneSPK)
+            tmpString = ""
 
             If resp1.ErrorStatus = ErrorStatus.NoError Then
                 For Each varItem As Variable In resp1.Variables
