@@ -95,10 +95,10 @@ Partial Public Class frmMain
                 objGetMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.50"))
                 objGetMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.55.25.48.5.15.4.2.1.2.36"))
             Else
-                ' An unknown variant ends the whole run. Devices after this one are not processed,
-                ' and the cursor reset and summary at the end are skipped.
+                ' An unknown variant skips this device. Devices after this one are still processed,
+                ' and the cursor reset and summary at the end still run.
                 MsgBox("error in AutoAdjustZone module.", MsgBoxStyle.Critical, "SoldevanPro")
-                Exit Sub
+                Continue For
             End If
 
             ' The values are matched to levels only by their position in the response. This relies
@@ -163,9 +163,10 @@ Partial Public Class frmMain
                     intVarBind = intVarBind + 1
                 Next
             Else
-                ' A read error does not skip this device. The adjust and write steps below still
+                ' A read error skips this device. The adjust and write steps below do not
                 ' run for it.
                 MsgBox("an error was encountered reading device: " & strDeviceIP, MsgBoxStyle.Critical, "Privacy Manager")
+                Continue For
             End If
 
             'adjust current sensitivities according to dBChange and selected zone
@@ -428,17 +429,23 @@ Partial Public Class frmMain
                 ' loop moves on to the next.
                 objResponseMessage = SnmpSlave.GetResponse(objSetMessage, strDeviceIP)
                 If objResponseMessage.ErrorStatus = 0 Then
-                    ' booMuted is set after every successful write, whichever branch above added
-                    ' the variables.
-                    booMuted = True
-                    ' In timer mode, a successful write stops TimerSchedules and replaces the time
-                    ' display with "MUTE ON".
-                    If booTimerMode = True Then
-                        Me.TimerSchedules.Enabled = False
-                        Me.txtTime.Text = "MUTE ON"
+                    ' booMuted follows the action that the branch above wrote.
+                    If dbchange = -100 Then
+                        booMuted = True
+                        ' In timer mode, a successful mute stops TimerSchedules and replaces the time
+                        ' display with "MUTE ON".
+                        If booTimerMode = True Then
+                            Me.TimerSchedules.Enabled = False
+                            Me.txtTime.Text = "MUTE ON"
+                        End If
+                    ElseIf dbchange = 0 Then
+                        booMuted = False
+                        If booTimerMode = True Then
+                            Me.TimerSchedules.Enabled = True
+                        End If
                     End If
                 Else
-                    MsgBox("Error in zone mute " & strDeviceIP & " " & Err.Description)
+                    MsgBox("Error in zone mute " & strDeviceIP & " " & objResponseMessage.ErrorStatus.ToString())
                 End If
             End If
         Next
