@@ -46,6 +46,7 @@ Partial Public Class frmMain
       Dim theVariable As Variable
       Dim TheValue As String
       Dim counter As Integer
+      Dim booSetFailed As Boolean
 
       For Row = 0 To ListBox_IP.Items.Count - 1
          ' ListBox.Text returns the selected item's text, so the row must be selected before the
@@ -330,6 +331,8 @@ Partial Public Class frmMain
             Else
                lbldBChange.Text = "+" + lbldBChange.Text
             End If
+         Else
+            booSetFailed = True
          End If
 ' The default check jumps here, which skips the write and SetDirty for that device.
 NextModule:
@@ -342,7 +345,11 @@ NextModule:
       Else
          ' This message is shown even when every device was skipped for being at the default
          ' levels.
-         MsgBox("all active soundmasking generators have been adjusted by " & dBChange & " decibels.", MsgBoxStyle.Information, "Privacy Manager")
+         If booSetFailed Then
+            MsgBox("one or more soundmasking generators could not be adjusted by " & dBChange & " decibels.", MsgBoxStyle.Exclamation, "Privacy Manager")
+         Else
+            MsgBox("all active soundmasking generators have been adjusted by " & dBChange & " decibels.", MsgBoxStyle.Information, "Privacy Manager")
+         End If
       End If
    End Sub
 
