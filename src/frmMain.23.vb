@@ -95,10 +95,13 @@ Partial Public Class frmMain
             tmpPointer = 41
             Label9.Text = tmpPointer
 
-            ' lblCurrentSpeaker must hold a whole number here, but the level readers can return ""
-            ' or "??". Below -20 both buttons are off, at exactly -20 only Up is on, and at 12 or
-            ' above only Down is on.
-            If CInt(lblCurrentSpeaker.Text) < -20 Then
+            ' The level readers can return "" or "??"; then both buttons are off. Below -20 both
+            ' buttons are off, at exactly -20 only Up is on, and at 12 or above only Down is on.
+            If Not IsNumeric(lblCurrentSpeaker.Text) Then
+                btnMaskingUP.Enabled = False
+                btnMaskingDOWN.Enabled = False
+
+            ElseIf CInt(lblCurrentSpeaker.Text) < -20 Then
                 btnMaskingUP.Enabled = False
                 btnMaskingDOWN.Enabled = False
 
