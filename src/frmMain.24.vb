@@ -143,9 +143,9 @@ Partial Public Class frmMain
             ' an increment of 2, so day 1 is 10 dB, day 3 is 6 dB and day 5 is 2 dB.
             CurSoftStartAttenuation1 = IncrementValue * ((iSoftStartDuration - dtCurrentDayOf) + 1)
             txtSlowStartInfo.Text = " Soft Start day " & dtCurrentDayOf & " of " & iSoftStartDuration & "   (-" & CurSoftStartAttenuation1 & " dB)"
-            ' The flag is cleared on the last day and saved by PutConfig. Later calls take the
-            ' Else branch and add no soft-start attenuation.
-            If dtCurrentDayOf >= iSoftStartDuration Then
+            ' The flag is cleared once the last day has passed and saved by PutConfig. Later calls
+            ' take the Else branch and add no soft-start attenuation.
+            If dtCurrentDayOf > iSoftStartDuration Then
                 booSoftStart = False
                 PutConfig()
             End If
@@ -218,9 +218,10 @@ Partial Public Class frmMain
 
             'translate the software type id to what the device understands.
             modelType = GetDeviceType(SystemDeviceIPs(q))
-            ' DS3008 and DS3002 units skip the comparison. toggledevice keeps whatever value the
-            ' previous unit left in it.
+            ' DS3008 and DS3002 units skip the comparison and are sent no set request.
             If Mid(modelType, 1, 6) = "DS3008" Or modelType = "DS3002" Then
+                toggledevice = False
+                Continue For
             Else
                 toggledevice = True
                 'Note Current IP for Test Get request OR ERRor MGMT
@@ -244,7 +245,7 @@ Partial Public Class frmMain
                     End If
                 End If
             End If
-            ' If an exception is thrown, the unit is counted neither as modified nor as an error.
+            ' If an exception is thrown, the unit is counted as an error, not as modified.
             If toggledevice = True Or (booForceSync) Then
                 Try
                     Dim ManagerSlvr As New Dart.Snmp.ManagerSlave(Manager1)
@@ -301,9 +302,11 @@ Partial Public Class frmMain
                         devicemodified = True
                     Else
                         sysErrorCount += 1
-                        MsgBox("Error in set ALC " & IPcurrent & " " & Err.Description)
+                        MsgBox("Error in set ALC " & IPcurrent & " " & resp.ErrorStatus.ToString())
                     End If
                 Catch ex As Exception
+                    sysErrorCount += 1
+                    MsgBox("Error in set ALC " & IPcurrent & " " & ex.Message)
                 End Try
 
             End If
@@ -427,9 +430,10 @@ Partial Public Class frmMain
             Next
 
 
-            FileClose(FileNumber)
         Catch ex As Exception
 
+        Finally
+            FileClose(FileNumber)
         End Try
 
         MsgBox(Str(CounterX) & " devices saved to profile button.", , "Privacy Manager System Save")
