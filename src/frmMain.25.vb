@@ -86,7 +86,7 @@ Partial Public Class frmMain
             ' device is loaded.
             For IP = iNode2 To Index2
                 If booIsExceptedIP2(IP) Then
-                    MsgBox(IP)                          ' exclude that device
+                    System.Diagnostics.Debug.WriteLine(IP)                          ' exclude that device
                 Else
                     temp = baseIP & Trim(Str(IP))
                     strModel2 = GetDeviceType(temp)
@@ -130,7 +130,7 @@ Partial Public Class frmMain
                             MaskingArrayToValues(temp, strModel2)
                             InputArrayToValues(temp, strModel2)
                             OutputArrayToValues(temp, strModel2)
-                            If ProfileSchedules(1, 3) Then SetDirty(temp)
+                            If ProfileSchedules(ibutton, 3) Then SetDirty(temp)
                             ' The file must be closed before leaving the loop, because the next
                             ' device opens it again under the same file number.
                             FileClose(filenumber)
@@ -146,12 +146,18 @@ Partial Public Class frmMain
             txtStatusBar.ForeColor = Color.DimGray
             txtStatusBar.Refresh()
         Catch ex As Exception
+            FileClose(filenumber)
             If Not booAutoLoadProfile Then
                 MessageBox.Show("This is not a valid configuration.")
             Else
                 txtStatusBar.Text = "invalid configuration file error"
             End If
             Me.Cursor = Cursors.Default
+            If booTimerMode And Not booMuted Then        ' restart the timers
+                TimerSchedules.Enabled = True
+                txtTime.ForeColor = Color.Green
+                txtTime.Text = " Timers Active"
+            End If
             ' Leaving here skips the highlight update and the TimerDisplay restart, so a failed
             ' load leaves TimerDisplay disabled.
             Exit Sub
@@ -339,7 +345,7 @@ Partial Public Class frmMain
                                 InputArrayToValues(temp, strModel2)
                                 OutputArrayToValues(temp, strModel2)
 
-                                If ProfileSchedules(1, 3) Then SetDirty(temp)
+                                If ProfileSchedules(ibutton, 3) Then SetDirty(temp)
                                 FileClose(filenumber)
                                 i = i + 1
                                 Exit Do
@@ -351,12 +357,18 @@ Partial Public Class frmMain
                     End If
                 Next
             Catch ex As Exception
+                FileClose(filenumber)
                 If Not booAutoLoadProfile Then
                     MessageBox.Show("This is not a valid configuration.")
                 Else
                     txtStatusBar.Text = "invalid configuration file error"
                 End If
                 Me.Cursor = Cursors.Default
+                If booTimerMode And Not booMuted Then        ' restart the timers
+                    TimerSchedules.Enabled = True
+                    txtTime.ForeColor = Color.Green
+                    txtTime.Text = " Timers Active"
+                End If
                 ' Leaving here skips the second range, the highlights and the iCurrentProfile
                 ' update.
                 Exit Sub
