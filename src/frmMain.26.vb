@@ -189,10 +189,9 @@ Partial Public Class frmMain
             RefreshNetwork()
         End If
 
-        ' Unlike the down handler, btnUp_Click runs here for every mode that reaches this line,
-        ' including after the demo Control Group branch.
-        btnUp_Click(sender, e)
+        ' As in the down handler, btnUp_Click runs only in the adjust speaker mode.
         If GrpAdjustAll.Text = "adjust speaker" Then
+            btnUp_Click(sender, e)
             If booOrderByIP = True Then
                 lbl8000s.Text = ListView1.SelectedItems(0).Text 'display connected ip
                 txtLoc.Text = ListView1.SelectedItems(0).SubItems(1).Text  'display location of connected system
@@ -349,7 +348,7 @@ Partial Public Class frmMain
 
         Dim Set2 As Dart.Snmp.SetMessage
 
-        ' An exception for one device, such as no reply, is swallowed by the empty Catch, and the
+        ' An exception for one device, such as no reply, is reported, and the
         ' loop goes on with the next IP.
         For i = 0 To ListBox_IP.Items.Count - 1
 
@@ -375,9 +374,10 @@ Partial Public Class frmMain
 
                 ' A non-zero ErrorStatus means the device answered but rejected the SET.
                 If Not Response.ErrorStatus = 0 Then
-                    MsgBox("Error in clear save flag " & tmpIP & " " & Err.Description)
+                    MsgBox("Error in clear save flag " & tmpIP & " " & Response.ErrorStatus.ToString())
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox("Error in clear save flag " & tmpIP & " " & ex.Message)
             End Try
 
         Next
@@ -419,9 +419,10 @@ Partial Public Class frmMain
                 Response = slave.GetResponse(Set2, tmpIP)
 
                 If Not Response.ErrorStatus = 0 Then
-                    MsgBox("Error in clear save flag " & tmpIP & " " & Err.Description)
+                    MsgBox("Error in clear save flag " & tmpIP & " " & Response.ErrorStatus.ToString())
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox("Error in set save flag " & tmpIP & " " & ex.Message)
             End Try
 
         Next
