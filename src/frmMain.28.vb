@@ -465,6 +465,7 @@ Partial Public Class frmMain
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.173")) 'Gen A eq gain 200
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.179")) 'Gen A eq gain 250
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.185")) 'Gen A eq gain 315
+                    oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.191")) 'Gen A eq gain 400
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.197")) 'Gen A eq gain 500
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.203")) 'Gen A eq gain 630
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.209")) 'Gen A eq gain 800
@@ -479,7 +480,6 @@ Partial Public Class frmMain
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.263")) 'Gen A eq gain 6300
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.269")) 'Gen A eq gain 8000
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.275")) 'Gen A eq gain 10000
-                    oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.281")) 'Gen A eq low pass freq
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.146")) 'Gen A eq high pass freq
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.149")) 'Gen A eq low pass Q
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.147")) 'Gen A eq high pass Q
@@ -662,8 +662,7 @@ Partial Public Class frmMain
             ' response lists its variable bindings in the same order as the request, and that
             ' order is the only thing tying each value to its meaning in the decoding below. If
             ' this call throws, control jumps straight to the outer Catch and the database update
-            ' is skipped. This differs from an error status in the reply, which still leads to the
-            ' update.
+            ' is skipped. An error status in the reply also skips the update, after a message.
             oResponse = oManager.GetResponse(oGet, GenIP)
             ' A nonzero SNMP error status skips all decoding; none of the returned values are
             ' read, even partially.
@@ -1118,14 +1117,16 @@ Partial Public Class frmMain
                 End If
 
             Else
-                ' This only shows a message. Execution continues into the database update below,
-                ' where every EQVal slot is still 0 and is written as 0.
+                ' This shows a message, resets the cursor and leaves without touching the
+                ' database, so the stored values are kept.
                 MsgBox("There was an error with the Tune - Get operation: " & oResponse.ErrorStatus.ToString)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End If
 
             'Update the On-Line Database
             Using NewSQLConnection As New SqlConnection("Data Source=" & strRemoteDataPath & ";Initial Catalog=soldevan;Integrated Security=True;MultipleActiveResultSets=True")
-                ' The update runs after the SNMP section whether or not the Get reported an error
+                ' The update runs after the SNMP section only when the Get reported no error
                 ' status. Open sits outside the inner Try, so a connection failure is handled by
                 ' the outer Catch, which shows the same message.
                 NewSQLConnection.Open()
