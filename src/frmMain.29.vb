@@ -30,6 +30,8 @@ Partial Public Class frmMain
                 VUMskB.Width = 0
                 VUout7.Width = 0
                 VUout8.Width = 0
+                VUin7.Width = VUin6.Width
+                VUin8.Width = VUin6.Width
                 VUMskC.Width = 0
                 VUMskD.Width = 0
                 vuOut1.Width = 0
@@ -188,6 +190,7 @@ Partial Public Class frmMain
                 myfrmConfigDevice.lblIP.Text = "192.168.100.8"
                 myfrmConfigDevice.Text = "DS8000"
                 myfrmConfigDevice.lblLocation.Text = "1.3"
+                myfrmConfigDevice.pbox8000.Visible = True
                 myfrmConfigDevice.lblName.Text = "Zone 1"
                 myfrmConfigDevice.lblBundleIN.Text = "2"
                 myfrmConfigDevice.lblBundleOUT.Text = "0"
@@ -230,6 +233,7 @@ Partial Public Class frmMain
                 myfrmConfigDevice.lblIP.Text = "192.168.100.9"
                 myfrmConfigDevice.Text = "DS8000"
                 myfrmConfigDevice.lblLocation.Text = "1.4"
+                myfrmConfigDevice.pbox8000.Visible = True
                 myfrmConfigDevice.lblName.Text = "Zone 1"
                 myfrmConfigDevice.lblBundleIN.Text = "2"
                 myfrmConfigDevice.lblBundleOUT.Text = "0"
@@ -273,6 +277,7 @@ Partial Public Class frmMain
                 myfrmConfigDevice.lblIP.Text = "192.168.100.10"
                 myfrmConfigDevice.Text = "DS8000"
                 myfrmConfigDevice.lblLocation.Text = "2.1"
+                myfrmConfigDevice.pbox8000.Visible = True
                 myfrmConfigDevice.lblName.Text = "Zone 2"
                 myfrmConfigDevice.lblBundleIN.Text = "2"
                 myfrmConfigDevice.lblBundleOUT.Text = "0"
@@ -316,6 +321,7 @@ Partial Public Class frmMain
                 myfrmConfigDevice.lblIP.Text = "192.168.100.11"
                 myfrmConfigDevice.Text = "DS8000"
                 myfrmConfigDevice.lblLocation.Text = "2.2"
+                myfrmConfigDevice.pbox8000.Visible = True
                 myfrmConfigDevice.lblName.Text = "Zone 2"
                 myfrmConfigDevice.lblBundleIN.Text = "2"
                 myfrmConfigDevice.lblBundleOUT.Text = "0"
@@ -359,6 +365,7 @@ Partial Public Class frmMain
                 myfrmConfigDevice.lblIP.Text = "192.168.100.12"
                 myfrmConfigDevice.Text = "DS8000"
                 myfrmConfigDevice.lblLocation.Text = "3.1"
+                myfrmConfigDevice.pbox8000.Visible = True
                 myfrmConfigDevice.lblName.Text = "Zone 2"
                 myfrmConfigDevice.lblBundleIN.Text = "2"
                 myfrmConfigDevice.lblBundleOUT.Text = "0"
