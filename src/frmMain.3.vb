@@ -73,7 +73,7 @@ Partial Public Class frmMain
         ListView1.Items.Clear()
 
         ' The slot each address takes in SystemDeviceIPs depends on the sort order. For example,
-        ' the broadcaster is slot 1 here and slot 6 in name order, so a slot number does not
+        ' the broadcaster is slot 1 here and slot 8 in name order, so a slot number does not
         ' identify a fixed device.
         If booOrderByIP = True Then
             ' The broadcaster row appears only for "All Controllers" and is never part of a zone.
@@ -168,8 +168,8 @@ Partial Public Class frmMain
                 ListView1.Items.AddRange(New ListViewItem() {lstItem3})
 
                 ListBox_IP.Items.Add("192.168.100.8")
-                SystemDeviceIPs(3) = "192.168.100.8"
-                strDeviceNames(3) = "1.3"
+                SystemDeviceIPs(4) = "192.168.100.8"
+                strDeviceNames(4) = "1.3"
 
                 Dim lstItem4 As New ListViewItem("192.168.100.8", 0)
                 lstItem4.SubItems.Add("1.3")
@@ -192,8 +192,8 @@ Partial Public Class frmMain
                 ListView1.Items.AddRange(New ListViewItem() {lstItem4})
 
                 ListBox_IP.Items.Add("192.168.100.9")
-                SystemDeviceIPs(3) = "192.168.100.9"
-                strDeviceNames(3) = "1.4"
+                SystemDeviceIPs(5) = "192.168.100.9"
+                strDeviceNames(5) = "1.4"
 
                 Dim lstItem5 As New ListViewItem("192.168.100.9", 0)
                 lstItem5.SubItems.Add("1.4")
@@ -219,8 +219,8 @@ Partial Public Class frmMain
 
             If ComboBox1.Text = "Zone 2" Or ComboBox1.Text = "All Controllers" Then
                 ListBox_IP.Items.Add("192.168.100.10")
-                SystemDeviceIPs(4) = "192.168.100.10"
-                strDeviceNames(4) = "2.1"
+                SystemDeviceIPs(6) = "192.168.100.10"
+                strDeviceNames(6) = "2.1"
 
                 Dim lstItem6 As New ListViewItem("192.168.100.10", 0)
                 lstItem6.SubItems.Add("2.1")
@@ -243,8 +243,8 @@ Partial Public Class frmMain
                 ListView1.Items.AddRange(New ListViewItem() {lstItem6})
 
                 ListBox_IP.Items.Add("192.168.100.11")
-                SystemDeviceIPs(5) = "192.168.100.11"
-                strDeviceNames(5) = "2.2"
+                SystemDeviceIPs(7) = "192.168.100.11"
+                strDeviceNames(7) = "2.2"
 
                 Dim lstItem7 As New ListViewItem("192.168.100.11", 0)
                 lstItem7.SubItems.Add("2.2")
@@ -270,8 +270,8 @@ Partial Public Class frmMain
             ' Zone 3 has a single sample controller.
             If ComboBox1.Text = "Zone 3" Or ComboBox1.Text = "All Controllers" Then
                 ListBox_IP.Items.Add("192.168.100.12")
-                SystemDeviceIPs(6) = "192.168.100.12"
-                strDeviceNames(6) = "3.1"
+                SystemDeviceIPs(8) = "192.168.100.12"
+                strDeviceNames(8) = "3.1"
 
                 Dim lstItem8 As New ListViewItem("192.168.100.12", 0)
                 lstItem8.SubItems.Add("3.1")
@@ -347,8 +347,8 @@ Partial Public Class frmMain
                 ListView1.Items.AddRange(New ListViewItem() {lstItem13})
 
                 ListBox_IP.Items.Add("192.168.100.8")
-                SystemDeviceIPs(2) = "192.168.100.8"
-                strDeviceNames(2) = "1.2"
+                SystemDeviceIPs(3) = "192.168.100.8"
+                strDeviceNames(3) = "1.3"
 
                 Dim lstItem14 As New ListViewItem("1.3", 0)
                 lstItem14.SubItems.Add("192.168.100.8")
@@ -371,8 +371,8 @@ Partial Public Class frmMain
                 ListView1.Items.AddRange(New ListViewItem() {lstItem14})
 
                 ListBox_IP.Items.Add("192.168.100.9")
-                SystemDeviceIPs(2) = "192.168.100.9"
-                strDeviceNames(2) = "1.4"
+                SystemDeviceIPs(4) = "192.168.100.9"
+                strDeviceNames(4) = "1.4"
 
                 Dim lstItem15 As New ListViewItem("1.4", 0)
                 lstItem15.SubItems.Add("192.168.100.9")
@@ -400,8 +400,8 @@ Partial Public Class frmMain
             ' Zone 1.
             If ComboBox1.Text = "Zone 2" Or ComboBox1.Text = "All Controllers" Then
                 ListBox_IP.Items.Add("192.168.100.10")
-                SystemDeviceIPs(3) = "192.168.100.10"
-                strDeviceNames(3) = "2.1"
+                SystemDeviceIPs(5) = "192.168.100.10"
+                strDeviceNames(5) = "2.1"
 
                 Dim lstItem16 As New ListViewItem("2.1", 0)
                 lstItem16.SubItems.Add("192.168.100.10")
@@ -424,8 +424,8 @@ Partial Public Class frmMain
                 ListView1.Items.AddRange(New ListViewItem() {lstItem16})
 
                 ListBox_IP.Items.Add("192.168.100.11")
-                SystemDeviceIPs(4) = "192.168.100.11"
-                strDeviceNames(4) = "2.2"
+                SystemDeviceIPs(6) = "192.168.100.11"
+                strDeviceNames(6) = "2.2"
 
                 Dim lstItem17 As New ListViewItem("2.2", 0)
                 lstItem17.SubItems.Add("192.168.100.11")
@@ -451,8 +451,8 @@ Partial Public Class frmMain
 
             If ComboBox1.Text = "Zone 3" Or ComboBox1.Text = "All Controllers" Then
                 ListBox_IP.Items.Add("192.168.100.12")
-                SystemDeviceIPs(5) = "192.168.100.12"
-                strDeviceNames(5) = "3.1"
+                SystemDeviceIPs(7) = "192.168.100.12"
+                strDeviceNames(7) = "3.1"
 
                 Dim lstItem18 As New ListViewItem("3.1", 0)
                 lstItem18.SubItems.Add("192.168.100.12")
@@ -479,8 +479,8 @@ Partial Public Class frmMain
             ' numbered names.
             If ComboBox1.Text = "All Controllers" Then
                 ListBox_IP.Items.Add("192.168.100.5")
-                SystemDeviceIPs(6) = "192.168.100.5"
-                strDeviceNames(6) = "n/a"
+                SystemDeviceIPs(8) = "192.168.100.5"
+                strDeviceNames(8) = "n/a"
 
                 Dim lstItem19 As New ListViewItem("n/a", 0)
                 lstItem19.SubItems.Add("192.168.100.5")
