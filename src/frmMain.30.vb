@@ -445,6 +445,7 @@ Partial Public Class frmMain
                     'Send GET message & get response
                     Dim gresponse As ResponseMessage = manager2.GetResponse(gMsg, tmpIP)
                     Dim intLoop As Integer
+                    Array.Clear(tmparray, 0, tmparray.Length)
 
                     ' Values are stored in the order the variables were added: index 1 is the
                     ' first OID and index 2 the second. When the error status is non-zero, nothing
@@ -570,7 +571,7 @@ Partial Public Class frmMain
                     ' A non-zero error status only raises a message. The per-zone setters below
                     ' still run for this device.
                     If gresponse.ErrorStatus <> 0 Then
-                        Call MsgBox("Error in set SNMP Set Emitters " & strIP9 & " " & Err.Description)
+                        Call MsgBox("Error in set SNMP Set Emitters " & strIP9 & " " & gresponse.ErrorStatus.ToString())
                     End If
                     ' The same argument, 2, is passed to each per-zone setter below.
                     Call SetPoeLimitersPerZone(sender, e, 2, strIP9)
@@ -581,7 +582,9 @@ Partial Public Class frmMain
                     Call SetDirty(strIP9)
 
 
-                Catch : End Try
+                Catch ex As Exception
+                    Call MsgBox("Error in Active Emitter configuration " & strIP9 & " " & ex.Message)
+                End Try
             Next
             ' Re-read the device list after every device has been set.
             Call btnRefreshNetwork_Click(sender, e)
