@@ -39,7 +39,7 @@ Partial Public Class frmMain
                     ' for each controller.
                     txtStatusBar.Refresh()
 
-                    ' An exception on one controller skips its remaining steps, shows no message
+                    ' An exception on one controller skips its remaining steps, shows a message
                     ' and moves on to the next controller, so a zone can end up partly configured.
                     Try
 
@@ -53,7 +53,7 @@ Partial Public Class frmMain
                         mSetMsgForPoELimiterDefault.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.1.10.1.3.0", New SimpleType.Integer(100000000)))
                         result = m.GetResponse(mSetMsgForPoELimiterDefault, tmpIP)
                         If result.ErrorStatus <> Nothing Then
-                            MsgBox("Error in set SNMP Set DS1356 " & tmpIP & " " & Err.Description)
+                            MsgBox("Error in set SNMP Set DS1356 " & tmpIP & " " & result.ErrorStatus.ToString())
                         End If
 
                         'Set all PoE Limiters on all Amps to Default for the controller ip
@@ -71,7 +71,8 @@ Partial Public Class frmMain
                         SetCurveByZone(sender, e, 1, tmpIP)
                         SetDirty(tmpIP)
 
-                    Catch
+                    Catch ex As Exception
+                        MsgBox("Error in DS1356 configuration for " & tmpIP & " " & ex.Message, MsgBoxStyle.Exclamation, "DS1356 Plenum Speaker Configuration")
                     End Try
                 Next x
                 ' The list is refreshed once more after all controllers, even when some failed or
