@@ -53,6 +53,8 @@ Partial Public Class frmMain
                         strOID = Mid$(strInfo, 1, 10)
                         strInstallDateString = Mid$(strInfo, 11)
                     Next
+                Else
+                    Continue For
                 End If
                 setManager = New Global.Dart.Snmp.ManagerSlave(Me.Manager1)
                 setMsg = New Global.Dart.Snmp.SetMessage
@@ -110,6 +112,8 @@ Partial Public Class frmMain
                             ' prefix. For example, "AB" becomes "AB" followed by 8 spaces.
                             strOID = Mid$(strInfo & Space(10), 1, 10)
                         Next
+                    Else
+                        Continue For
                     End If
                     strLSToAdd = strOID & LSzone2AssignString
                     setManager = New Global.Dart.Snmp.ManagerSlave(Me.Manager1)
@@ -238,11 +242,14 @@ Partial Public Class frmMain
         If getResult.ErrorStatus = ErrorStatus.noError Then
             For Each var As Global.Dart.Snmp.Variable In getResult.Variables
                 Dim strInfo As String = var.Value.ToString
-                ' strNotes is shared with GetMuteHoldValues. If this read fails, it keeps its
-                ' earlier value and TempString stays empty.
+                ' strNotes is shared with GetMuteHoldValues. A failed read ends this sub below,
+                ' so notes left from another unit are never written back.
                 strNotes = Mid(strInfo, 1, 36)
                 TempString = Mid(strInfo, 37)
             Next
+        Else
+            MsgBox("There was an error with the Assign Mute Hold Value operation: " + getResult.ErrorStatus.ToString)
+            Exit Sub
         End If
         ' A blank slot part is replaced by 24 zeros so every Mid offset below lands on one of the
         ' eight slots.
@@ -310,6 +317,9 @@ Partial Public Class frmMain
                 TempString = Mid(strInfo, 37)
 
             Next
+        End If
+        If Len(Trim(TempString)) = 0 Then
+            TempString = "000000000000000000000000"
         End If
 
         Select Case spkr
