@@ -206,8 +206,8 @@ Partial Public Class frmMain
                     tmpEventsCount = tmpZoneData(13)
                     tmpLanguage = Mid(tmpZoneData(14), 2)
                     ' Only '1' characters give "Active Emitter", both digits give "Mixed", only
-                    ' '0' gives "DS1356". With neither digit, tmpMixedorca keeps the label of the
-                    ' previous unit, as it is not reset per address.
+                    ' '0' gives "DS1356". With neither digit, tmpMixedorca stays empty.
+                    tmpMixedorca = ""
                     If (InStr(tmpLanguage, "1", CompareMethod.Text) > 0) And (InStr(tmpLanguage, "0", CompareMethod.Text) = 0) Then
                         tmpMixedorca = "Active Emitter"
                     ElseIf (InStr(tmpLanguage, "1", CompareMethod.Text) > 0) And (InStr(tmpLanguage, "0", CompareMethod.Text) > 0) Then
