@@ -301,6 +301,8 @@ Partial Public Class frmMain
                         strDeviceType = "Mixed"
                     ElseIf InStr(strDS130, "1", CompareMethod.Text) = 0 And InStr(strDS130, "0", CompareMethod.Text) > 0 Then
                         strDeviceType = "DS1356"
+                    Else
+                        strDeviceType = ""
                     End If
 
                     ZoneCtr = ZoneCtr + 1
@@ -334,6 +336,9 @@ Partial Public Class frmMain
                         ComboBox1.Items.Add("Control Group: " & SystemZoneNames(UZoneCtr))
 
                     End If
+                Else
+                    Manager1.Close()
+                    Continue For
                 End If
 
                 ' ************************************************************************************
