@@ -283,6 +283,8 @@ Partial Public Class frmMain
 
                         End If
                     End If
+                Else
+                    Throw New Exception("SNMP error status: " & response1.ErrorStatus.ToString())
                 End If
                 txtZoneCount.Text = " zones: " & UZoneCtr
 
@@ -342,7 +344,7 @@ Partial Public Class frmMain
                                 lvwitem.SubItems.Add(strDeviceName1)
                                 lvwitem.SubItems.Add(strLimiter)
                                 lvwitem.SubItems.Add(strDelay)
-                                lvwitem.SubItems.Add(strLastModified)
+                                lvwitem.SubItems.Add(strModified)
                                 lvwitem.SubItems.Add(CStr(iTemperature))
                                 lvwitem.SubItems.Add(iPresetID)
                                 lvwitem.SubItems.Add(strSoftStartTime)
