@@ -75,7 +75,7 @@ Partial Public Class frmMain
 
 #End Region
 
-    Public Sub UpdateFirmWare(ByVal tIP As String, ByVal booSaveError As Boolean)
+    Public Sub UpdateFirmWare(ByVal tIP As String, ByRef booSaveError As Boolean)
         booSaveError = False
         ' The wait cursor and the red text signal a save in progress. They are reset only on the
         ' success path below.
