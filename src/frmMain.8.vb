@@ -152,7 +152,7 @@ Partial Public Class frmMain
 
                     response3 = m.GetResponse(setMessage3, cfgIP)
                     If response3.ErrorStatus <> 0 Then
-                        MsgBox("Error in SetDeviceValuesFromConfigFile3 " & cfgIP & " " & Err.Description)
+                        MsgBox("Error in SetDeviceValuesFromConfigFile3 " & cfgIP & " " & response3.ErrorStatus.ToString)
                     End If
                 Next
 
@@ -160,6 +160,7 @@ Partial Public Class frmMain
 
 
         Catch ex As Exception
+            MsgBox("Error in SetDeviceValuesFromConfigFile " & cfgIP & " " & ex.Message)
         End Try
     End Sub
 
