@@ -258,7 +258,7 @@ Partial Public Class frmMain
                     Dim _ResponseMessage_d3002v2 As ResponseMessage = _ManagerSlave_d3002v2.GetResponse(_GetMessage_d3002v2, strIP)
                     ' is it version 2
                     If _ResponseMessage_d3002v2.ErrorStatus() = ErrorStatus.NoError Then
-                        DeviceMode = DeviceMode & " v2"
+                        DeviceMode = Split(DeviceMode, " ")(0) & " v2"
                         RadioButton1.Visible = True
                         RadioButton2.Visible = True
                         RadioButton2.Checked = True
@@ -280,7 +280,7 @@ Partial Public Class frmMain
                     Dim _ResponseMessage_d3002v3 As ResponseMessage = _ManagerSlave_d3002v3.GetResponse(_GetMessage_d3002v3, strIP)
                     ' is it version 3
                     If _ResponseMessage_d3002v3.ErrorStatus() = ErrorStatus.NoError Then
-                        DeviceMode = DeviceMode & " v3"
+                        DeviceMode = Split(DeviceMode, " ")(0) & " v3"
                         RadioButton1.Visible = True
                         RadioButton2.Visible = True
                         RadioButton2.Checked = True
@@ -410,11 +410,12 @@ Partial Public Class frmMain
                 VUin8.Width = MeterVal(iMeterLevels(18))
                 If VUin8.Width > 100 Then VUin8.Width = 100
             Else
-                ' Only an SNMP error status is counted. An exception from the request falls into
-                ' the empty Catch and is not counted.
+                ' An SNMP error status is counted here, and an exception from the request in the
+                ' Catch.
                 sysErrorCount = sysErrorCount + 1
             End If
         Catch ex As Exception
+            sysErrorCount = sysErrorCount + 1
         End Try
     End Sub
 
@@ -503,11 +504,12 @@ Partial Public Class frmMain
                 VUin8.Width = MeterVal(iMeterLevels(20))
                 If VUin8.Width > 100 Then VUin8.Width = 100
             Else
-                ' Only an SNMP error status is counted. An exception from the request falls into
-                ' the empty Catch and is not counted.
+                ' An SNMP error status is counted here, and an exception from the request in the
+                ' Catch.
                 sysErrorCount = sysErrorCount + 1
             End If
         Catch ex As Exception
+            sysErrorCount = sysErrorCount + 1
         End Try
     End Sub
 
