@@ -58,6 +58,7 @@ Partial Public Class frmMaskingEQ
                 RefreshGraph()
                 Me.Refresh()
             Catch ex As Exception
+                FileClose(intFreeFile)
                 MessageBox.Show("Error loading soundmasking curve: " & ex.Message)
             End Try
         End If
