@@ -40,11 +40,17 @@ Partial Public Class frmMaskingEQ
 
         ' The location code is padded or cut to exactly 10 characters, then each zone adds its
         ' two-character and one-character fields. For example, "AB" becomes "AB" plus 8 spaces,
-        ' and eight blank zones add 24 spaces, for 34 in all. Only blank entries are forced to
-        ' their width.
-        vzString = Mid$(strLocCode & Space(10), 1, 10) & cbVZ1.Text & cbVZ1_A.Text & cbVZ2.Text & cbVZ2_A.Text & _
-        cbVZ3.Text & cbVZ3_A.Text & cbVZ4.Text & cbVZ4_A.Text & cbVZ5.Text & cbVZ5_A.Text & cbVZ6.Text & _
-        cbVZ6_A.Text & cbVZ7.Text & cbVZ7_A.Text & cbVZ8.Text & cbVZ8_A.Text
+        ' and eight blank zones add 24 spaces, for 34 in all. Every entry is padded or cut to
+        ' its width.
+        vzString = Mid$(strLocCode & Space(10), 1, 10) & _
+        Mid$(cbVZ1.Text & Space(2), 1, 2) & Mid$(cbVZ1_A.Text & Space(1), 1, 1) & _
+        Mid$(cbVZ2.Text & Space(2), 1, 2) & Mid$(cbVZ2_A.Text & Space(1), 1, 1) & _
+        Mid$(cbVZ3.Text & Space(2), 1, 2) & Mid$(cbVZ3_A.Text & Space(1), 1, 1) & _
+        Mid$(cbVZ4.Text & Space(2), 1, 2) & Mid$(cbVZ4_A.Text & Space(1), 1, 1) & _
+        Mid$(cbVZ5.Text & Space(2), 1, 2) & Mid$(cbVZ5_A.Text & Space(1), 1, 1) & _
+        Mid$(cbVZ6.Text & Space(2), 1, 2) & Mid$(cbVZ6_A.Text & Space(1), 1, 1) & _
+        Mid$(cbVZ7.Text & Space(2), 1, 2) & Mid$(cbVZ7_A.Text & Space(1), 1, 1) & _
+        Mid$(cbVZ8.Text & Space(2), 1, 2) & Mid$(cbVZ8_A.Text & Space(1), 1, 1)
         sm = New ManagerSlave(ManagerSM)
         set_vz_message = New SetMessage()
 
