@@ -102,7 +102,7 @@ Partial Public Class frmMaskingEQ
                 iEQLowPass(18) = 16
                 iEQLowPass(17) = 12
                 iEQLowPass(16) = 8
-                iEQLowPass(15) = 5
+                iEQLowPass(15) = 4
             ElseIf RectangleShape22.Location.Y >= 55 And RectangleShape22.Location.Y <= 58 Then
                 iEQLowPass(20) = 28
                 iEQLowPass(19) = 24
@@ -261,7 +261,7 @@ Partial Public Class frmMaskingEQ
                 iEQLowPass(18) = 32
                 iEQLowPass(17) = 24
                 iEQLowPass(16) = 16
-                iEQLowPass(15) = 10
+                iEQLowPass(15) = 8
             ElseIf RectangleShape22.Location.Y >= 55 And RectangleShape22.Location.Y <= 58 Then
                 iEQLowPass(20) = 56
                 iEQLowPass(19) = 48
@@ -447,7 +447,7 @@ Partial Public Class frmMaskingEQ
             ' The high-pass index here runs one ahead of the low-pass index, so high-pass band n
             ' lands on LineVert(2n - 1). This lets the four-band cut set for this case reach the
             ' first four points. The first point takes only the high-pass offset.
-            LineVert(1) = dBtoPlot(Val(lbl10k.Text)) + iEQHighPass(1)
+            LineVert(1) = dBtoPlot(Val(lbl100.Text)) + iEQHighPass(1)
             LineVert(3) = dBtoPlot(Val(lbl125.Text)) + iEQLowPass(2) + iEQHighPass(2)
             LineVert(5) = dBtoPlot(Val(lbl160.Text)) + iEQLowPass(2) + iEQHighPass(3)
             LineVert(7) = dBtoPlot(Val(lbl200.Text)) + iEQLowPass(3) + iEQHighPass(4)
