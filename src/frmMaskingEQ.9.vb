@@ -86,6 +86,8 @@ Partial Public Class frmMaskingEQ
             e.Graphics.DrawLine(RedPen, p(18), LineVert(35), p(19), LineVert(37))
             e.Graphics.DrawLine(RedPen, p(19), LineVert(37), p(20), LineVert(39))
         End If
+        RedPen.Dispose()
+        LightGrayPen.Dispose()
     End Sub
     ''' <summary>
     ''' Maps a gain in dB to a y pixel in pbox_EQ. Only exact half-decibel values from -50 to 12
