@@ -229,8 +229,9 @@ Partial Public Class frmNetSetup
         ' The rectangle uses the outer form size, including the border, so the gradient goes from
         ' WhiteSmoke at the top-left to Blue at the bottom-right of the whole window.
         Dim r As New Rectangle(0, 0, Me.Width, Me.Height)
-        Dim b As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.WhiteSmoke, Color.Blue, System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal)
-        e.Graphics.FillRectangle(b, r)
+        Using b As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(r, Color.WhiteSmoke, Color.Blue, System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal)
+            e.Graphics.FillRectangle(b, r)
+        End Using
     End Sub
 
     ''' <summary>
