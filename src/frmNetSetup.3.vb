@@ -225,6 +225,7 @@ Partial Public Class frmNetSetup
     Private Sub btnEditProfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditProfile.Click
         ' A row must be selected. Its text, e.g. " 5", converts to index 5. Save writes to this
         ' index even if the selection moves afterwards, because the list stays enabled.
+        If ListViewProfiles.SelectedItems.Count = 0 Then Exit Sub
         ProfileIndex = ListViewProfiles.SelectedItems(0).Text
         Button9.Enabled = False
         btnDownProfile.Enabled = False
@@ -282,13 +283,13 @@ Partial Public Class frmNetSetup
         ProfileSchedules(ProfileIndex, 5) = cmbProfileDay.Text
         ProfileSchedules(ProfileIndex, 6) = cmbProfileEnabled.Text
         'write new Profiles.dat file
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
             If My.Computer.FileSystem.FileExists(Application.StartupPath + "\Profiles.dat") Then
                 ' Deleting first makes the append-mode writer below start an empty file, so the
                 ' file holds exactly the eight rows written here.
                 Kill(Application.StartupPath + "\Profiles.dat")
             End If
-            Dim objWriter As System.IO.StreamWriter
             objWriter = My.Computer.FileSystem.OpenTextFileWriter(Application.StartupPath + "\Profiles.dat", True)
             Dim dt As Date
             For I = 1 To 8
@@ -305,6 +306,8 @@ Partial Public Class frmNetSetup
 
         Catch ex As Exception
             MsgBox("error writing profiles", MsgBoxStyle.Critical, "Privacy Manager")
+        Finally
+            If objWriter IsNot Nothing Then objWriter.Close()
         End Try
         ' The power-up flag is read from the checkbox before the config is saved.
         If chkLoadProfileOnStart.Checked Then
@@ -315,8 +318,8 @@ Partial Public Class frmNetSetup
         PutConfig()
         btnSaveProfile.Enabled = False
         btnCancelProfile.Enabled = False
-        btnDownProfile.Enabled = False
-        Button9.Enabled = False
+        btnDownProfile.Enabled = True
+        Button9.Enabled = True
         ListViewProfiles.Height = 180
         'load all new changes to profiles
         My.Forms.frmMain.LoadProfileSchedulesToArray()
@@ -363,8 +366,8 @@ Partial Public Class frmNetSetup
         If cmbAdvanced.Text = "Yes" Then UserSchedules(MaskScheduleIndex, 8) = 1 Else UserSchedules(MaskScheduleIndex, 8) = 0
         'write new maskingSchedules.dat file
         Dim I As Integer
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
-            Dim objWriter As System.IO.StreamWriter
             If My.Computer.FileSystem.FileExists(Application.StartupPath + "\maskingSchedules.dat") Then
                 ' Deleting first makes the append-mode writer below start an empty file, so the
                 ' file holds exactly the seven rows written here.
@@ -389,6 +392,8 @@ Partial Public Class frmNetSetup
 
         Catch ex As Exception
             MsgBox("error writing masking schedules", MsgBoxStyle.Critical, "Privacy Manager")
+        Finally
+            If objWriter IsNot Nothing Then objWriter.Close()
         End Try
         ' The timer flag is taken from the checkbox again, because it was locked during editing.
         If chkEnableSchedule.Checked = True Then booTimerMode = True Else booTimerMode = False
@@ -450,6 +455,7 @@ Partial Public Class frmNetSetup
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         ' A row must be selected. Its text comes from Str(I), e.g. " 3", and converts to index 3.
+        If ListViewMasking.SelectedItems.Count = 0 Then Exit Sub
         MaskScheduleIndex = ListViewMasking.SelectedItems(0).Text
         GetLine()
         booEditSoftStart = False
