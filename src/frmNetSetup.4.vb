@@ -339,6 +339,8 @@ Partial Public Class frmNetSetup
             If booEnableRemoteControl Then frmMain.UpdateCmdCCTimers()
         Catch ex As Exception
             MsgBox("error:" & Err.Description)
+            frmMain.TimerContactClosure.Enabled = False
+            Exit Sub
         End Try
 
         MsgBox("contact closure settings saved.", MsgBoxStyle.Information, "Privacy Manager")
