@@ -5,7 +5,6 @@ Partial Public Class frmOutput
 
         'This outputs the slider values from the 13 possible outputs to our 8000 demo arrays
         labelDev.Text = demoCurrentDevice
-        lblSpkr.Text = ptr
         ' If the text matches none of the eight speaker names, ptr keeps the value left by the
         ' previous call, because it is a class field. Before any match it is 0, so the writes
         ' below would go to speaker row 0.
@@ -26,6 +25,7 @@ Partial Public Class frmOutput
         ElseIf cmbOutCh.Text = "Speaker 8" Then
             ptr = 8
         End If
+        lblSpkr.Text = ptr
         Dim i As Integer
         ' The conditions are tested in order and the first match wins. If the zone text or the
         ' flag combination matches no branch, nothing is stored, but the text boxes below are
@@ -184,6 +184,8 @@ Partial Public Class frmOutput
         txtDB8.Text = SliderNet8.Location.Y
         txtDB9.Text = SliderMaskA.Location.Y
         txtDB10.Text = SliderMaskB.Location.Y
+        txtDB11.Text = SliderMaskC.Location.Y
+        txtDB12.Text = SliderMaskD.Location.Y
         txtDB13.Text = SliderAnalOut.Location.Y
     End Sub
 
