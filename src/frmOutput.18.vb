@@ -13,7 +13,7 @@ Partial Public Class frmOutput
         If booDemoMode = True Then
             ' Steps are 0.5 down to -20.0 and coarser below that. For example, "-10.0" gives 400.
             If txt8.Text = "0.0" Then Label8.Text = 700
-            If txt8.Text = "0.5" Then Label8.Text = 675
+            If txt8.Text = "-0.5" Then Label8.Text = 675
             If txt8.Text = "-1.0" Then Label8.Text = 650
             If txt8.Text = "-1.5" Then Label8.Text = 640
             If txt8.Text = "-2.0" Then Label8.Text = 625
