@@ -148,7 +148,7 @@ Partial Public Class frmOutput
                 ' With no active slot the output shows only the two offsets, so the meter still
                 ' moves if slot 9 or slot 10 is below 70.
                 Case 0 : frmMain.vuOut1.Width = muteLevel1 + muteLevel2
-                Case 1 : frmMain.vuOut1.Width = frmMain.VUin1.Width + muteLevel1 + muteLevel2
+                Case 1 : frmMain.vuOut1.Width = (frmMain.VUin1.Width / 2) + muteLevel1 + muteLevel2
                 ' The / operator yields a Double, so the whole sum is a Double. Assigning it to
                 ' Width converts it to Integer with round-half-to-even. Example: VUin2 width 25
                 ' with both offsets 0 gives 12.5, stored as 12; width 27 gives 13.5, stored as 14.
