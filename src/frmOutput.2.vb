@@ -3,11 +3,15 @@ Imports System.Net.Mail
 Partial Public Class frmOutput
     Inherits System.Windows.Forms.Form
 
+    Private booOutputSetupDone As Boolean = False
+
     ''' <summary>
     ''' Activated fires every time this window regains focus, not only when it is first shown, so
-    ''' this whole setup runs again each time, including the sync reset and the demo timer restarts.
+    ''' a flag limits this setup to the first activation after each opening.
     ''' </summary>
     Private Sub frmOutput_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If booOutputSetupDone = True Then Exit Sub
+        booOutputSetupDone = True
 
         'disable save options
         frmMain.LoadConfigurationFromFileToolStripMenuItem.Enabled = False
@@ -143,6 +147,7 @@ Partial Public Class frmOutput
     End Sub
 
     Public Sub frmOutput_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         'clean up variables and reset form on close
         chkVZSync.Checked = 0
         lblSpkr1.Text = "1"
@@ -175,6 +180,7 @@ Partial Public Class frmOutput
         TimerOutMeters.Enabled = 0
 
         booOutActive = 0
+        booOutputSetupDone = False
         ' The close is cancelled and the form is hidden below, so the same instance and its
         ' control states are reused the next time it opens.
         e.Cancel = 1
@@ -242,6 +248,12 @@ Partial Public Class frmOutput
         mciSendString("setaudio reggae-man volume to " & 0, Nothing, 0, Nothing)
         mciSendString("setaudio mozart volume to " & 0, Nothing, 0, Nothing)
         mciSendString("setaudio exitalarm volume to " & 0, Nothing, 0, Nothing)
+        mciSendString("close cappuccino", Nothing, 0, Nothing)
+        mciSendString("close lead-balloon", Nothing, 0, Nothing)
+        mciSendString("close blue-chicago", Nothing, 0, Nothing)
+        mciSendString("close reggae-man", Nothing, 0, Nothing)
+        mciSendString("close mozart", Nothing, 0, Nothing)
+        mciSendString("close mozart-mof", Nothing, 0, Nothing)
 
         ' Stopping the demo also turns off the main form schedule timer and resets its status
         ' text.
