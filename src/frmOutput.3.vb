@@ -74,7 +74,7 @@ Partial Public Class frmOutput
             ' Layout is a 10-character location code (padded with spaces or cut to 10), then eight
             ' groups of a 2-character code and a 1-character setting. For example, "AB" becomes
             ' "AB" plus eight spaces, and the whole string is 10 + 8 × 3 = 34 characters.
-            Value = Mid(strLocCode & Space(10), 1, 10) & cbVZ1.Text & cbVZ1_A.Text & cbVZ2.Text & cbVZ2_A.Text & cbVZ3.Text & cbVZ3_A.Text & cbVZ4.Text & cbVZ4_A.Text & cbVZ5.Text & cbVZ5_A.Text & cbVZ6.Text & cbVZ6_A.Text & cbVZ7.Text & cbVZ7_A.Text & cbVZ8.Text & cbVZ8_A.Text
+            Value = Mid(strLocCode & Space(10), 1, 10) & Mid(cbVZ1.Text & Space(2), 1, 2) & Mid(cbVZ1_A.Text & Space(1), 1, 1) & Mid(cbVZ2.Text & Space(2), 1, 2) & Mid(cbVZ2_A.Text & Space(1), 1, 1) & Mid(cbVZ3.Text & Space(2), 1, 2) & Mid(cbVZ3_A.Text & Space(1), 1, 1) & Mid(cbVZ4.Text & Space(2), 1, 2) & Mid(cbVZ4_A.Text & Space(1), 1, 1) & Mid(cbVZ5.Text & Space(2), 1, 2) & Mid(cbVZ5_A.Text & Space(1), 1, 1) & Mid(cbVZ6.Text & Space(2), 1, 2) & Mid(cbVZ6_A.Text & Space(1), 1, 1) & Mid(cbVZ7.Text & Space(2), 1, 2) & Mid(cbVZ7_A.Text & Space(1), 1, 1) & Mid(cbVZ8.Text & Space(2), 1, 2) & Mid(cbVZ8_A.Text & Space(1), 1, 1)
             mAgent = New ManagerSlave(Manager1)
             mRequest = New SetMessage
             mRequest.Community = "Private"
