@@ -63,8 +63,8 @@ Partial Public Class frmOutput
     End Sub
 
     ''' <summary>
-    ''' Writes the levels GetOutPuts8000v2 reads: codes 1-10 (SliderNet1-8, SliderMaskA-B) from 775
-    ''' + 11 × (speaker − 1), the output level (code 13) at 864 + speaker.
+    ''' Writes the levels GetOutPuts8000v2 reads from 775 + 11 × (speaker − 1): masks A-B (codes
+    ''' 9-10) first, then inputs 1-8 (codes 1-8); the output level (code 13) at 864 + speaker.
     ''' </summary>
     Sub SetOutputs8000v2()
         Dim strOID(14) As String
@@ -72,7 +72,7 @@ Partial Public Class frmOutput
         For n = 1 To 8
             If cmbOutCh.Text = "Speaker " & n Then
                 For i = 1 To 10
-                    strOID(i) = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2." & (775 + 11 * (n - 1) + i - 1)
+                    strOID(i) = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2." & (775 + 11 * (n - 1) + (i + 1) Mod 10)
                 Next
                 strOID(13) = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2." & (864 + n)
             End If

@@ -137,28 +137,28 @@ Partial Public Class frmOutput
                     intC = intC + 1
                 Next
                 ' Only Y changes; X is kept, so the slider moves vertically along its track.
-                SliderNet1.Location = New Point(SliderNet1.Location.X, ValToPos(intTmpVal(1)))
+                SliderNet1.Location = New Point(SliderNet1.Location.X, ValToPos(intTmpVal(3)))
                 ' The dB text is derived from the slider's Y after the move, not from the device
                 ' value, so it shows whatever position ValToPos produced. Each Location must be
                 ' set before its text line reads it.
                 txt1.Text = Pos2dB(SliderNet1.Location.Y)
-                SliderNet2.Location = New Point(SliderNet2.Location.X, ValToPos(intTmpVal(2)))
+                SliderNet2.Location = New Point(SliderNet2.Location.X, ValToPos(intTmpVal(4)))
                 txt2.Text = Pos2dB(SliderNet2.Location.Y)
-                SliderNet3.Location = New Point(SliderNet3.Location.X, ValToPos(intTmpVal(3)))
+                SliderNet3.Location = New Point(SliderNet3.Location.X, ValToPos(intTmpVal(5)))
                 txt3.Text = Pos2dB(SliderNet3.Location.Y)
-                SliderNet4.Location = New Point(SliderNet4.Location.X, ValToPos(intTmpVal(4)))
+                SliderNet4.Location = New Point(SliderNet4.Location.X, ValToPos(intTmpVal(6)))
                 txt4.Text = Pos2dB(SliderNet4.Location.Y)
-                SliderNet5.Location = New Point(SliderNet5.Location.X, ValToPos(intTmpVal(5)))
+                SliderNet5.Location = New Point(SliderNet5.Location.X, ValToPos(intTmpVal(7)))
                 txt5.Text = Pos2dB(SliderNet5.Location.Y)
-                SliderNet6.Location = New Point(SliderNet6.Location.X, ValToPos(intTmpVal(6)))
+                SliderNet6.Location = New Point(SliderNet6.Location.X, ValToPos(intTmpVal(8)))
                 txt6.Text = Pos2dB(SliderNet6.Location.Y)
-                SliderNet7.Location = New Point(SliderNet7.Location.X, ValToPos(intTmpVal(7)))
+                SliderNet7.Location = New Point(SliderNet7.Location.X, ValToPos(intTmpVal(9)))
                 txt7.Text = Pos2dB(SliderNet7.Location.Y)
-                SliderNet8.Location = New Point(SliderNet8.Location.X, ValToPos(intTmpVal(8)))
+                SliderNet8.Location = New Point(SliderNet8.Location.X, ValToPos(intTmpVal(10)))
                 txt8.Text = Pos2dB(SliderNet8.Location.Y)
-                SliderMaskA.Location = New Point(SliderMaskA.Location.X, ValToPos(intTmpVal(9)))
+                SliderMaskA.Location = New Point(SliderMaskA.Location.X, ValToPos(intTmpVal(1)))
                 txtm1.Text = Pos2dB(SliderMaskA.Location.Y)
-                SliderMaskB.Location = New Point(SliderMaskB.Location.X, ValToPos(intTmpVal(10)))
+                SliderMaskB.Location = New Point(SliderMaskB.Location.X, ValToPos(intTmpVal(2)))
                 txtm2.Text = Pos2dB(SliderMaskB.Location.Y)
                 'analog output
                 Me.txtOutLevel.Text = intTmpVal(11)
