@@ -119,10 +119,10 @@ Partial Public Class frmOutput
                     strCurrent = strtemp
                 Next Variable
             Else
-                Exit Try
+                Exit Sub
             End If
         Catch ex As Exception
-            Exit Try
+            Exit Sub
         End Try
         ' Replaces character N+1 for speaker N. For Speaker 2 with flag "1", a current value of
         ' "100000000" becomes "10" & "1" & "000000" = "101000000".
@@ -147,6 +147,7 @@ Partial Public Class frmOutput
         Dim strLevels As Integer
         ' The value is sent as an integer, so leading zeros in strVal are lost. For example,
         ' "010000000" is sent as 10000000.
+        If strVal = "" Then Exit Sub
         strLevels = CInt(strVal)
         Try
             Dim SetMessage1 As SetMessage
@@ -162,10 +163,11 @@ Partial Public Class frmOutput
             If ResponseMessage.ErrorStatus = ErrorStatus.noError Then
                 Exit Try
             Else
-                MsgBox("Error in set SNMP Set Single Emitter " & strIP & " " & Err.Description)
+                MsgBox("Error in set SNMP Set Single Emitter " & strIP & " " & ResponseMessage.ErrorStatus.ToString())
                 Exit Try
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox("Error in set SNMP Set Single Emitter " & strIP & " " & ex.Message)
         End Try
     End Sub
 #End Region
