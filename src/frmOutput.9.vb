@@ -678,7 +678,7 @@ Partial Public Class frmOutput
             ' Any exception thrown after the demo check ends here, including an index past 14.
             ' Faders moved before the throw keep their new positions, and the rest keep their old
             ' ones.
-            MsgBox("There was an error in catch GetOutputs: ")
+            MsgBox("There was an error in catch GetOutputs: " & ex.Message)
         End Try
 
     End Sub
