@@ -38,7 +38,7 @@ Partial Public Class frmPoElimiter
             For ii = cntrLoop To frmMain.ListBox_IP.Items.Count - 1
                 devPoE = CStr(frmMain.ListBox_IP.Items(ii))
                 ' The Try is inside the loop, so an exception on one device skips only that
-                ' device. The empty Catch shows nothing and does not count the device in x.
+                ' device. The Catch shows a box naming the device and does not count it in x.
                 Try
                     Dim snmpSlave1 As ManagerSlave
                     Dim setMsg1 As SetMessage
@@ -145,7 +145,8 @@ Partial Public Class frmPoElimiter
                         TimerPoE.Enabled = False
                         MsgBox("There was an error with the Mirrored Zone Set PoE Compressor operation: " & resp.ErrorStatus.ToString)
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox("Catch error with Mirrored Zone Set PoE Compressor operation on " & devPoE & ": " & ex.Message)
                 End Try
             Next
 
@@ -292,7 +293,8 @@ Partial Public Class frmPoElimiter
                         TimerPoE.Enabled = False
                         MsgBox("There was an error with the Linked Zone Set PoE Compressor operation: " & resp.ErrorStatus.ToString)
                     End If
-                Catch
+                Catch ex As Exception
+                    MsgBox("Catch error with Linked Zone Set PoE Compressor operation on " & devPoE & ": " & ex.Message)
                 End Try
             Next
 
@@ -459,7 +461,7 @@ Partial Public Class frmPoElimiter
                     Exit Sub
                 End If
             Catch ex As Exception
-                ' Only the single path reports exceptions; the loops above drop them silently.
+                ' The loops above report exceptions per device; this path reports its one target.
                 ' Inside a Catch, Err.Description carries the caught exception's message, so this
                 ' names the same failure as ex.
                 MsgBox("Catch error with Set PoE Compressor operation: " & Err.Description)
