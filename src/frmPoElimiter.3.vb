@@ -110,8 +110,8 @@ Partial Public Class frmPoElimiter
                 End If
             End If
 
-            ' Any exception, from this call or later, goes to the empty Catch. The meter and
-            ' labels keep their previous look and the user sees no message.
+            ' Any exception, from this call or later, goes to the Catch. The meter and
+            ' labels keep their previous look and a message box reports the error.
             response = slave.GetResponse(msgGet, strIP)
 
             ' On a device error the display is left unchanged and only the message box reports it.
@@ -143,10 +143,10 @@ Partial Public Class frmPoElimiter
                     PoEMeter.Height = 20
                 ElseIf iVal >= 1375559788 And iVal <= 1605325156 Then
                     PoEMeter.Height = 35
-                ElseIf iVal >= 1116475416 And iVal <= 1459937659 Then
-                    PoEMeter.Height = 40
                 ElseIf iVal >= 1157788064 And iVal <= 1288222996 Then
                     PoEMeter.Height = 45
+                ElseIf iVal >= 1116475416 And iVal <= 1459937659 Then
+                    PoEMeter.Height = 40
                 ElseIf iVal >= 1035459648 And iVal <= 1129075565 Then
                     PoEMeter.Height = 50
                 ElseIf iVal >= 939323429 And iVal <= 1121901173 Then
@@ -192,7 +192,12 @@ Partial Public Class frmPoElimiter
             End If
 
         Catch ex As Exception
-
+            ' The meter timer is paused while the box is open, so a lasting fault does not stack
+            ' boxes, and then resumes.
+            Dim booMeterWasOn As Boolean = TimerPoECompMeter.Enabled
+            TimerPoECompMeter.Enabled = False
+            MsgBox("There was an error in Get PoE Meter: " & ex.Message)
+            TimerPoECompMeter.Enabled = booMeterWasOn
         End Try
     End Sub
 End Class
