@@ -344,7 +344,7 @@ Partial Public Class frmPoElimiter
                 txtThreshHold.Text = "-14.5 dB"
             Case -117440512
                 ThresholdVal2Pos = 13
-                txtThreshHold.Text = "-14.0dB"
+                txtThreshHold.Text = "-14.0 dB"
             Case -113246208
                 ThresholdVal2Pos = 14
                 txtThreshHold.Text = "-13.5 dB"
