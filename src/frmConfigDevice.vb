@@ -178,7 +178,7 @@ Public Class frmConfigDevice
             Next
 
         Else
-            MsgBox("Error in GetChannel DS8000 v4 " & Err.Description, MsgBoxStyle.Critical)
+            MsgBox("Error in GetChannel DS8000 v4 " & resp.ErrorStatus.ToString(), MsgBoxStyle.Critical)
         End If
 
         Me.cbChannel.Text = RetChannel

@@ -143,7 +143,7 @@ Partial Public Class frmMain
                 Next
                 Dim SNMPreply As ResponseMessage = ManagerSub.GetResponse(SetRequest, tmpIP)
                 If SNMPreply.ErrorStatus <> ErrorStatus.NoError Then
-                    MsgBox("Error in masking file to values " & (i \ iBlock + 1) & " " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "File Error")
+                    MsgBox("Error in masking file to values " & (i \ iBlock + 1) & " " & SNMPreply.ErrorStatus.ToString(), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "File Error")
                     booFileLoadError = True
                     Return
                 End If
@@ -393,7 +393,7 @@ Partial Public Class frmMain
                 Dim pResponse As ResponseMessage = thisManager.GetResponse(pSetMessage, SystemDeviceIPs(q))
                 If pResponse.ErrorStatus <> ErrorStatus.NoError Then
                     sysErrorCount += 1
-                    MsgBox("Error in set ALC " & SystemDeviceIPs(q) & " " & Err.Description)
+                    MsgBox("Error in set ALC " & SystemDeviceIPs(q) & " " & pResponse.ErrorStatus.ToString())
                 End If
             Catch ex As Exception
                 sysErrorCount += 1
@@ -678,7 +678,7 @@ Partial Public Class frmMain
                 If Response.ErrorStatus = ErrorStatus.NoError Then
                     SetDirty(tmpIP)
                 Else
-                    MsgBox("Error in set " & tmpIP & " " & Err.Description)
+                    MsgBox("Error in set " & tmpIP & " " & Response.ErrorStatus.ToString())
                 End If
             Catch
             End Try
@@ -840,7 +840,7 @@ Partial Public Class frmMain
         Dim gresponse As ResponseMessage = manager2.GetResponse(msg, tIP)
         If gresponse.ErrorStatus <> ErrorStatus.NoError Then
             sysErrorCount += 1
-            MsgBox("Error in set " & strWhat & " " & tIP & " " & Err.Description)
+            MsgBox("Error in set " & strWhat & " " & tIP & " " & gresponse.ErrorStatus.ToString())
         End If
     End Sub
 #End Region
