@@ -300,6 +300,7 @@ Public Class frmConfigDevice
         Dim b As Brush = New Drawing2D.LinearGradientBrush(r, Color.WhiteSmoke, Color.SlateGray, Drawing2D.LinearGradientMode.Vertical)
 
         e.Graphics.FillRectangle(b, r)
+        b.Dispose()
 
     End Sub
 

@@ -354,6 +354,7 @@ Partial Public Class frmMain
         Dim b As Brush = New Drawing2D.LinearGradientBrush(r, Color.WhiteSmoke, Color.SlateGray, Drawing2D.LinearGradientMode.Vertical)
 
         e.Graphics.FillRectangle(b, r)
+        b.Dispose()
     End Sub
 #End Region
 

@@ -57,6 +57,7 @@ Partial Public Class frmOutput
         Dim b As Brush = New Drawing2D.LinearGradientBrush(r, Color.WhiteSmoke, Color.SlateGray, Drawing2D.LinearGradientMode.Vertical)
 
         e.Graphics.FillRectangle(b, r)
+        b.Dispose()
     End Sub
 
 #Region "Virtual zones and emitter"
