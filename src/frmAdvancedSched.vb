@@ -62,6 +62,7 @@ Public Class frmAdvancedSched
     End Sub
 
     Private Sub frmAdvancedSched_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         ' Closing only hides the form, keeping the instance that frmNetSetup shows again.
         e.Cancel = True
         Me.Hide()

@@ -54,6 +54,7 @@ Public Class frmConfigDevice
     End Sub
 
     Private Sub frmConfigDevice_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
 
         If booDemoMode Then
 

@@ -36,6 +36,7 @@ Partial Public Class frmPoElimiter
     End Sub
 
     Private Sub frmPoElimiter_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
 
         ' Cleared before the check below so this form does not count itself as an open editor.
         booPoELimiterActive = False
