@@ -1,7 +1,7 @@
 Imports GalmeVan
 
 ' The device configuration window (frmConfigDevice) with its frmSet dialog, and the loudspeaker
-' zones of the main window (issue 11), run from the started program against the device stand-ins.
+' zones of the main window, run from the started program against the device stand-ins.
 Public Class ConfigDeviceTests
     Private Const Location As String = "1.3.6.1.2.1.1.6.0"
 

@@ -1,6 +1,6 @@
 Imports GalmeVan
 
-' The main window's jobs that change the devices (issue 5), run from the started program against the
+' The main window's jobs that change the devices, run from the started program against the
 ' device stand-ins and read back from them.
 Public Class MainDeviceJobsTests
     Private Const Modified As String = "1.3.6.1.4.1.2680.1.1.10.1.2.0"
@@ -65,7 +65,7 @@ Public Class MainDeviceJobsTests
 
     <Fact>
     Public Sub ADeviceConfigurationFileWrittenFromOneDeviceLoadsIntoAnother()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "issue5-device.cfg")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "galmevan-device.cfg")
         SnmpSet("127.0.0.4", "1.3.6.1.2.1.1.5.0", "Offices")
         SnmpSet("127.0.0.4", "1.3.6.1.4.1.2680.1.1.10.1.6.0", 3)
         Dim location As String = SnmpGet("127.0.0.3", "1.3.6.1.2.1.1.6.0")
@@ -93,7 +93,7 @@ Public Class MainDeviceJobsTests
 
     <Fact>
     Public Sub ASystemConfigurationFileRestoresTheLevelsItHolds()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "issue5-system.evralix")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "galmevan-system.evralix")
         SnmpSet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416", 10052981)
         OnUi(Sub()
                  Dim main = StartedMain()
