@@ -46,8 +46,8 @@ Partial Public Class frmMain
                 _GetMessage_1.Variables().Add(Manager1.Mib.CreateVariable(NodeName.sysContact))       '.0 = Audio Routers Software Rev 2.0.3 Configured for
                 _GetMessage_1.Variables().Add(Manager1.Mib.CreateVariable(NodeName.sysName))
                 _GetMessage_1.Variables().Add(Manager1.Mib.CreateVariable(NodeName.sysLocation))      '.0 = near Data Center
-                _GetMessage_1.Variables().Add(New Variable("1.3.6.1.4.1.2680.1.1.7.1.1.2.1"))          ' bundleIn
-                _GetMessage_1.Variables().Add(New Variable("1.3.6.1.4.1.2680.1.1.6.1.1.2.1"))          ' bundleOut
+                _GetMessage_1.Variables().Add(New Variable("1.3.6.1.4.1.2680.1.1.7.1.1.2.1"))          ' bundleOut
+                _GetMessage_1.Variables().Add(New Variable("1.3.6.1.4.1.2680.1.1.6.1.1.2.1"))          ' bundleIn
                 _GetMessage_1.Variables().Add(New Variable("1.3.6.1.4.1.2680.1.1.10.1.6.0"))           ' Network Program Schedule ID character string (e.g. "2")
                 _GetMessage_1.Variables().Add(New Variable("1.3.6.1.4.1.2680.1.1.10.1.1.0"))           ' Move-In Schedule ID character string (e.g. "1")
 
