@@ -96,8 +96,6 @@ Partial Public Class frmMain
                 ' feed the gain-reduction masks, 5-14 the output meters, and 15 onward the input
                 ' meters.
                 For Each respVar In respMsg.Variables
-                    Dim k As String
-                    k = respVar.Value.ToString()
                     ' Val reads the leading number of the text and yields 0 when there is none. A
                     ' non-numeric reply therefore shows as an empty meter rather than raising.
                     iMeterLevels(item + 1) = Val((respVar.Value.ToString))

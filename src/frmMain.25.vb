@@ -46,7 +46,6 @@ Partial Public Class frmMain
         Dim iPos As Integer
         Dim baseIP As String
         Dim IP As Integer
-        Dim item As String
         Dim iNode2 As Integer
         Dim Index2 As Integer
         Dim strFilePath As String = ""
@@ -270,7 +269,6 @@ Partial Public Class frmMain
             Dim iPos As Integer
             Dim baseIP As String
             Dim IP As Integer
-            Dim item As String
             Dim iNode2 As Integer
             Dim Index2 As Integer
             Dim strFilePath As String = ""

@@ -108,7 +108,7 @@ Partial Public Class frmOutput
         Dim mAgent As ManagerSlave
         Dim mRequest As GetMessage
         Dim mVar As Variable
-        Dim Value, TempValue As String
+        Dim Value As String
 
         mAgent = New ManagerSlave(Manager1)
         mRequest = New GetMessage

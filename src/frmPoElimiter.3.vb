@@ -22,7 +22,6 @@ Partial Public Class frmPoElimiter
             msgGet = New GetMessage()
 
             Dim snmpVar As Variable
-            Dim strDir As String
             Dim strThree As String
             Dim iResults(2) As Integer
             Dim iVars As Integer
