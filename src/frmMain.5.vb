@@ -54,7 +54,7 @@ Partial Public Class frmMain
         Dim strLastMod As String
         Dim strModified As String
         Dim StrTimerZoneNumber As String
-        Dim strBatteryLevel As String
+        Dim strALC As String
         Dim strSoftStartZone As String
         Dim intProfileNumber As Integer
         Dim strTriggerValue As String
@@ -85,7 +85,7 @@ Partial Public Class frmMain
         strLastModBy = ""
         strMaskingGenerator = ""
         StrTimerZoneNumber = ""
-        strBatteryLevel = ""
+        strALC = ""
         strSoftStartZone = ""
         tmpIPValues(9) = "0"
         strTriggerValue = CStr(0)
@@ -262,9 +262,9 @@ Partial Public Class frmMain
 
                     StrTimerZoneNumber = tmpIPValues(8)
 
-                    strBatteryLevel = Get_ALC_level(tmpIP)
+                    strALC = Get_ALC_level(tmpIP)
                     ' A level of "-100" sets booMuted. This loop never sets it back to False.
-                    If strBatteryLevel = "-100" Then
+                    If strALC = "-100" Then
                         booMuted = True
                     End If
 
@@ -399,7 +399,7 @@ Partial Public Class frmMain
                                 LS1.SubItems.Add(tmpDeviceName)
                                 LS1.SubItems.Add(strLoudspeakerZone) ' See "DS3008" and its LSZ values
                                 LS1.SubItems.Add(StrTimerZoneNumber)
-                                LS1.SubItems.Add(strBatteryLevel & " dB")
+                                LS1.SubItems.Add(strALC & " dB")
                                 ' Check to see if the system is marked as modified
                                 If strModified = "1" Then
                                     ' strModified is rewritten to Yes or No here and is read again
@@ -434,7 +434,7 @@ Partial Public Class frmMain
                                 LS2.SubItems.Add(tmpDeviceName)
                                 LS2.SubItems.Add(strLoudspeakerZone) ' See "DS3008" and its LSZ values
                                 LS2.SubItems.Add(StrTimerZoneNumber)
-                                LS2.SubItems.Add(strBatteryLevel & " dB")
+                                LS2.SubItems.Add(strALC & " dB")
                                 ' Check to see if the system is marked as modified
                                 If strModified = "1" Then
                                     strModified = "Yes"
@@ -475,7 +475,7 @@ Partial Public Class frmMain
                             SystemDeviceType(mCtr) = strServerName
                             ' Add the level to the array
                             ReDim Preserve TimerCurrentLevels(mCtr)
-                            TimerCurrentLevels(mCtr) = strBatteryLevel
+                            TimerCurrentLevels(mCtr) = strALC
                             ReDim Preserve SystemTimerZones(mCtr)
                             SystemTimerZones(mCtr) = CStr(StrTimerZoneNumber)
                             ReDim Preserve SystemSoftStartZone(mCtr)
@@ -539,7 +539,7 @@ Partial Public Class frmMain
                             LS3.SubItems.Add(tmpDeviceName)
                             LS3.SubItems.Add(strLoudspeakerZone) ' See "DS3008" and its LSZ values
                             LS3.SubItems.Add(StrTimerZoneNumber)
-                            LS3.SubItems.Add(strBatteryLevel & " dB")
+                            LS3.SubItems.Add(strALC & " dB")
                             ' Check to see if the system is marked as modified
                             If strModified = "1" Then
                                 strModified = "Yes"
@@ -571,7 +571,7 @@ Partial Public Class frmMain
                             LS4.SubItems.Add(tmpDeviceName)
                             LS4.SubItems.Add(strLoudspeakerZone) ' See "DS3008" and its LSZ values
                             LS4.SubItems.Add(StrTimerZoneNumber)
-                            LS4.SubItems.Add(strBatteryLevel & " dB")
+                            LS4.SubItems.Add(strALC & " dB")
                             ' Check to see if the system is marked as modified
                             If strModified = "1" Then
                                 strModified = "Yes"
@@ -608,7 +608,7 @@ Partial Public Class frmMain
                         SystemDeviceType(mCtr) = strServerName
                         ' Add the audio levels to the array
                         ReDim Preserve TimerCurrentLevels(mCtr)
-                        TimerCurrentLevels(mCtr) = strBatteryLevel
+                        TimerCurrentLevels(mCtr) = strALC
                         ' Add the Timer/Zones to the array
                         ReDim Preserve SystemTimerZones(mCtr)
                         SystemTimerZones(mCtr) = CStr(StrTimerZoneNumber)
@@ -672,7 +672,7 @@ Partial Public Class frmMain
                         LS5.SubItems.Add(tmpDeviceName)
                         LS5.SubItems.Add(strLoudspeakerZone) ' See "DS3008" and its LSZ values
                         LS5.SubItems.Add(StrTimerZoneNumber)
-                        LS5.SubItems.Add(strBatteryLevel & " dB")
+                        LS5.SubItems.Add(strALC & " dB")
                         ' Check to see if the system is marked as modified
                         If strModified = "1" Then
                             strModified = "Yes"
@@ -704,7 +704,7 @@ Partial Public Class frmMain
                         LS6.SubItems.Add(tmpDeviceName)
                         LS6.SubItems.Add(strLoudspeakerZone) ' See "DS3008" and its LSZ values
                         LS6.SubItems.Add(StrTimerZoneNumber)
-                        LS6.SubItems.Add(strBatteryLevel & " dB")
+                        LS6.SubItems.Add(strALC & " dB")
                         ' Check to see if the system is marked as modified
                         If strModified = "1" Then
                             strModified = "Yes"
