@@ -324,154 +324,154 @@ Partial Public Class frmMaskingEQ
     ''' position 38 gives 536870912 and ValToPos(536870912) gives 38 back, while position 90 gives
     ''' 0.
     ''' </summary>
-    Private Function dBtoValOut(ByVal ltmpvalue As Integer) As Long
+    Private Function Pos2ValOut(ByVal ltmpvalue As Integer) As Long
         ' In demo mode the function returns the default Long, 0.
         If booDemoMode = True Then
             Exit Function
         End If
         ' Positions outside 38 to 90 match no branch and return 0, the same value as position 90.
         If ltmpvalue = 90 Then
-            dBtoValOut = 0
+            Pos2ValOut = 0
         ElseIf ltmpvalue = 89 Then
-            dBtoValOut = 16977
+            Pos2ValOut = 16977
         ElseIf ltmpvalue = 88 Then
-            dBtoValOut = 53687
+            Pos2ValOut = 53687
         ElseIf ltmpvalue = 87 Then
-            dBtoValOut = 169773
+            Pos2ValOut = 169773
         ElseIf ltmpvalue = 86 Then
-            dBtoValOut = 536870
+            Pos2ValOut = 536870
         ElseIf ltmpvalue = 85 Then
-            dBtoValOut = 1697734
+            Pos2ValOut = 1697734
         ElseIf ltmpvalue = 84 Then
-            dBtoValOut = 5368709
+            Pos2ValOut = 5368709
         ElseIf ltmpvalue = 83 Then
-            dBtoValOut = 16977348
+            Pos2ValOut = 16977348
         ElseIf ltmpvalue = 82 Then
-            dBtoValOut = 21373215
+            Pos2ValOut = 21373215
         ElseIf ltmpvalue = 81 Then
-            dBtoValOut = 26907284
+            Pos2ValOut = 26907284
         ElseIf ltmpvalue = 80 Then
-            dBtoValOut = 33874264
+            Pos2ValOut = 33874264
         ElseIf ltmpvalue = 79 Then
-            dBtoValOut = 42645172
+            Pos2ValOut = 42645172
         ElseIf ltmpvalue = 78 Then
-            dBtoValOut = 53687091
+            Pos2ValOut = 53687091
         ElseIf ltmpvalue = 77 Then
-            dBtoValOut = 56868251
+            Pos2ValOut = 56868251
         ElseIf ltmpvalue = 76 Then
-            dBtoValOut = 60237907
+            Pos2ValOut = 60237907
         ElseIf ltmpvalue = 75 Then
-            dBtoValOut = 63807227
+            Pos2ValOut = 63807227
         ElseIf ltmpvalue = 74 Then
 
-            dBtoValOut = 67588043
+            Pos2ValOut = 67588043
         ElseIf ltmpvalue = 73 Then
 
-            dBtoValOut = 71592886
+            Pos2ValOut = 71592886
         ElseIf ltmpvalue = 72 Then
 
-            dBtoValOut = 75835031
+            Pos2ValOut = 75835031
         ElseIf ltmpvalue = 71 Then
 
-            dBtoValOut = 80328540
+            Pos2ValOut = 80328540
         ElseIf ltmpvalue = 70 Then
 
-            dBtoValOut = 85088305
+            Pos2ValOut = 85088305
         ElseIf ltmpvalue = 69 Then
 
-            dBtoValOut = 90130104
+            Pos2ValOut = 90130104
         ElseIf ltmpvalue = 68 Then
 
-            dBtoValOut = 95470648
+            Pos2ValOut = 95470648
         ElseIf ltmpvalue = 67 Then
 
-            dBtoValOut = 101127640
+            Pos2ValOut = 101127640
         ElseIf ltmpvalue = 66 Then
 
-            dBtoValOut = 107119829
+            Pos2ValOut = 107119829
         ElseIf ltmpvalue = 65 Then
 
-            dBtoValOut = 113467078
+            Pos2ValOut = 113467078
         ElseIf ltmpvalue = 64 Then
 
-            dBtoValOut = 120190425
+            Pos2ValOut = 120190425
         ElseIf ltmpvalue = 63 Then
-            dBtoValOut = 127312156
+            Pos2ValOut = 127312156
         ElseIf ltmpvalue = 62 Then
 
-            dBtoValOut = 134855875
+            Pos2ValOut = 134855875
         ElseIf ltmpvalue = 61 Then
 
-            dBtoValOut = 142846588
+            Pos2ValOut = 142846588
         ElseIf ltmpvalue = 60 Then
 
-            dBtoValOut = 151310781
+            Pos2ValOut = 151310781
         ElseIf ltmpvalue = 59 Then
 
-            dBtoValOut = 160276508
+            Pos2ValOut = 160276508
         ElseIf ltmpvalue = 58 Then
 
-            dBtoValOut = 169773489
+            Pos2ValOut = 169773489
         ElseIf ltmpvalue = 57 Then
 
-            dBtoValOut = 179833200
+            Pos2ValOut = 179833200
         ElseIf ltmpvalue = 56 Then
 
-            dBtoValOut = 190488987
+            Pos2ValOut = 190488987
         ElseIf ltmpvalue = 55 Then
 
-            dBtoValOut = 201776170
+            Pos2ValOut = 201776170
         ElseIf ltmpvalue = 54 Then
 
-            dBtoValOut = 213732159
+            Pos2ValOut = 213732159
         ElseIf ltmpvalue = 53 Then
 
-            dBtoValOut = 226396586
+            Pos2ValOut = 226396586
         ElseIf ltmpvalue = 52 Then
 
-            dBtoValOut = 239811427
+            Pos2ValOut = 239811427
         ElseIf ltmpvalue = 51 Then
 
-            dBtoValOut = 254021147
+            Pos2ValOut = 254021147
         ElseIf ltmpvalue = 50 Then
 
-            dBtoValOut = 269072847
+            Pos2ValOut = 269072847
         ElseIf ltmpvalue = 49 Then
 
-            dBtoValOut = 285016415
+            Pos2ValOut = 285016415
         ElseIf ltmpvalue = 48 Then
 
-            dBtoValOut = 301904700
+            Pos2ValOut = 301904700
         ElseIf ltmpvalue = 47 Then
 
-            dBtoValOut = 319793678
+            Pos2ValOut = 319793678
         ElseIf ltmpvalue = 46 Then
 
-            dBtoValOut = 338742644
+            Pos2ValOut = 338742644
         ElseIf ltmpvalue = 45 Then
 
-            dBtoValOut = 358814408
+            Pos2ValOut = 358814408
         ElseIf ltmpvalue = 44 Then
 
-            dBtoValOut = 380075498
+            Pos2ValOut = 380075498
         ElseIf ltmpvalue = 43 Then
 
-            dBtoValOut = 402596388
+            Pos2ValOut = 402596388
         ElseIf ltmpvalue = 42 Then
 
-            dBtoValOut = 426451723
+            Pos2ValOut = 426451723
         ElseIf ltmpvalue = 41 Then
 
-            dBtoValOut = 451720577
+            Pos2ValOut = 451720577
         ElseIf ltmpvalue = 40 Then
 
-            dBtoValOut = 478486703
+            Pos2ValOut = 478486703
         ElseIf ltmpvalue = 39 Then
 
-            dBtoValOut = 506838823
+            Pos2ValOut = 506838823
         ElseIf ltmpvalue = 38 Then
 
-            dBtoValOut = 536870912
+            Pos2ValOut = 536870912
         End If
 
     End Function
@@ -599,7 +599,7 @@ Partial Public Class frmMaskingEQ
     End Function
 
     ''' <summary>
-    ''' Inverse of dBtoValOut and needs an exact match. A device value between table entries returns
+    ''' Inverse of Pos2ValOut and needs an exact match. A device value between table entries returns
     ''' 0, which is not a slider position. Any change to one table must be made in the other.
     ''' </summary>
     Friend Shared Function ValToPos(ByVal ltmpvalue As Long) As Integer

@@ -175,7 +175,7 @@ Partial Public Class frmMaskingEQ
         Else
             lblInLevel.Text = iPos
             lblLvldB.Text = Pos2dB(lblInLevel.Text)
-            lblInSetVal.Text = dBtoValOut(iPos)
+            lblInSetVal.Text = Pos2ValOut(iPos)
         End If
 
         RefreshGraph()
@@ -284,7 +284,7 @@ Partial Public Class frmMaskingEQ
                 RecShapeInput.Location = New Point(RecShapeInput.Location.X, iPos)
                 lblInLevel.Text = iPos
                 lblLvldB.Text = Pos2dB(lblInLevel.Text)
-                lblInSetVal.Text = dBtoValOut(iPos)
+                lblInSetVal.Text = Pos2ValOut(iPos)
             End If
 
             RefreshGraph()

@@ -438,7 +438,7 @@ Partial Public Class frmMaskingEQ
             ' lines would convert the previous position instead of the current one.
             lblLvldB.Text = Pos2dB(lblInLevel.Text)
             ' This value is computed from the Y position itself rather than from the label text.
-            lblInSetVal.Text = dBtoValOut(RecShapeInput.Location.Y)
+            lblInSetVal.Text = Pos2ValOut(RecShapeInput.Location.Y)
         End If
 
         'Use the updated postiion values to refresh the graph and the equalizer

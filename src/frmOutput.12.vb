@@ -25,30 +25,30 @@ Partial Public Class frmOutput
         ' reads these same indexes, so reordering them here changes which device value each
         ' control drives. The sliders are read from Location.Y, which is the pixel position of
         ' each control on the form, not a value property. Moving a slider in the designer
-        ' therefore shifts the number dBtoValOut receives. All of this runs before any Try, so an
+        ' therefore shifts the number Pos2ValOut receives. All of this runs before any Try, so an
         ' exception from a conversion ends the method with nothing sent and nothing counted.
         Dim lngI As Integer
 
         'set up the output array
         Dim o(14) As Integer
         'set up output VU interfaces
-        o(1) = CInt(dBtoValOut(SliderNet1.Location.Y))
-        ' When dBtoValOut returns a fractional value, CInt rounds it to the nearest whole number
+        o(1) = CInt(Pos2ValOut(SliderNet1.Location.Y))
+        ' When Pos2ValOut returns a fractional value, CInt rounds it to the nearest whole number
         ' with halves going to the even neighbour: 2.5 gives 2 and 3.5 gives 4.
-        o(2) = CInt(dBtoValOut(SliderNet2.Location.Y))
-        o(3) = CInt(dBtoValOut(SliderNet3.Location.Y))
-        o(4) = CInt(dBtoValOut(SliderNet4.Location.Y))
-        o(5) = CInt(dBtoValOut(SliderNet5.Location.Y))
-        o(6) = CInt(dBtoValOut(SliderNet6.Location.Y))
-        o(7) = CInt(dBtoValOut(SliderNet7.Location.Y))
-        o(8) = CInt(dBtoValOut(SliderNet8.Location.Y))
+        o(2) = CInt(Pos2ValOut(SliderNet2.Location.Y))
+        o(3) = CInt(Pos2ValOut(SliderNet3.Location.Y))
+        o(4) = CInt(Pos2ValOut(SliderNet4.Location.Y))
+        o(5) = CInt(Pos2ValOut(SliderNet5.Location.Y))
+        o(6) = CInt(Pos2ValOut(SliderNet6.Location.Y))
+        o(7) = CInt(Pos2ValOut(SliderNet7.Location.Y))
+        o(8) = CInt(Pos2ValOut(SliderNet8.Location.Y))
 
         ' The mask sliders fill indexes 9 to 12, directly after the eight net sliders, matching
         ' the 9th to 12th suffix of each speaker block.
-        o(9) = CInt(dBtoValOut(SliderMaskA.Location.Y))
-        o(10) = CInt(dBtoValOut(SliderMaskB.Location.Y))
-        o(11) = CInt(dBtoValOut(SliderMaskC.Location.Y))
-        o(12) = CInt(dBtoValOut(SliderMaskD.Location.Y))
+        o(9) = CInt(Pos2ValOut(SliderMaskA.Location.Y))
+        o(10) = CInt(Pos2ValOut(SliderMaskB.Location.Y))
+        o(11) = CInt(Pos2ValOut(SliderMaskC.Location.Y))
+        o(12) = CInt(Pos2ValOut(SliderMaskD.Location.Y))
 
         'set up output levels
         o(13) = CInt(Val(txtOutLevel.Text))

@@ -255,7 +255,7 @@ Partial Public Class frmOutput
     ''' <summary>
     ''' Convert value in dB to Total Control Value
     ''' </summary>
-    Private Function dBtoValOut(ByVal ltmpvalue As Integer) As Long
+    Private Function Pos2ValOut(ByVal ltmpvalue As Integer) As Long
 
         ' Maps an index from 38 to 90 to a control value, with 38 as 0 dB and 90 as Off. From 38
         ' to 78 each index is half a decibel (-0.5 to -20). From 78 to 83 each step is 2 dB, then
@@ -265,120 +265,120 @@ Partial Public Class frmOutput
         ElseIf ltmpvalue = 90 Then
             ' 0 is the control value for Off, the same value the slider table sends at its bottom
             ' position.
-            dBtoValOut = 0 'Off
+            Pos2ValOut = 0 'Off
         ElseIf ltmpvalue = 89 Then
-            dBtoValOut = 16977 '-90
+            Pos2ValOut = 16977 '-90
         ElseIf ltmpvalue = 88 Then
-            dBtoValOut = 53687 '-80
+            Pos2ValOut = 53687 '-80
         ElseIf ltmpvalue = 87 Then
-            dBtoValOut = 169773 '-70
+            Pos2ValOut = 169773 '-70
         ElseIf ltmpvalue = 86 Then
-            dBtoValOut = 536870 '-60
+            Pos2ValOut = 536870 '-60
         ElseIf ltmpvalue = 85 Then
-            dBtoValOut = 1697734 '-50
+            Pos2ValOut = 1697734 '-50
         ElseIf ltmpvalue = 84 Then
-            dBtoValOut = 5368709 '-40
+            Pos2ValOut = 5368709 '-40
         ElseIf ltmpvalue = 83 Then
             ' Below -30 dB the steps widen to 10 dB per index.
-            dBtoValOut = 16977348 '-30
+            Pos2ValOut = 16977348 '-30
         ElseIf ltmpvalue = 82 Then
-            dBtoValOut = 21373215 '-28
+            Pos2ValOut = 21373215 '-28
         ElseIf ltmpvalue = 81 Then
-            dBtoValOut = 26907284 '-26
+            Pos2ValOut = 26907284 '-26
         ElseIf ltmpvalue = 80 Then
-            dBtoValOut = 33874264 '-24
+            Pos2ValOut = 33874264 '-24
         ElseIf ltmpvalue = 79 Then
-            dBtoValOut = 42645172 '-22
+            Pos2ValOut = 42645172 '-22
         ElseIf ltmpvalue = 78 Then
             ' -20 dB is exactly one tenth of 536870912.
-            dBtoValOut = 53687091 '-20
+            Pos2ValOut = 53687091 '-20
         ElseIf ltmpvalue = 77 Then
-            dBtoValOut = 56868251 '-19.5
+            Pos2ValOut = 56868251 '-19.5
         ElseIf ltmpvalue = 76 Then
-            dBtoValOut = 60237907 '-19
+            Pos2ValOut = 60237907 '-19
         ElseIf ltmpvalue = 75 Then
-            dBtoValOut = 63807227 '-18.5
+            Pos2ValOut = 63807227 '-18.5
         ElseIf ltmpvalue = 74 Then
-            dBtoValOut = 67588043 '-18
+            Pos2ValOut = 67588043 '-18
         ElseIf ltmpvalue = 73 Then
-            dBtoValOut = 71592886 '-17.5
+            Pos2ValOut = 71592886 '-17.5
         ElseIf ltmpvalue = 72 Then
-            dBtoValOut = 75835031 '-17
+            Pos2ValOut = 75835031 '-17
         ElseIf ltmpvalue = 71 Then
-            dBtoValOut = 80328540 '-16.5
+            Pos2ValOut = 80328540 '-16.5
         ElseIf ltmpvalue = 70 Then
-            dBtoValOut = 85088305 '-16
+            Pos2ValOut = 85088305 '-16
         ElseIf ltmpvalue = 69 Then
-            dBtoValOut = 90130104 '-15.5
+            Pos2ValOut = 90130104 '-15.5
         ElseIf ltmpvalue = 68 Then
-            dBtoValOut = 95470648 '-15
+            Pos2ValOut = 95470648 '-15
         ElseIf ltmpvalue = 67 Then
-            dBtoValOut = 101127640 '-14.5
+            Pos2ValOut = 101127640 '-14.5
         ElseIf ltmpvalue = 66 Then
-            dBtoValOut = 107119829 '-14
+            Pos2ValOut = 107119829 '-14
         ElseIf ltmpvalue = 65 Then
-            dBtoValOut = 113467078 '-13.5
+            Pos2ValOut = 113467078 '-13.5
         ElseIf ltmpvalue = 64 Then
-            dBtoValOut = 120190425 '-13
+            Pos2ValOut = 120190425 '-13
         ElseIf ltmpvalue = 63 Then
-            dBtoValOut = 127312156 '-12.5
+            Pos2ValOut = 127312156 '-12.5
         ElseIf ltmpvalue = 62 Then
-            dBtoValOut = 134855875 '-12
+            Pos2ValOut = 134855875 '-12
         ElseIf ltmpvalue = 61 Then
-            dBtoValOut = 142846588 '-11.5
+            Pos2ValOut = 142846588 '-11.5
         ElseIf ltmpvalue = 60 Then
-            dBtoValOut = 151310781 '-11
+            Pos2ValOut = 151310781 '-11
         ElseIf ltmpvalue = 59 Then
-            dBtoValOut = 160276508 '-10.5
+            Pos2ValOut = 160276508 '-10.5
         ElseIf ltmpvalue = 58 Then
-            dBtoValOut = 169773489 '-10
+            Pos2ValOut = 169773489 '-10
         ElseIf ltmpvalue = 57 Then
-            dBtoValOut = 179833200 '-9.5
+            Pos2ValOut = 179833200 '-9.5
         ElseIf ltmpvalue = 56 Then
-            dBtoValOut = 190488987 '-9
+            Pos2ValOut = 190488987 '-9
         ElseIf ltmpvalue = 55 Then
-            dBtoValOut = 201776170 '-8.5
+            Pos2ValOut = 201776170 '-8.5
         ElseIf ltmpvalue = 54 Then
-            dBtoValOut = 213732159 '-8
+            Pos2ValOut = 213732159 '-8
         ElseIf ltmpvalue = 53 Then
-            dBtoValOut = 226396586 '-7.5
+            Pos2ValOut = 226396586 '-7.5
         ElseIf ltmpvalue = 52 Then
-            dBtoValOut = 239811427 '-7
+            Pos2ValOut = 239811427 '-7
         ElseIf ltmpvalue = 51 Then
-            dBtoValOut = 254021147 '-6.5
+            Pos2ValOut = 254021147 '-6.5
         ElseIf ltmpvalue = 50 Then
-            dBtoValOut = 269072847 '-6
+            Pos2ValOut = 269072847 '-6
         ElseIf ltmpvalue = 49 Then
-            dBtoValOut = 285016415 '-5.5
+            Pos2ValOut = 285016415 '-5.5
         ElseIf ltmpvalue = 48 Then
-            dBtoValOut = 301904700 '-5
+            Pos2ValOut = 301904700 '-5
         ElseIf ltmpvalue = 47 Then
-            dBtoValOut = 319793678 '-4.5
+            Pos2ValOut = 319793678 '-4.5
         ElseIf ltmpvalue = 46 Then
-            dBtoValOut = 338742644 '-4
+            Pos2ValOut = 338742644 '-4
         ElseIf ltmpvalue = 45 Then
-            dBtoValOut = 358814408 '-3.5
+            Pos2ValOut = 358814408 '-3.5
         ElseIf ltmpvalue = 44 Then
-            dBtoValOut = 380075498 '-3
+            Pos2ValOut = 380075498 '-3
         ElseIf ltmpvalue = 43 Then
-            dBtoValOut = 402596388 '-2.5
+            Pos2ValOut = 402596388 '-2.5
         ElseIf ltmpvalue = 42 Then
-            dBtoValOut = 426451723 '-2
+            Pos2ValOut = 426451723 '-2
         ElseIf ltmpvalue = 41 Then
-            dBtoValOut = 451720577 '-1.5
+            Pos2ValOut = 451720577 '-1.5
         ElseIf ltmpvalue = 40 Then
-            dBtoValOut = 478486703 '-1
+            Pos2ValOut = 478486703 '-1
         ElseIf ltmpvalue = 39 Then
-            dBtoValOut = 506838823 '-0.5
+            Pos2ValOut = 506838823 '-0.5
         ElseIf ltmpvalue = 38 Then
             ' Highest entry is 0 dB (536870912). This table has no boost range, unlike the slider
             ' table, which goes up to +12.0.
-            dBtoValOut = 536870912 '0
+            Pos2ValOut = 536870912 '0
         Else
             ' Indexes outside 38 to 90 show the message and leave through Exit Function. The
             ' function then returns 0, the same value as Off, so a caller cannot tell an error
             ' from Off by the result alone.
-            MsgBox("Improper Value in Module dBtoValOut", MsgBoxStyle.Critical, "Privacy Manager Error")
+            MsgBox("Improper Value in Module Pos2ValOut", MsgBoxStyle.Critical, "Privacy Manager Error")
             Exit Function
         End If
 

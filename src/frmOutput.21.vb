@@ -14,7 +14,7 @@ Partial Public Class frmOutput
     End Enum
 
     ''' <summary>
-    ''' Inverse of dBtoValOut: a device value to a slider position from 38 (0 dB) to 90 (off), from
+    ''' Inverse of Pos2ValOut: a device value to a slider position from 38 (0 dB) to 90 (off), from
     ''' the table the masking window holds for its level slider.
     ''' </summary>
     Private Function ValToPos(ByVal ltmpvalue As Long) As Integer
@@ -123,7 +123,7 @@ Partial Public Class frmOutput
         If booDemoMode Then Exit Sub
 
         For i = 1 To 12
-            If strOID(i) <> "" Then o(i) = CInt(dBtoValOut(Slider(i).Location.Y))
+            If strOID(i) <> "" Then o(i) = CInt(Pos2ValOut(Slider(i).Location.Y))
         Next
         o(13) = CInt(Val(txtOutLevel.Text))
         o(14) = CInt(Val(txtOutNetworkLevel.Text))
