@@ -2,7 +2,7 @@ Public Class frmLongZoneNames
 	Private Sub frmLongZoneNames_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 		Dim counter As Integer
 		Dim itmX As ListViewItem
-		System.Diagnostics.Debug.WriteLine(Module1.VirtualZoneQty)
+		Debug.WriteLine(Module1.VirtualZoneQty)
 		' Cleared on every activation so the list is rebuilt rather than appended to.
 		ListViewLSZones.Items.Clear()
 		For counter = 1 To VirtualZoneQty

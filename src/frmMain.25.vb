@@ -85,7 +85,7 @@ Partial Public Class frmMain
             ' device is loaded.
             For IP = iNode2 To Index2
                 If booIsExceptedIP2(IP) Then
-                    System.Diagnostics.Debug.WriteLine(IP)                          ' exclude that device
+                    Debug.WriteLine(IP)                          ' exclude that device
                 Else
                     temp = baseIP & Trim(Str(IP))
                     strModel2 = GetDeviceType(temp)
