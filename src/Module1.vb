@@ -482,8 +482,8 @@ Module Module1
         strPassword2 = LineInput(intFile)
         intConfigLine = 9
         ' Booleans and integers are converted implicitly from the line text. The True/False text
-        ' that PrintLine writes converts back here. Anything else raises a conversion error, which
-        ' the handler does not cover.
+        ' that PrintLine writes converts back here. Anything else raises a conversion error, and
+        ' the handler gives the setting its default.
         booTimerMode = LineInput(intFile)
         intConfigLine = 10
         booSoftStart = LineInput(intFile)
@@ -564,9 +564,7 @@ Module Module1
         Exit Sub
 200:
         ' Error 53 is "file not found". After frmNetSetup.RebuildINIfile runs, Resume 100 starts
-        ' the read again from the top with a new FreeFile number. Other errors match neither test
-        ' and leave the sub with the remaining settings unread and no defaults applied. An example
-        ' is a line whose text can't convert to Boolean or Integer.
+        ' the read again from the top with a new FreeFile number.
         If Err.Number = 53 Then 'missing file
             frmNetSetup.RebuildINIfile()
             Err.Clear()
@@ -575,8 +573,9 @@ Module Module1
         ' Error 62 is "input past end of file", raised when the file ends before a setting is
         ' read. The Case below sets a default for that setting only. Resume Next then carries on
         ' to the next read, which fails the same way. So every missing trailing setting gets its
-        ' default in turn, and FileClose still runs at the end.
-        If Err.Number = 62 Then 'input past end of file, older ini file with less entries
+        ' default in turn, and FileClose still runs at the end. Any other error, such as a line
+        ' whose text can't convert to Boolean or Integer, gives that setting its default too.
+        If Err.Number <> 53 Then 'input past end of file, older ini file with less entries
             ' The status bar shows the error text once for each missing line.
             frmMain.txtStatusBar.Text = Err.Description
             frmMain.txtStatusBar.Refresh()
@@ -760,7 +759,7 @@ Module Module1
             Exit Sub
         End If
         ' Split keeps the spaces around each entry, so "a, b" yields " b" with a leading space.
-        ' Single entries are stored exactly as written.
+        ' Single entries are stored trimmed.
         strArray = Split(strExceptionIPs, ",", -1, CompareMethod.Text)
         llimit = UBound(strArray)
         For tidx = 0 To llimit
@@ -784,10 +783,10 @@ Module Module1
                     Next
                 End If
             Else
-                ' A non-range entry is stored as its full text, spaces included.
+                ' A non-range entry is stored as its full text, without the spaces around it.
                 tCount += 1
                 ReDim Preserve IPExceptionArray(tCount)
-                IPExceptionArray(tCount) = strArray(tidx)
+                IPExceptionArray(tCount) = Trim(strArray(tidx))
             End If
 
         Next
@@ -827,7 +826,7 @@ Module Module1
             Else
                 tCount += 1
                 ReDim Preserve IPExceptionArray2(tCount)
-                IPExceptionArray2(tCount) = strArray(tidx)
+                IPExceptionArray2(tCount) = Trim(strArray(tidx))
             End If
         Next
     End Sub
@@ -1393,9 +1392,8 @@ Module Module1
         InputLevelValues(73) = 424432963
     End Sub
     ''' <summary>
-    ''' Labels raw generator values from MaskinglevelValues. Tests run top to bottom and the first
-    ''' match returns, so a value tested twice always gets the earlier label. A value with no exact
-    ''' test returns "??". Labels vary in form ("-100", "-28.0", "+0.5"), so callers should not
+    ''' Labels raw generator values from MaskinglevelValues. A value with no exact test returns
+    ''' "??". Labels vary in form ("-100", "-28.0", "+0.5"), so callers should not
     ''' parse them by a fixed pattern.
     ''' </summary>
     Public Function GeneratorValToDecibels(ByVal tmpVal As Long) As String
@@ -1488,123 +1486,123 @@ Module Module1
             Return "-15.5"
         End If
 
-        If tmpVal = 1504162 Then
+        If tmpVal = 1687698 Then
             Return "-15.0"
         End If
 
-        If tmpVal = 1593290 Then
+        If tmpVal = 1787700 Then
             Return "-14.5"
         End If
 
-        If tmpVal = 1687698 Then
+        If tmpVal = 1893628 Then
             Return "-14.0"
         End If
 
-        If tmpVal = 1787700 Then
+        If tmpVal = 2005833 Then
             Return "-13.5"
         End If
 
-        If tmpVal = 1893628 Then
+        If tmpVal = 2124686 Then
             Return "-13.0"
         End If
 
-        If tmpVal = 2005833 Then
+        If tmpVal = 2250582 Then
             Return "-12.5"
         End If
 
-        If tmpVal = 2124686 Then
+        If tmpVal = 2383937 Then
             Return "-12.0"
         End If
 
-        If tmpVal = 2250582 Then
+        If tmpVal = 2525194 Then
             Return "-11.5"
         End If
 
-        If tmpVal = 2383937 Then
+        If tmpVal = 2674821 Then
             Return "-11.0"
         End If
 
-        If tmpVal = 2674821 Then
+        If tmpVal = 2833315 Then
             Return "-10.5"
         End If
 
-        If tmpVal = 2833315 Then
+        If tmpVal = 3001199 Then
             Return "-10.0"
         End If
 
-        If tmpVal = 3001199 Then
+        If tmpVal = 3179031 Then
             Return "-9.5"
         End If
 
-        If tmpVal = 3179031 Then
+        If tmpVal = 3367401 Then
             Return "-9.0"
         End If
 
-        If tmpVal = 3367401 Then
+        If tmpVal = 3566932 Then
             Return "-8.5"
         End If
 
-        If tmpVal = 3566932 Then
+        If tmpVal = 3778286 Then
             Return "-8.0"
         End If
 
-        If tmpVal = 3778286 Then
+        If tmpVal = 4002164 Then
             Return "-7.5"
         End If
 
-        If tmpVal = 4002164 Then
+        If tmpVal = 4239307 Then
             Return "-7.0"
         End If
 
-        If tmpVal = 4239307 Then
+        If tmpVal = 4490501 Then
             Return "-6.5"
         End If
 
-        If tmpVal = 4490501 Then
+        If tmpVal = 4756580 Then
             Return "-6.0"
         End If
 
-        If tmpVal = 4756580 Then
+        If tmpVal = 5038425 Then
             Return "-5.5"
         End If
 
-        If tmpVal = 5038425 Then
+        If tmpVal = 5336971 Then
             Return "-5.0"
         End If
 
-        If tmpVal = 5336971 Then
+        If tmpVal = 5653206 Then
             Return "-4.5"
         End If
 
-        If tmpVal = 5653206 Then
+        If tmpVal = 5988180 Then
             Return "-4.0"
         End If
 
-        If tmpVal = 5988180 Then
+        If tmpVal = 6343002 Then
             Return "-3.5"
         End If
 
-        If tmpVal = 6343002 Then
+        If tmpVal = 6718849 Then
             Return "-3.0"
         End If
 
-        If tmpVal = 6718849 Then
+        If tmpVal = 7116965 Then
             Return "-2.5"
         End If
 
-        If tmpVal = 7116965 Then
+        If tmpVal = 7538672 Then
             Return "-2.0"
         End If
 
-        If tmpVal = 7538672 Then
+        If tmpVal = 7985367 Then
             Return "-1.5"
         End If
 
-        If tmpVal = 7985367 Then
+        If tmpVal = 8458529 Then
             Return "-1.0"
         End If
 
-        If tmpVal = 8458529 Then
+        If tmpVal = 8959729 Then
             Return "-0.5"
         End If
 
@@ -1660,7 +1658,7 @@ Module Module1
             Return "+6.0"
         End If
 
-        If tmpVal = 18936289 Then
+        If tmpVal = 20058335 Then
             Return "+6.5"
         End If
 
@@ -1735,7 +1733,7 @@ Module Module1
         End If
 
         If tmpVal = 536870 Then
-            Return "-80"
+            Return "-60"
         End If
 
         If tmpVal = 1697585 Then
@@ -1782,66 +1780,74 @@ Module Module1
         End If
 
         If tmpVal = 67588289 Then
-            Return "-17.0"
+            Return "-18.0"
         End If
 
         If tmpVal = 71592809 Then
-            Return "-16.5"
+            Return "-17.5"
         End If
 
         If tmpVal = 75835163 Then
-            Return "-16.0"
+            Return "-17.0"
         End If
 
         If tmpVal = 80328773 Then
-            Return "-15.5"
+            Return "-16.5"
         End If
 
         If tmpVal = 85088133 Then
-            Return "-15.0"
+            Return "-16.0"
         End If
 
         If tmpVal = 90129888 Then
-            Return "-14.5"
+            Return "-15.5"
         End If
 
         If tmpVal = 95470680 Then
-            Return "-14.0"
+            Return "-15.0"
         End If
 
         If tmpVal = 101127689 Then
-            Return "-13.5"
+            Return "-14.5"
         End If
 
         If tmpVal = 107119705 Then
-            Return "-13.0"
+            Return "-14.0"
         End If
 
         If tmpVal = 113467130 Then
-            Return "-12.5"
+            Return "-13.5"
         End If
 
         If tmpVal = 120190364 Then
-            Return "-12.0"
+            Return "-13.0"
         End If
 
         If tmpVal = 127311957 Then
-            Return "-11.5"
+            Return "-12.5"
         End If
 
         If tmpVal = 134856067 Then
-            Return "-11.0"
+            Return "-12.0"
         End If
 
         If tmpVal = 142846854 Then
-            Return "-10.5"
+            Return "-11.5"
         End If
 
         If tmpVal = 151310624 Then
-            Return "-10.0"
+            Return "-11.0"
         End If
 
         If tmpVal = 160276368 Then
+            Return "-10.5"
+        End If
+
+        If tmpVal = 169773614 Then
+            Return "-10.0"
+        End If
+
+        If tmpVal = 179832965 Then
             Return "-9.5"
         End If
 

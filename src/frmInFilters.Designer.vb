@@ -33,6 +33,7 @@ Partial Class frmInFilters
         '
         'cmbHz1
         '
+        Me.cmbHz1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbHz1.FormattingEnabled = True
         Me.cmbHz1.Items.AddRange(New Object() {"20 Hz", "40 Hz", "60 Hz", "80 Hz", "125 Hz"})
         Me.cmbHz1.Location = New System.Drawing.Point(119, 22)

@@ -86,14 +86,13 @@ Public Class frmInFilters
         Dim values(6) As Integer
 
 
-        ' Text matching no item leaves all six values at 0, and those zeros are sent. Any
-        ' exception is swallowed here, with no message and booDSPDirty unchanged.
+        ' The combo is a drop-down list, so its text is always one of the five items. An
+        ' exception shows a message and leaves booDSPDirty unchanged.
         Try
 
             'high pass filters
             If cmbHz1.Text = "20 Hz" Then
-                ' Slots 3 and 4 always hold the same value, and slots 5 and 6 are always 1. 40 Hz
-                ' and 60 Hz share slots 2 to 4 and differ only in slot 1.
+                ' Slots 3 and 4 always hold the same value, and slots 5 and 6 are always 1.
                 values(1) = 2137120440
                 values(2) = 2143184991
                 values(3) = 2147476288
@@ -109,9 +108,9 @@ Public Class frmInFilters
                 values(6) = 1
             ElseIf cmbHz1.Text = "60 Hz" Then
                 values(1) = 2116543617
-                values(2) = 2138894959
-                values(3) = 2147454210
-                values(4) = 2147454210
+                values(2) = 2134613557
+                values(3) = 2147417414
+                values(4) = 2147417414
                 values(5) = 1
                 values(6) = 1
             ElseIf cmbHz1.Text = "80 Hz" Then
@@ -192,6 +191,8 @@ Public Class frmInFilters
             End If
 
         Catch ex As Exception
+
+            MsgBox("error setting input filter values")
 
         End Try
 

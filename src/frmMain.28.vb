@@ -484,7 +484,7 @@ Partial Public Class frmMain
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.149")) 'Gen A eq low pass Q
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.147")) 'Gen A eq high pass Q
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.150")) 'Gen A eq low pass gain
-                    oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.158")) 'Gen A eq high pass gain
+                    oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.148")) 'Gen A eq high pass gain
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.151")) ' Gen A eq low pass state
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.155")) ' Gen A eq high pass state
                     oGet.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.156")) ' Gen A eq  state

@@ -365,6 +365,9 @@ Partial Public Class frmMain
                         tmpPrefix = Mid(x, 1, 10)
                         strTemp = Mid(x, 11)
                     Next
+                Else
+                    MsgBox("There was an error with the Delete Loudspeaker Zone operation: " & pResponse2.ErrorStatus.ToString)
+                    Continue For
                 End If
 
                 'strTemp holds the loudspeaker zone names, three characters each

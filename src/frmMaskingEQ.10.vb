@@ -461,7 +461,7 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.215")) 'Fader 372 400 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.221")) 'Fader 373 500 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.227")) 'Fader 374 630 kHz
-                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.223")) 'Filt On 375 800 kHz
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.233")) 'Fader 375 800 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.239")) 'Fader 376 1000 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.245")) 'Fader 377 1250 kHz
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.251")) 'Fader 378 1600 kHz
@@ -474,7 +474,7 @@ Partial Public Class frmMaskingEQ
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.149")) 'Gain 318 Lin Gain Filt Get 500
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.147")) 'Gain 319 Lin Gain Filt Get 630
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.150")) 'Gain 320 Lin Gain Filt Get 800
-                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.158")) 'Gain 321 Lin Gain Filt Get 1000
+                setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.148")) 'Gain 321 Lin Gain Filt Get 1000
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.151")) 'Gain 322 Lin Gain Filt Get 1250
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.155")) 'Gain 323 Lin Gain Filt Get 1600
                 setMessage.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2.156")) 'Gain 324 Lin Gain Filt Get 2000

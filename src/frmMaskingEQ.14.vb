@@ -403,7 +403,7 @@ Partial Public Class frmMaskingEQ
         ElseIf DeviceMode = "DS8000 v2" Then
             strPrefix = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2."
             If cmbGenNo.Text = "Generator A" Or cmbGenNo.Text = "Generators A & B" Then
-                iRows = New Integer() {142, 161, 167, 173, 179, 185, 191, 197, 203, 209, 215, 221, 227, 223, 239, 245, 251, 257, 263, 269, 275, 146, 149, 147, 150, 158, 151, 155, 156, 157}
+                iRows = New Integer() {142, 161, 167, 173, 179, 185, 191, 197, 203, 209, 215, 221, 227, 233, 239, 245, 251, 257, 263, 269, 275, 146, 149, 147, 150, 148, 151, 155, 156, 157}
             ElseIf cmbGenNo.Text = "Generator B" Then
                 iRows = New Integer() {2, 24, 30, 36, 42, 48, 54, 60, 66, 72, 78, 84, 90, 96, 102, 108, 114, 120, 126, 132, 138, 146, 149, 147, 150, 148, 151, 18, 19, 20}
             End If

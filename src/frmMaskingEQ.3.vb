@@ -20,9 +20,9 @@ Partial Public Class frmMaskingEQ
                 ' CStr keeps the minus sign in the text, so this box holds a signed value in this
                 ' table. Every value in both tables fits in a signed 32-bit integer.
                 txtLowPassLevel.Text = CStr(-282721585)
-                ' The second value is the same in both tables for most positions. Only Y=45, Y=71
-                ' and Y=73 differ, so a change here may need to be copied to the matching position
-                ' in the other table.
+                ' The second value is the same in both tables for most positions. Only Y=71 and
+                ' Y=73 differ, so a change here may need to be copied to the matching position in
+                ' the other table.
                 txtLowPassLevel2.Text = "555809667" 'This number sets the -3 point
                 lblLowPass.Text = "10k"
             ElseIf RectangleShape22.Location.Y = 29 Then 'When the slider is at the 9k level
@@ -50,18 +50,14 @@ Partial Public Class frmMaskingEQ
                 txtLowPassLevel2.Text = "1703713325"
                 lblLowPass.Text = "5k"
             ElseIf RectangleShape22.Location.Y = 41 Then 'When the slider is at the 4500 level
-                ' Y=41 and Y=43 give txtLowPassLevel2 the same value in both tables. Only the
-                ' first value and the label tell these two positions apart.
                 txtLowPassLevel.Text = CStr(-1147853924)
                 txtLowPassLevel2.Text = "1785567396"
                 lblLowPass.Text = "4500" ' not exact (actually 4430.15)
             ElseIf RectangleShape22.Location.Y = 43 Then 'When the slider is at the 4k level
                 txtLowPassLevel.Text = CStr(-1239850262)
-                txtLowPassLevel2.Text = "1785567396"
+                txtLowPassLevel2.Text = "1859775393"
                 lblLowPass.Text = "4k"
             ElseIf RectangleShape22.Location.Y = 45 Then 'When the slider is at the 3500 level
-                ' In the steep table the second value at this position differs from the plain
-                ' table's 1859775393. Keep the two tables apart when editing this step.
                 txtLowPassLevel.Text = CStr(-1325665801)
                 txtLowPassLevel2.Text = "1919761861"
                 lblLowPass.Text = "3500"
@@ -204,11 +200,11 @@ Partial Public Class frmMaskingEQ
                 lblLowPass.Text = "4500" ' not exact (actually 4430.15)
             ElseIf RectangleShape22.Location.Y = 43 Then 'When the slider is at the 4k level
                 txtLowPassLevel.Text = "1025621547"
-                txtLowPassLevel2.Text = "1785567396"
+                txtLowPassLevel2.Text = "1859775393"
                 lblLowPass.Text = "4k"
             ElseIf RectangleShape22.Location.Y = 45 Then 'When the slider is at the 3500 level
                 txtLowPassLevel.Text = "1113965272"
-                txtLowPassLevel2.Text = "1859775393"
+                txtLowPassLevel2.Text = "1919761861"
                 lblLowPass.Text = "3500"
             ElseIf RectangleShape22.Location.Y = 47 Then 'When the slider is at the 3150 level
                 txtLowPassLevel.Text = "1199142714"

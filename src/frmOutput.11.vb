@@ -153,8 +153,8 @@ Partial Public Class frmOutput
                 If iHighlighted = 12 Then demo8000Vals(i, ptr, 12) = SliderMaskD.Location.Y
                 If iHighlighted = 13 Then demo8000Vals(i, ptr, 13) = SliderAnalOut.Location.Y
             Next
-        ElseIf frmMain.ComboBox1.Text = "Zone 3" And booLinked = True And booMirrored = False Then
-            ' Zone 3 covers the single device 8, and this branch runs only when linked and not
+        ElseIf frmMain.ComboBox1.Text = "Zone 3" And booMirrored = False Then
+            ' Zone 3 covers the single device 8, and this branch runs, linked or not, when not
             ' mirrored. It writes all thirteen columns, unlike the linked branches of the other
             ' zones.
             i = 8

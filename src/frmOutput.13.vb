@@ -64,8 +64,8 @@ Partial Public Class frmOutput
             Case 101
                 PosTodB = "-50"
                 lblDemoMixVol.Text = "-500"
-            ' Positions 57 to 93 step by 0.5 dB, for example 80 gives "-12.0" and the label
-            ' "-120", ten times the dB value.
+            ' Positions 57 to 93 step by 0.5 dB, except 1.5 dB from 74 to 75 as in OutMain_Convert;
+            ' for example 80 gives "-13.0" and the label "-130", ten times the dB value.
             Case 100
                 PosTodB = "-40"
                 lblDemoMixVol.Text = "-400"
@@ -99,53 +99,53 @@ Partial Public Class frmOutput
                 PosTodB = "-18.5"
                 lblDemoMixVol.Text = "-185"
             Case 90
+                PosTodB = "-18.0"
+                lblDemoMixVol.Text = "-180"
+            Case 89
+                PosTodB = "-17.5"
+                lblDemoMixVol.Text = "-175"
+            Case 88
                 PosTodB = "-17.0"
                 lblDemoMixVol.Text = "-170"
-            Case 89
+            Case 87
                 PosTodB = "-16.5"
                 lblDemoMixVol.Text = "-165"
-            Case 88
+            Case 86
                 PosTodB = "-16.0"
                 lblDemoMixVol.Text = "-160"
-            Case 87
+            Case 85
                 PosTodB = "-15.5"
                 lblDemoMixVol.Text = "-155"
-            Case 86
+            Case 84
                 PosTodB = "-15.0"
                 lblDemoMixVol.Text = "-150"
-            Case 85
+            Case 83
                 PosTodB = "-14.5"
                 lblDemoMixVol.Text = "-145"
-            Case 84
+            Case 82
                 PosTodB = "-14.0"
                 lblDemoMixVol.Text = "-140"
-            Case 83
+            Case 81
                 PosTodB = "-13.5"
                 lblDemoMixVol.Text = "-135"
-            Case 82
+            Case 80
                 PosTodB = "-13.0"
                 lblDemoMixVol.Text = "-130"
-            Case 81
+            Case 79
                 PosTodB = "-12.5"
                 lblDemoMixVol.Text = "-125"
-            Case 80
+            Case 78
                 PosTodB = "-12.0"
                 lblDemoMixVol.Text = "-120"
-            Case 79
+            Case 77
                 PosTodB = "-11.5"
                 lblDemoMixVol.Text = "-115"
-            Case 78
+            Case 76
                 PosTodB = "-11.0"
                 lblDemoMixVol.Text = "-110"
-            Case 77
+            Case 75
                 PosTodB = "-10.5"
                 lblDemoMixVol.Text = "-105"
-            Case 76
-                PosTodB = "-10.0"
-                lblDemoMixVol.Text = "-100"
-            Case 75
-                PosTodB = "-9.5"
-                lblDemoMixVol.Text = "-95"
             Case 74
                 PosTodB = "-9.0"
                 lblDemoMixVol.Text = "-90"

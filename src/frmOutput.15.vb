@@ -16,7 +16,7 @@ Partial Public Class frmOutput
          ' Every If runs, but the keys are distinct, so at most one assignment happens. If a
          ' duplicate key is added, the later line wins. For example, "-3.0" sets the label to 350.
          If txtm1.Text = "0.0" Then lblMaskADemo.Text = "400"
-         If txtm1.Text = "0.5" Then lblMaskADemo.Text = "390"
+         If txtm1.Text = "-0.5" Then lblMaskADemo.Text = "390"
          If txtm1.Text = "-1.0" Then lblMaskADemo.Text = "380"
          If txtm1.Text = "-1.5" Then lblMaskADemo.Text = "375"
          If txtm1.Text = "-2.0" Then lblMaskADemo.Text = "370"
@@ -88,7 +88,7 @@ Partial Public Class frmOutput
 
          ' The same exact-string rule applies here: unmatched text leaves lblMaskBDemo as it was.
          If txtm2.Text = "0.0" Then lblMaskBDemo.Text = "400"
-         If txtm2.Text = "0.5" Then lblMaskBDemo.Text = "390"
+         If txtm2.Text = "-0.5" Then lblMaskBDemo.Text = "390"
          If txtm2.Text = "-1.0" Then lblMaskBDemo.Text = "380"
          If txtm2.Text = "-1.5" Then lblMaskBDemo.Text = "375"
          If txtm2.Text = "-2.0" Then lblMaskBDemo.Text = "370"
@@ -157,7 +157,7 @@ Partial Public Class frmOutput
          ' The keys are the same strings as the mask tables, so any text accepted there is
          ' accepted here too.
          If txt1.Text = "0.0" Then Label1.Text = "700"
-         If txt1.Text = "0.5" Then Label1.Text = "675"
+         If txt1.Text = "-0.5" Then Label1.Text = "675"
          If txt1.Text = "-1.0" Then Label1.Text = "650"
          If txt1.Text = "-1.5" Then Label1.Text = "640"
          If txt1.Text = "-2.0" Then Label1.Text = "625"
@@ -169,7 +169,7 @@ Partial Public Class frmOutput
          If txt1.Text = "-5.0" Then Label1.Text = "525"
          If txt1.Text = "-5.5" Then Label1.Text = "515"
          If txt1.Text = "-6.0" Then Label1.Text = "500"
-         If txt1.Text = "-6.5" Then Label1.Text = "585"
+         If txt1.Text = "-6.5" Then Label1.Text = "485"
          If txt1.Text = "-7.0" Then Label1.Text = "475"
          If txt1.Text = "-7.5" Then Label1.Text = "460"
          If txt1.Text = "-8.0" Then Label1.Text = "450"

@@ -15,7 +15,7 @@ Partial Public Class frmOutput
             ' with a comma never matches. Each key appears once, so at most one line fires. For
             ' example, "-6.0" shows 500.
             If txt2.Text = "0.0" Then Label2.Text = "700"
-            If txt2.Text = "0.5" Then Label2.Text = "675"
+            If txt2.Text = "-0.5" Then Label2.Text = "675"
             If txt2.Text = "-1.0" Then Label2.Text = "650"
             If txt2.Text = "-1.5" Then Label2.Text = "640"
             If txt2.Text = "-2.0" Then Label2.Text = "625"
@@ -88,7 +88,7 @@ Partial Public Class frmOutput
             ' Matching is exact and by string, as for channel two. A non-matching value leaves
             ' Label3 unchanged.
             If txt3.Text = "0.0" Then Label3.Text = "700"
-            If txt3.Text = "0.5" Then Label3.Text = "675"
+            If txt3.Text = "-0.5" Then Label3.Text = "675"
             If txt3.Text = "-1.0" Then Label3.Text = "650"
             If txt3.Text = "-1.5" Then Label3.Text = "640"
             If txt3.Text = "-2.0" Then Label3.Text = "625"
@@ -156,7 +156,7 @@ Partial Public Class frmOutput
             ' Matching is exact and by string, as for channel two. A non-matching value leaves
             ' Label4 unchanged.
             If txt4.Text = "0.0" Then Label4.Text = "700"
-            If txt4.Text = "0.5" Then Label4.Text = "675"
+            If txt4.Text = "-0.5" Then Label4.Text = "675"
             If txt4.Text = "-1.0" Then Label4.Text = "650"
             If txt4.Text = "-1.5" Then Label4.Text = "640"
             If txt4.Text = "-2.0" Then Label4.Text = "625"

@@ -16,7 +16,7 @@ Partial Public Class frmOutput
             ' unchanged, including a half-typed entry such as "-3." or an empty box. The keys are
             ' all distinct, so at most one assignment happens even though every line is tested.
             If txt5.Text = "0.0" Then Me.Label5.Text = "700"
-            If txt5.Text = "0.5" Then Me.Label5.Text = "675"
+            If txt5.Text = "-0.5" Then Me.Label5.Text = "675"
             If txt5.Text = "-1.0" Then Me.Label5.Text = "650"
             If txt5.Text = "-1.5" Then Me.Label5.Text = "640"
             If txt5.Text = "-2.0" Then Me.Label5.Text = "625"
@@ -90,7 +90,7 @@ Partial Public Class frmOutput
 
             ' Keys must match the text exactly. Text that isn't a key leaves Label6 unchanged.
             If txt6.Text = "0.0" Then Me.Label6.Text = "700"
-            If txt6.Text = "0.5" Then Me.Label6.Text = "675"
+            If txt6.Text = "-0.5" Then Me.Label6.Text = "675"
             If txt6.Text = "-1.0" Then Me.Label6.Text = "650"
             If txt6.Text = "-1.5" Then Me.Label6.Text = "640"
             If txt6.Text = "-2.0" Then Me.Label6.Text = "625"
@@ -157,7 +157,7 @@ Partial Public Class frmOutput
 
             ' Keys must match the text exactly. Text that isn't a key leaves Label7 unchanged.
             If txt7.Text = "0.0" Then Me.Label7.Text = "700"
-            If txt7.Text = "0.5" Then Me.Label7.Text = "675"
+            If txt7.Text = "-0.5" Then Me.Label7.Text = "675"
             If txt7.Text = "-1.0" Then Me.Label7.Text = "650"
             If txt7.Text = "-1.5" Then Me.Label7.Text = "640"
             If txt7.Text = "-2.0" Then Me.Label7.Text = "625"

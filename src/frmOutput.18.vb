@@ -25,7 +25,7 @@ Partial Public Class frmOutput
             If txt8.Text = "-5.0" Then Label8.Text = 525
             If txt8.Text = "-5.5" Then Label8.Text = 515
             If txt8.Text = "-6.0" Then Label8.Text = 500
-            If txt8.Text = "-6.5" Then Label8.Text = 585
+            If txt8.Text = "-6.5" Then Label8.Text = 485
             If txt8.Text = "-7.0" Then Label8.Text = 475
             If txt8.Text = "-7.5" Then Label8.Text = 460
             If txt8.Text = "-8.0" Then Label8.Text = 450

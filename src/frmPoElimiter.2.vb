@@ -318,13 +318,13 @@ Partial Public Class frmPoElimiter
                         setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1045", New SimpleType.Integer(strA(2))))
                         setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1044", New SimpleType.Integer(strA(3))))
                     ElseIf cmbPoELimiterCh.Text = "Speaker 2" Then
-                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.1040", New SimpleType.Integer(strA(1))))
-                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.1042", New SimpleType.Integer(strA(2))))
-                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.1041", New SimpleType.Integer(strA(3))))
+                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1027", New SimpleType.Integer(strA(1))))
+                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1029", New SimpleType.Integer(strA(2))))
+                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1028", New SimpleType.Integer(strA(3))))
                     ElseIf cmbPoELimiterCh.Text = "Speaker 3" Then
-                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.1033", New SimpleType.Integer(strA(1))))
-                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.1035", New SimpleType.Integer(strA(2))))
-                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.1034", New SimpleType.Integer(strA(3))))
+                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1020", New SimpleType.Integer(strA(1))))
+                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1022", New SimpleType.Integer(strA(2))))
+                        setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1021", New SimpleType.Integer(strA(3))))
                     ElseIf cmbPoELimiterCh.Text = "Speaker 4" Then
                         setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1013", New SimpleType.Integer(strA(1))))
                         setMsg1.Variables.Add(New Variable("1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.1015", New SimpleType.Integer(strA(2))))

@@ -63,7 +63,7 @@ Public Class InputTests
         End Try
     End Sub
 
-    ' Input 2's first EQ band, level and (DS3002/DS3008) limiter threshold.
+    ' Input 2's first EQ band, level and (DS3002/DS3008) limiter threshold and soft knee.
     <Theory>
     <InlineData("127.0.0.2", V1, 650, 568, 0)>
     <InlineData("127.0.0.3", V2, 675, 294, 0)>
@@ -73,25 +73,26 @@ Public Class InputTests
     <InlineData("127.0.0.8", DS300xV2, 860, 564, 851)>
     <InlineData("127.0.0.9", DS300xV2, 860, 564, 851)>
     Public Sub ChoosingAnInputLoadsItsEqLevelAndLimiter(ByVal ip As String, ByVal table As String, ByVal band As Integer, ByVal level As Integer, ByVal threshold As Integer)
-        Dim oids = {table & band, table & level, table & If(threshold > 0, threshold, band)}
+        Dim oids = {table & band, table & level, table & If(threshold > 0, threshold, band), table & If(threshold > 0, threshold + 1, band)}
         Restoring(ip, oids,
             Sub()
                 SnmpSet(ip, oids(0), Plus6dB)
                 SnmpSet(ip, oids(1), 212721140L) ' +4.0 dB
                 If threshold > 0 Then SnmpSet(ip, oids(2), Threshold2dB)
+                If threshold > 0 Then SnmpSet(ip, oids(3), 113246208L) ' knee 13.5 dB
                 Dim shown = OnUi(Function()
                                      Dim form = OpenInputManager(ip)
                                      Try
                                          form.btn2.PerformClick()
                                          If threshold = 0 Then Return {form.cmbInputNo.Text, form.txtEQ1S.Text, form.Label16.Text, ""}
-                                         Return {form.cmbInputNo.Text, form.txtEQ1.Text, form.lblInLevel.Text, form.TrkThreshold.Value.ToString()}
+                                         Return {form.cmbInputNo.Text, form.txtEQ1.Text, form.lblInLevel.Text, form.TrkThreshold.Value & " " & form.trkSoftKnee.Value}
                                      Finally
                                          form.Close()
                                      End Try
                                  End Function)
                 Assert.Empty(Dialogs)
                 Assert.EndsWith(" 2", shown(0))
-                Assert.Equal({"6", "4.0", If(threshold > 0, "45", "")}, shown.Skip(1).ToArray())
+                Assert.Equal({"6", "4.0", If(threshold > 0, "45 27", "")}, shown.Skip(1).ToArray())
             End Sub)
     End Sub
 
@@ -239,21 +240,25 @@ Public Class InputTests
         End Try
     End Sub
 
-    ' DS8000 v3: "125 Hz" saves its coefficients to all six inputs (first coefficient of inputs 1 and 6).
+    ' DS8000 v3: "60 Hz" saves its coefficients to all six inputs (inputs 1 and 6); a frequency
+    ' typed that is not in the list changes nothing.
     <Fact>
     Public Sub InputFiltersSaveTheChosenFrequency()
-        Restoring("127.0.0.4", {V3 & "836", V3 & "581"},
+        Restoring("127.0.0.4", {V3 & "836", V3 & "839", V3 & "581"},
             Sub()
-                OnUi(Sub()
-                         Dim main = SelectDevice("127.0.0.4")
-                         main.InputFiltersToolStripMenuItem1.PerformClick()
-                         Dim form = GalmeVan.My.MyProject.Forms.frmInFilters
-                         form.cmbHz1.Text = "125 Hz"
-                         form.btnOK.PerformClick()
-                     End Sub)
-                Assert.Empty(Dialogs)
-                Assert.Equal("2083526559", SnmpGet("127.0.0.4", V3 & "836"))
-                Assert.Equal("2083526559", SnmpGet("127.0.0.4", V3 & "581"))
+                For Each hz In {"60 Hz", "50 Hz"}
+                    OnUi(Sub()
+                             Dim main = SelectDevice("127.0.0.4")
+                             main.InputFiltersToolStripMenuItem1.PerformClick()
+                             Dim form = GalmeVan.My.MyProject.Forms.frmInFilters
+                             form.cmbHz1.Text = hz
+                             form.btnOK.PerformClick()
+                         End Sub)
+                    Assert.Empty(Dialogs)
+                    Assert.Equal("2116543617", SnmpGet("127.0.0.4", V3 & "836"))
+                    Assert.Equal("2134613557", SnmpGet("127.0.0.4", V3 & "839"))
+                    Assert.Equal("2116543617", SnmpGet("127.0.0.4", V3 & "581"))
+                Next
             End Sub)
     End Sub
 End Class

@@ -125,7 +125,7 @@ Public Class MainDeviceJobsTests
     Public Sub EachAdjustModeChangesTheLevelsItNamesByTheChosenDecibels()
         SnmpSet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416", 9490626)
         SnmpSet("127.0.0.4", V3 & "413", 9490626)
-        SnmpSet("127.0.0.4", V3 & "988", 536870912)
+        SnmpSet("127.0.0.4", V3 & "988", 142846854)   ' -11.5 dB
         OnUi(Sub()
                  Dim main = StartedMain()
                  ' All masking levels up 1 dB (two steps of 0.5 dB).
@@ -149,23 +149,28 @@ Public Class MainDeviceJobsTests
              End Sub)
         Assert.Equal("9490626", SnmpGet("127.0.0.4", V3 & "413"))
         Assert.Equal("10648658", SnmpGet("127.0.0.2", "1.3.6.1.4.1.2680.1.4.2.10.6.10.62.54.3.2.1.2.416"))
-        OnUi(Sub()
-                 Dim main = StartedMain()
-                 ' Speaker 1 of the DS8000 v3 up 1.5 dB.
-                 SelectDevice("127.0.0.4")
-                 Raise(main.btnAdjustSpeaker, "Click")
-                 Raise(main.btnMaskingUP, "Click")
-                 Raise(main.btnMaskingUP, "Click")
-                 Raise(main.btnMaskingUP, "Click")
-                 Raise(main.btnSubmit, "Click")
-                 Raise(main.btnDone, "Click")
-                 main.RefreshNetwork()   ' the speaker mode listed the DS8000s only
-             End Sub)
-        Assert.Equal("638072152", SnmpGet("127.0.0.4", V3 & "988"))
-        ' The DS8000 v4's speakers 1-8 up 1 dB, each by the chosen change; the label goes back to 1.
+        Dim level = OnUi(Function()
+                             Dim main = StartedMain()
+                             ' Speaker 1 of the DS8000 v3 up 1.5 dB, to -10 dB.
+                             SelectDevice("127.0.0.4")
+                             Raise(main.btnAdjustSpeaker, "Click")
+                             Raise(main.btnMaskingUP, "Click")
+                             Raise(main.btnMaskingUP, "Click")
+                             Raise(main.btnMaskingUP, "Click")
+                             Raise(main.btnSubmit, "Click")
+                             Dim shown = main.lblCurrentSpeaker.Text
+                             Raise(main.btnDone, "Click")
+                             main.RefreshNetwork()   ' the speaker mode listed the DS8000s only
+                             Return shown
+                         End Function)
+        Assert.Equal("169773614", SnmpGet("127.0.0.4", V3 & "988"))
+        Assert.Equal("-10.0", level)
+        SnmpSet("127.0.0.4", V3 & "988", 536870912)
+        ' The DS8000 v4's speakers 1-8 up 1 dB from -1.5 dB, each by the chosen change; the label
+        ' goes back to 1.
         Dim speakers = {"576", "6", "974", "52", "4", "2", "50", "36"}
         For Each speaker In speakers
-            SnmpSet("127.0.0.5", V4 & speaker, 9490626)
+            SnmpSet("127.0.0.5", V4 & speaker, 7985367)
         Next
         Dim label = OnUi(Function()
                              Dim main = SelectDevice("127.0.0.5")
@@ -174,13 +179,13 @@ Public Class MainDeviceJobsTests
                              Raise(main.btnMaskingUP, "Click")
                              Raise(main.btnMaskingUP, "Click")
                              Raise(main.btnSubmit, "Click")
-                             Dim shown = main.lblSpeakerNo.Text
+                             Dim shown = main.lblSpeakerNo.Text & " " & main.lblCurrentSpeaker.Text
                              Raise(main.btnDone, "Click")
                              main.RefreshNetwork()
                              Return shown
                          End Function)
-        Assert.Equal("1", label)
-        Assert.All(speakers, Sub(speaker) Assert.Equal("10648658", SnmpGet("127.0.0.5", V4 & speaker)))
+        Assert.Equal("1 -0.5", label)
+        Assert.All(speakers, Sub(speaker) Assert.Equal("8959729", SnmpGet("127.0.0.5", V4 & speaker)))
     End Sub
 
     <Fact>

@@ -142,15 +142,37 @@ Public Class MaskingEQTests
         Dim shown = OnUi(Function()
                              Dim f = OpenMasking(ip)
                              If highPass > 0 Then Drag(f, f.RectangleShape21, 72)
-                             Drag(f, f.RectangleShape22, 55)
+                             Drag(f, f.RectangleShape22, 43)
                              Return f.lblHpass.Text & " " & f.rb_12RollOff.Checked
                          End Function)
         If highPass > 0 Then
             Assert.Equal("200 True", shown)
             Assert.Equal("2069429025", ReadBack(ip, rows & highPass, 2069429025))
         End If
-        Assert.Equal("1483049894", ReadBack(ip, rows & lowPass, 1483049894))
-        Assert.Equal("2k", OnUi(Function() StartedMain().myformMasking.lblLowPass.Text))
+        Assert.Equal("1025621547", ReadBack(ip, rows & lowPass, 1025621547))
+        Assert.Equal("1859775393", ReadBack(ip, rows & (lowPass + 1), 1859775393))
+        Assert.Equal("4k", OnUi(Function() StartedMain().myformMasking.lblLowPass.Text))
+    End Sub
+
+    ' DS8000 v2 generator A: its 2 kHz band is row 233 and its fifth filter value row 148.
+    <Fact>
+    Public Sub OnTheDS8000v2GeneratorAReadsAndWritesItsOwnRows()
+        Dim rows = "1.3.6.1.4.1.2680.1.4.2.13.63.24.46.18.3.2.1.2."
+        SnmpSet("127.0.0.3", rows & 233, Plus3dB)
+        SnmpSet("127.0.0.3", rows & 148, 0)
+        Try
+            Dim shown = OnUi(Function()
+                                 Dim f = OpenMasking("127.0.0.3")
+                                 Dim band = f.lbl2k.Text
+                                 Drag(f, f.RectangleShape1, 41)
+                                 Return band
+                             End Function)
+            Assert.Equal("3", shown)
+            Assert.Equal("1", ReadBack("127.0.0.3", rows & 148, 1))
+        Finally
+            SnmpSet("127.0.0.3", rows & 233, ZerodB)
+            SnmpSet("127.0.0.3", rows & 148, ZerodB)
+        End Try
     End Sub
 
     <Theory>

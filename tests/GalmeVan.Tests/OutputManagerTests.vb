@@ -69,16 +69,18 @@ Public Class OutputManagerTests
     Public Sub AfterModelsWithoutThemEachModelGetsBackItsLevelSliders()
         Const speaker1 As String = "1.3.6.1.4.1.2680.1.4.2.8.4.58.63.18.4.2.1.2.988"    ' DS8000 v3 speaker 1 level
         Const netOut1 As String = "1.3.6.1.4.1.2680.1.4.2.1.47.8.4.51.3.2.1.2.1039"    ' DS3008 v2 output 1 network out
+        SnmpSet("127.0.0.4", speaker1, ZeroDb)
         Try
-            OnUi(Sub()
-                     ' A DS3002 v2 has no analog out on output 3, a DS3002 v1 no network out.
-                     Dim f = OpenOutputs("127.0.0.8")
-                     f.btn3.PerformClick()
-                     f.Close()
-                     OpenOutputs("127.0.0.6").Close()
-                     f = OpenOutputs("127.0.0.4")
-                     Events.Drag(f.ShapeContainer1, f.SliderAnalOut, 12)
-                 End Sub)
+            Dim dragged = OnUi(Function()
+                                   ' A DS3002 v2 has no analog out on output 3, a DS3002 v1 no network out.
+                                   Dim f = OpenOutputs("127.0.0.8")
+                                   f.btn3.PerformClick()
+                                   f.Close()
+                                   OpenOutputs("127.0.0.6").Close()
+                                   f = OpenOutputs("127.0.0.4")
+                                   Events.Drag(f.ShapeContainer1, f.SliderAnalOut, 24)   ' 0 dB to -13 dB
+                                   Return f.lblAnLevel.Text
+                               End Function)
             Threading.Thread.Sleep(600)
             OnUi(Sub()
                      StartedMain().myformOutputMgr.Close()
@@ -86,8 +88,15 @@ Public Class OutputManagerTests
                      Events.Drag(f.ShapeContainer1, f.SliderNetOut, 12)
                  End Sub)
             Threading.Thread.Sleep(600)
-            OnUi(Sub() StartedMain().myformOutputMgr.Close())
-            Assert.NotEqual(CStr(ZeroDb), SnmpGet("127.0.0.4", speaker1))
+            Dim loaded = OnUi(Function()
+                                  StartedMain().myformOutputMgr.Close()
+                                  Dim f = OpenOutputs("127.0.0.4")
+                                  Dim shown = f.lblAnLevel.Text
+                                  f.Close()
+                                  Return shown
+                              End Function)
+            Assert.Equal("120190364", SnmpGet("127.0.0.4", speaker1))
+            Assert.Equal("-13.0 -13.0", dragged & " " & loaded)
             Assert.NotEqual(CStr(ZeroDb), SnmpGet("127.0.0.9", netOut1))
         Finally
             SnmpSet("127.0.0.4", speaker1, ZeroDb)
@@ -151,6 +160,44 @@ Public Class OutputManagerTests
                      Module1.booDemoMode = False
                      main.DemoModeToolStripMenuItem.Visible = True
                      main.ExitDemoModeToolStripMenuItem.Visible = False
+                     main.btnRefreshNetwork_Click(main, EventArgs.Empty)
+                 End Sub)
+        End Try
+    End Sub
+
+    ' Demo mode, the Zone 3 group (its one demo DS8000), unlinked: channel 1 moved to -6.5 dB and
+    ' channel 2 to -0.5 dB set their demo volumes, and speaker 1 keeps them when chosen again.
+    <Fact>
+    Public Sub InDemoModeAZoneThreeSpeakerKeepsItsMovedLevels()
+        Try
+            Dim shown = OnUi(Function()
+                                 Dim main = StartedMain()
+                                 main.DemoModeToolStripMenuItem.PerformClick()
+                                 main.ComboBox1.Text = "Zone 3"
+                                 main.RefreshNetwork()
+                                 Dim f = OpenOutputs("192.168.100.12")
+                                 Raise(f, "Activated")
+                                 Events.Drag(f.ShapeContainer1, f.SliderNet1, 51 - f.SliderNet1.Location.Y)
+                                 Events.Drag(f.ShapeContainer1, f.SliderNet2, 39 - f.SliderNet2.Location.Y)
+                                 Return f.Label1.Text & " " & f.Label2.Text
+                             End Function)
+            Threading.Thread.Sleep(1200)
+            Dim kept = OnUi(Function()
+                                Dim f = StartedMain().myformOutputMgr
+                                f.btn2.PerformClick()
+                                f.btn1.PerformClick()
+                                Return f.SliderNet1.Location.Y & " " & f.SliderNet2.Location.Y
+                            End Function)
+            Assert.Equal("485 675", shown)
+            Assert.Equal("51 39", kept)
+        Finally
+            OnUi(Sub()
+                     Dim main = StartedMain()
+                     main.myformOutputMgr.Close()
+                     Module1.booDemoMode = False
+                     main.DemoModeToolStripMenuItem.Visible = True
+                     main.ExitDemoModeToolStripMenuItem.Visible = False
+                     main.ComboBox1.Text = "All Controllers"
                      main.btnRefreshNetwork_Click(main, EventArgs.Empty)
                  End Sub)
         End Try

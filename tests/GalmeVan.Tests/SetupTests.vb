@@ -13,14 +13,20 @@ Public Class SetupTests
         Try
             Dim listed = OnUi(Function()
                                   Dim form = Setup()
-                                  form.txtExceptions.Text = "10"
+                                  form.txtExceptions.Text = "11, 10"
                                   Raise(form.Button2, "Click")
+                                  ' A hand-edited line that does not convert: the lines after it are still read.
+                                  Dim ini = IO.Path.Combine(Application.StartupPath, "GalmeVan.ini")
+                                  Dim lines = IO.File.ReadAllLines(ini)
+                                  lines(8) = "sometimes"
+                                  IO.File.WriteAllLines(ini, lines)
                                   Module1.strExceptionIPs = ""
+                                  ReDim Module1.IPExceptionArray(0)
                                   Module1.GetConfig()
                                   StartedMain().btnRefreshNetwork_Click(Nothing, EventArgs.Empty)
                                   Return StartedMain().ListBox_IP.Items.Cast(Of String).ToList()
                               End Function)
-            Assert.Equal("10", Module1.strExceptionIPs)
+            Assert.Equal("11, 10", Module1.strExceptionIPs)
             Assert.DoesNotContain("127.0.0.10", listed)
             Assert.Contains("127.0.0.9", listed)
         Finally
