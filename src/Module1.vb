@@ -575,7 +575,7 @@ Module Module1
         ' to the next read, which fails the same way. So every missing trailing setting gets its
         ' default in turn, and FileClose still runs at the end. Any other error, such as a line
         ' whose text can't convert to Boolean or Integer, gives that setting its default too.
-        If Err.Number <> 53 Then 'input past end of file, older ini file with less entries
+        If Err.Number <> 53 Then 'input past end of file (older ini file with less entries) or a line that does not convert
             ' The status bar shows the error text once for each missing line.
             frmMain.txtStatusBar.Text = Err.Description
             frmMain.txtStatusBar.Refresh()

@@ -12,6 +12,19 @@ Public Class OutputManagerTests
         Return main.myformOutputMgr
     End Function
 
+    ''' <summary>Closes the window and leaves demo mode, back on all controllers of the network.</summary>
+    Private Sub LeaveDemoMode()
+        OnUi(Sub()
+                 Dim main = StartedMain()
+                 main.myformOutputMgr.Close()
+                 Module1.booDemoMode = False
+                 main.DemoModeToolStripMenuItem.Visible = True
+                 main.ExitDemoModeToolStripMenuItem.Visible = False
+                 main.ComboBox1.Text = "All Controllers"
+                 main.btnRefreshNetwork_Click(main, EventArgs.Empty)
+             End Sub)
+    End Sub
+
     <Theory>
     <InlineData("127.0.0.2", "10.6.10.62.54.3.2.1.2.884", "Speaker 2")>
     <InlineData("127.0.0.3", "13.63.24.46.18.3.2.1.2.790", "Speaker 2")>
@@ -154,14 +167,7 @@ Public Class OutputManagerTests
                               End Function)
             Assert.Equal("False|False|False|False", closed)
         Finally
-            OnUi(Sub()
-                     Dim main = StartedMain()
-                     main.myformOutputMgr.Close()
-                     Module1.booDemoMode = False
-                     main.DemoModeToolStripMenuItem.Visible = True
-                     main.ExitDemoModeToolStripMenuItem.Visible = False
-                     main.btnRefreshNetwork_Click(main, EventArgs.Empty)
-                 End Sub)
+            LeaveDemoMode()
         End Try
     End Sub
 
@@ -191,15 +197,7 @@ Public Class OutputManagerTests
             Assert.Equal("485 675", shown)
             Assert.Equal("51 39", kept)
         Finally
-            OnUi(Sub()
-                     Dim main = StartedMain()
-                     main.myformOutputMgr.Close()
-                     Module1.booDemoMode = False
-                     main.DemoModeToolStripMenuItem.Visible = True
-                     main.ExitDemoModeToolStripMenuItem.Visible = False
-                     main.ComboBox1.Text = "All Controllers"
-                     main.btnRefreshNetwork_Click(main, EventArgs.Empty)
-                 End Sub)
+            LeaveDemoMode()
         End Try
     End Sub
 End Class
